@@ -1,0 +1,19 @@
+''' <summary>
+''' Raised when a document merge fails. The three constructors follow the usual Exception pattern.
+''' </summary>
+Public Class DocumentMergeException
+    Inherits Exception
+
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Sub New(message As String)
+        MyBase.New(message)
+    End Sub
+
+    Public Sub New(message As String, inner As Exception)
+        MyBase.New(message, inner)
+    End Sub
+End Class

@@ -1,0 +1,53 @@
+Partial Class dlgMACriminal_DefendantInfo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optUSCitizen As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpMother As System.Windows.Forms.GroupBox
+    Friend WithEvents txtMotherCellPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMotherWorkPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMotherHomePhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblPhone As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMotherAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMotherName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents grpFather As System.Windows.Forms.GroupBox
+    Friend WithEvents chkFatherLegalGuardian As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFatherSameAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtFatherCellPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFatherWorkPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFatherHomePhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFatherAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFatherName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents chkMotherLegalGuardian As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMotherSameAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lstChildren As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnDeleteParty As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkChildSameAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtChildAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtChildName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents btnClearFields As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSaveParty As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tipWizard As System.Windows.Forms.ToolTip
+    Friend WithEvents PanelChildrenConvertedLayout As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmCTDivorce
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMADivorce
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtPlaintiffName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpPlaintiffAttorney As System.Windows.Forms.GroupBox
+    Friend WithEvents txtPlaintiffAttorney As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents grpDefendantGender As System.Windows.Forms.GroupBox
+    Friend WithEvents optDefendantFemale As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optDefendantMale As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dtDefendantDOB As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDefendantSSN As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDefendantEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDefendantPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDefendantAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtDefendantName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpDefendantAttorney As System.Windows.Forms.GroupBox
+    Friend WithEvents txtDefendantAttorney As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtChildBirthCountry As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtChildBirthCounty As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtChildBirthCity As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbChildBirthState As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optPlaintiffAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optDefendantAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optOtherAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents dtCaseDLL As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents LabelControl40 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCaseMarriedLastAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents grpPlaceOfMarriage As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCaseMarriageCounty As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl39 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCaseMarriageState As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCaseMarriageCity As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dtCaseDOM As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents LabelControl35 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkPlaintiffSameAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkDefendantSameAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCaseMarriedOther As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCaseMarriedDefendant As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCaseMarriedPlaintiff As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl41 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelChildrenConvertedLayout As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMAWorkersComp
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtEmployerAttorney As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtEmployerSINumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents optEmployerNo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optEmployerYes As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtInsurerAttorney As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtInsurerRepPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtInsurerRepAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtInsurerCaseFileNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtInsurerReceived As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents chkInsurerReceivedFirstReport As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtInsurerPolicyNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtInsurerTaxID As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtInsurerPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtInsurerAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents cmbInsurerName As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtTPAttorney As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtTPOther As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents optTPOther As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTPLienHolder As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTPHospital As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTPPhysician As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtTPPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTPAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtTPIAttorney As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtTPICaseFileNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTPIRepPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTPIRepAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtTPIPolicyNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTPIPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTPIAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents cmbTPIName As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents dtVRReferral As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtVRCounselor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtVRSpecialist As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtVRDOTCode As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtVRGoal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtVRPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtVRAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents tabInjury As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents pageInjury As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents txtInjuryType As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbInjuryCodeC As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbInjuryCodeB As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbInjuryCodeA As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optInjuryReturnNo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optInjuryReturnYes As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents dtInjuryReturned As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtInjuryIncapacityFifthDay As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtInjuryIncapacityFirstDay As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtInjuryWorkRelated As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtInjuryReported As DevExpress.XtraEditors.DateEdit
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmRIDivorce
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtPlaintiffName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpPlaintiffAttorney As System.Windows.Forms.GroupBox
+    Friend WithEvents txtPlaintiffAttorney As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents grpDefendantGender As System.Windows.Forms.GroupBox
+    Friend WithEvents optDefendantFemale As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optDefendantMale As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dtDefendantDOB As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtDefendantSSN As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDefendantEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDefendantPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDefendantAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtDefendantName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpDefendantAttorney As System.Windows.Forms.GroupBox
+    Friend WithEvents txtDefendantAttorney As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents grpCaretakerGender As System.Windows.Forms.GroupBox
+    Friend WithEvents optCaretakerFemale As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCaretakerMale As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl24 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dtCaretakerDOB As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtCaretakerSSN As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCaretakerEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCaretakerPhone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl27 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl28 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCaretakerAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtCaretakerName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtChildBirthCountry As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtChildBirthCounty As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtChildBirthCity As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbChildBirthState As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optPlaintiffAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtChildFather As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtChildMother As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents optCaretakerAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optDefendantAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optOtherAddress As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents dtCaseDLL As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents LabelControl40 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCaseMarriedLastAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents dtCaseDOD As DevExpress.XtraEditors.DateEdit
+End Class

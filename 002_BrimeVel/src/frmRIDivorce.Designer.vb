@@ -1,0 +1,742 @@
+Partial Class frmRIDivorce
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim SuperToolTip1 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipItem1 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim EditorButtonImageOptions1 As DevExpress.XtraEditors.Controls.EditorButtonImageOptions = New DevExpress.XtraEditors.Controls.EditorButtonImageOptions()
+        Dim SerializableAppearanceObject1 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject2 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject3 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject4 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SuperToolTip2 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem1 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem2 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip3 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem2 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem3 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip4 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem3 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem4 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip5 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem4 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem5 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip6 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem5 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem6 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim EditorButtonImageOptions2 As DevExpress.XtraEditors.Controls.EditorButtonImageOptions = New DevExpress.XtraEditors.Controls.EditorButtonImageOptions()
+        Dim SerializableAppearanceObject5 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject6 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject7 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject8 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Me.CaseWizard = New DevExpress.XtraWizard.WizardControl()
+        Me.WizardPageCase = New DevExpress.XtraWizard.WelcomeWizardPage()
+        Me.grpCaseOptional = New System.Windows.Forms.GroupBox()
+        Me.LabelControl12 = New DevExpress.XtraEditors.LabelControl()
+        Me.optCaseNeither = New DevExpress.XtraEditors.CheckEdit()
+        Me.optCaseDefendant = New DevExpress.XtraEditors.CheckEdit()
+        Me.optCasePlaintiff = New DevExpress.XtraEditors.CheckEdit()
+        Me.txtCaseDocket = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbCaseCounty = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.grpCaseFolder = New System.Windows.Forms.GroupBox()
+        Me.txtCustomCaseFolder = New DevExpress.XtraEditors.ButtonEdit()
+        Me.lblCustomCaseFolder = New DevExpress.XtraEditors.LabelControl()
+        Me.optDefaultCaseFolder = New DevExpress.XtraEditors.CheckEdit()
+        Me.optCustomCaseFolder = New DevExpress.XtraEditors.CheckEdit()
+        Me.grpCaseInfo = New System.Windows.Forms.GroupBox()
+        Me.grpCaseStatus = New System.Windows.Forms.GroupBox()
+        Me.optCaseInactive = New DevExpress.XtraEditors.CheckEdit()
+        Me.optCaseActive = New DevExpress.XtraEditors.CheckEdit()
+        Me.LabelControl5 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbCaseAttorney = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl6 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtCaseName = New DevExpress.XtraEditors.TextEdit()
+        Me.WizardPageChildren = New DevExpress.XtraWizard.CompletionWizardPage()
+        Me.PanelChildrenConvertedLayout = New DevExpress.XtraLayout.LayoutControl()
+        Me.lstChildren = New System.Windows.Forms.ListView()
+        Me.colName = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.txtChildFather = New DevExpress.XtraEditors.ButtonEdit()
+        Me.txtChildName = New DevExpress.XtraEditors.ButtonEdit()
+        Me.txtChildMother = New DevExpress.XtraEditors.ButtonEdit()
+        Me.txtChildAddress = New DevExpress.XtraEditors.ButtonEdit()
+        Me.txtChildSSN = New DevExpress.XtraEditors.TextEdit()
+        Me.dtChildDOB = New DevExpress.XtraEditors.DateEdit()
+        Me.btnDeleteChild = New DevExpress.XtraEditors.SimpleButton()
+        Me.optOtherAddress = New DevExpress.XtraEditors.CheckEdit()
+        Me.optCaretakerAddress = New DevExpress.XtraEditors.CheckEdit()
+        Me.optDefendantAddress = New DevExpress.XtraEditors.CheckEdit()
+        Me.optPlaintiffAddress = New DevExpress.XtraEditors.CheckEdit()
+        Me.optChildFemale = New DevExpress.XtraEditors.CheckEdit()
+        Me.optChildMale = New DevExpress.XtraEditors.CheckEdit()
+        Me.cmbChildBirthState = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.txtChildBirthCountry = New DevExpress.XtraEditors.TextEdit()
+        Me.txtChildBirthCounty = New DevExpress.XtraEditors.TextEdit()
+        Me.txtChildBirthCity = New DevExpress.XtraEditors.TextEdit()
+        Me.btnSaveChild = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnClearFields = New DevExpress.XtraEditors.SimpleButton()
+        Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem8 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem9 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem10 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem11 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem12 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem13 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem14 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.SplitterItem1 = New DevExpress.XtraLayout.SplitterItem()
+        Me.LayoutControlGroup2 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem15 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem16 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlGroup3 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem17 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem18 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem19 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem20 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlGroup4 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem3 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem5 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem6 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem7 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.EmptySpaceItem2 = New DevExpress.XtraLayout.EmptySpaceItem()
+        Me.EmptySpaceItem3 = New DevExpress.XtraLayout.EmptySpaceItem()
+        Me.LayoutControlGroup5 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem4 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.WizardPageParties = New DevExpress.XtraWizard.WizardPage()
+        Me.TabParties = New DevExpress.XtraTab.XtraTabControl()
+        Me.PagePlaintiff = New DevExpress.XtraTab.XtraTabPage()
+        Me.btnSwapPlaintiff = New DevExpress.XtraEditors.SimpleButton()
+        Me.chkPlaintiffSameAddress = New DevExpress.XtraEditors.CheckEdit()
+        Me.grpPartyGender = New System.Windows.Forms.GroupBox()
+        Me.optPlaintiffFemale = New DevExpress.XtraEditors.CheckEdit()
+        Me.optPlaintiffMale = New DevExpress.XtraEditors.CheckEdit()
+        Me.LabelControl21 = New DevExpress.XtraEditors.LabelControl()
+        Me.dtPlaintiffDOB = New DevExpress.XtraEditors.DateEdit()
+        Me.txtPlaintiffSSN = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl20 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtPlaintiffEmail = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl19 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtPlaintiffPhone = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl18 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtPlaintiffAddress = New DevExpress.XtraEditors.ButtonEdit()
+        Me.txtPlaintiffName = New DevExpress.XtraEditors.ButtonEdit()
+        Me.LabelControl13 = New DevExpress.XtraEditors.LabelControl()
+        Me.grpPlaintiffAttorney = New System.Windows.Forms.GroupBox()
+        Me.txtPlaintiffAttorney = New DevExpress.XtraEditors.ButtonEdit()
+        Me.PageDefendant = New DevExpress.XtraTab.XtraTabPage()
+        Me.btnSwapDefendant = New DevExpress.XtraEditors.SimpleButton()
+        Me.chkDefendantSameAddress = New DevExpress.XtraEditors.CheckEdit()
+        Me.grpDefendantGender = New System.Windows.Forms.GroupBox()
+        Me.optDefendantFemale = New DevExpress.XtraEditors.CheckEdit()
+        Me.optDefendantMale = New DevExpress.XtraEditors.CheckEdit()
+        Me.LabelControl14 = New DevExpress.XtraEditors.LabelControl()
+        Me.dtDefendantDOB = New DevExpress.XtraEditors.DateEdit()
+        Me.txtDefendantSSN = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl15 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtDefendantEmail = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl16 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtDefendantPhone = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl17 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl22 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtDefendantAddress = New DevExpress.XtraEditors.ButtonEdit()
+        Me.txtDefendantName = New DevExpress.XtraEditors.ButtonEdit()
+        Me.LabelControl23 = New DevExpress.XtraEditors.LabelControl()
+        Me.grpDefendantAttorney = New System.Windows.Forms.GroupBox()
+        Me.txtDefendantAttorney = New DevExpress.XtraEditors.ButtonEdit()
+        Me.PageCaretaker = New DevExpress.XtraTab.XtraTabPage()
+        Me.grpCaretakerGender = New System.Windows.Forms.GroupBox()
+        Me.optCaretakerFemale = New DevExpress.XtraEditors.CheckEdit()
+        Me.optCaretakerMale = New DevExpress.XtraEditors.CheckEdit()
+        Me.LabelControl24 = New DevExpress.XtraEditors.LabelControl()
+        Me.dtCaretakerDOB = New DevExpress.XtraEditors.DateEdit()
+        Me.txtCaretakerSSN = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl25 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtCaretakerEmail = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl26 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtCaretakerPhone = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl27 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl28 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtCaretakerAddress = New DevExpress.XtraEditors.ButtonEdit()
+        Me.txtCaretakerName = New DevExpress.XtraEditors.ButtonEdit()
+        Me.LabelControl29 = New DevExpress.XtraEditors.LabelControl()
+        Me.WizardPageMarriage = New DevExpress.XtraWizard.WizardPage()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.optCaseMarriedOther = New DevExpress.XtraEditors.CheckEdit()
+        Me.optCaseMarriedDefendant = New DevExpress.XtraEditors.CheckEdit()
+        Me.optCaseMarriedPlaintiff = New DevExpress.XtraEditors.CheckEdit()
+        Me.LabelControl41 = New DevExpress.XtraEditors.LabelControl()
+        Me.dtCaseDLL = New DevExpress.XtraEditors.DateEdit()
+        Me.LabelControl40 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtCaseMarriedLastAddress = New DevExpress.XtraEditors.ButtonEdit()
+        Me.dtCaseDOD = New DevExpress.XtraEditors.DateEdit()
+        Me.LabelControl36 = New DevExpress.XtraEditors.LabelControl()
+        Me.grpPlaceOfMarriage = New System.Windows.Forms.GroupBox()
+        Me.txtCaseMarriageCounty = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl39 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbCaseMarriageState = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl38 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtCaseMarriageCity = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl37 = New DevExpress.XtraEditors.LabelControl()
+        Me.dtCaseDOM = New DevExpress.XtraEditors.DateEdit()
+        Me.LabelControl35 = New DevExpress.XtraEditors.LabelControl()
+        Me.tipWizard = New System.Windows.Forms.ToolTip()
+        CType(Me.CaseWizard, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.CaseWizard.SuspendLayout()
+        Me.WizardPageCase.SuspendLayout()
+        Me.grpCaseOptional.SuspendLayout()
+        CType(Me.optCaseNeither.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optCaseDefendant.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optCasePlaintiff.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaseDocket.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCaseCounty.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpCaseFolder.SuspendLayout()
+        CType(Me.txtCustomCaseFolder.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optDefaultCaseFolder.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optCustomCaseFolder.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpCaseInfo.SuspendLayout()
+        Me.grpCaseStatus.SuspendLayout()
+        CType(Me.optCaseInactive.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optCaseActive.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCaseAttorney.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaseName.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.WizardPageChildren.SuspendLayout()
+        CType(Me.PanelChildrenConvertedLayout, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelChildrenConvertedLayout.SuspendLayout()
+        CType(Me.txtChildFather.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtChildName.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtChildMother.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtChildAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtChildSSN.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtChildDOB.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtChildDOB.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optOtherAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optCaretakerAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optDefendantAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optPlaintiffAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optChildFemale.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optChildMale.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbChildBirthState.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtChildBirthCountry.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtChildBirthCounty.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtChildBirthCity.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem13, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem14, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SplitterItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem15, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem16, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem17, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem18, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem19, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem20, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EmptySpaceItem2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EmptySpaceItem3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.WizardPageParties.SuspendLayout()
+        CType(Me.TabParties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabParties.SuspendLayout()
+        Me.PagePlaintiff.SuspendLayout()
+        CType(Me.chkPlaintiffSameAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpPartyGender.SuspendLayout()
+        CType(Me.optPlaintiffFemale.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optPlaintiffMale.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtPlaintiffDOB.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtPlaintiffDOB.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPlaintiffSSN.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPlaintiffEmail.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPlaintiffPhone.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPlaintiffAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPlaintiffName.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpPlaintiffAttorney.SuspendLayout()
+        CType(Me.txtPlaintiffAttorney.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PageDefendant.SuspendLayout()
+        CType(Me.chkDefendantSameAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpDefendantGender.SuspendLayout()
+        CType(Me.optDefendantFemale.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optDefendantMale.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtDefendantDOB.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtDefendantDOB.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDefendantSSN.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDefendantEmail.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDefendantPhone.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDefendantAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDefendantName.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpDefendantAttorney.SuspendLayout()
+        CType(Me.txtDefendantAttorney.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PageCaretaker.SuspendLayout()
+        Me.grpCaretakerGender.SuspendLayout()
+        CType(Me.optCaretakerFemale.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optCaretakerMale.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtCaretakerDOB.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtCaretakerDOB.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaretakerSSN.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaretakerEmail.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaretakerPhone.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaretakerAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaretakerName.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.WizardPageMarriage.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        CType(Me.optCaseMarriedOther.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optCaseMarriedDefendant.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optCaseMarriedPlaintiff.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtCaseDLL.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtCaseDLL.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaseMarriedLastAddress.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtCaseDOD.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtCaseDOD.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpPlaceOfMarriage.SuspendLayout()
+        CType(Me.txtCaseMarriageCounty.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCaseMarriageState.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCaseMarriageCity.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtCaseDOM.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtCaseDOM.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'CaseWizard
+        '
+        Me.CaseWizard.Controls.Add(Me.WizardPageCase)
+        Me.CaseWizard.Controls.Add(Me.WizardPageChildren)
+        Me.CaseWizard.Controls.Add(Me.WizardPageParties)
+        Me.CaseWizard.Controls.Add(Me.WizardPageMarriage)
+        Me.CaseWizard.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CaseWizard.Location = New System.Drawing.Point(0, 0)
+        Me.CaseWizard.Name = "CaseWizard"
+        Me.CaseWizard.Pages.AddRange(New DevExpress.XtraWizard.BaseWizardPage() {Me.WizardPageCase, Me.WizardPageParties, Me.WizardPageMarriage, Me.WizardPageChildren})
+        Me.CaseWizard.Size = New System.Drawing.Size(751, 576)
+        Me.CaseWizard.Text = "Case Interview Wizard - RI/Family Law"
+        Me.CaseWizard.UseCancelButton = False
+        Me.CaseWizard.WizardStyle = DevExpress.XtraWizard.WizardStyle.WizardAero
+        '
+        'WizardPageCase
+        '
+        Me.WizardPageCase.Controls.Add(Me.grpCaseOptional)
+        Me.WizardPageCase.Controls.Add(Me.grpCaseFolder)
+        Me.WizardPageCase.Controls.Add(Me.grpCaseInfo)
+        Me.WizardPageCase.Name = "WizardPageCase"
+        Me.WizardPageCase.Size = New System.Drawing.Size(691, 408)
+        Me.WizardPageCase.Text = "Case Information"
+        '
+        'grpCaseOptional
+        '
+        Me.grpCaseOptional.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grpCaseOptional.BackColor = System.Drawing.Color.Transparent
+        Me.grpCaseOptional.Controls.Add(Me.LabelControl12)
+        Me.grpCaseOptional.Controls.Add(Me.optCaseNeither)
+        Me.grpCaseOptional.Controls.Add(Me.optCaseDefendant)
+        Me.grpCaseOptional.Controls.Add(Me.optCasePlaintiff)
+        Me.grpCaseOptional.Controls.Add(Me.txtCaseDocket)
+        Me.grpCaseOptional.Controls.Add(Me.LabelControl2)
+        Me.grpCaseOptional.Controls.Add(Me.LabelControl1)
+        Me.grpCaseOptional.Controls.Add(Me.cmbCaseCounty)
+        Me.grpCaseOptional.Location = New System.Drawing.Point(3, 157)
+        Me.grpCaseOptional.Name = "grpCaseOptional"
+        Me.grpCaseOptional.Size = New System.Drawing.Size(685, 100)
+        Me.grpCaseOptional.TabIndex = 1
+        Me.grpCaseOptional.TabStop = False
+        Me.grpCaseOptional.Text = "Case && Court Information (Optional)"
+        '
+        'LabelControl12
+        '
+        Me.LabelControl12.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl12.Appearance.Options.UseFont = True
+        Me.LabelControl12.Location = New System.Drawing.Point(388, 25)
+        Me.LabelControl12.Name = "LabelControl12"
+        Me.LabelControl12.Size = New System.Drawing.Size(115, 15)
+        Me.LabelControl12.TabIndex = 4
+        Me.LabelControl12.Text = "I am representing the:"
+        '
+        'optCaseNeither
+        '
+        Me.optCaseNeither.EditValue = True
+        Me.optCaseNeither.Location = New System.Drawing.Point(507, 74)
+        Me.optCaseNeither.Name = "optCaseNeither"
+        Me.optCaseNeither.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optCaseNeither.Properties.Appearance.Options.UseFont = True
+        Me.optCaseNeither.Properties.Caption = "Neither"
+        Me.optCaseNeither.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optCaseNeither.Properties.RadioGroupIndex = 1
+        Me.optCaseNeither.Size = New System.Drawing.Size(75, 19)
+        ToolTipItem1.Text = "Choose this option if you are not representing either party (e.g., in the case of" &
+    " divorce mediation)."
+        SuperToolTip1.Items.Add(ToolTipItem1)
+        Me.optCaseNeither.SuperTip = SuperToolTip1
+        Me.optCaseNeither.TabIndex = 7
+        '
+        'optCaseDefendant
+        '
+        Me.optCaseDefendant.Location = New System.Drawing.Point(509, 48)
+        Me.optCaseDefendant.Name = "optCaseDefendant"
+        Me.optCaseDefendant.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optCaseDefendant.Properties.Appearance.Options.UseFont = True
+        Me.optCaseDefendant.Properties.Caption = "Defendant (or Petitioner 2)"
+        Me.optCaseDefendant.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optCaseDefendant.Properties.RadioGroupIndex = 1
+        Me.optCaseDefendant.Size = New System.Drawing.Size(170, 19)
+        Me.optCaseDefendant.TabIndex = 6
+        Me.optCaseDefendant.TabStop = False
+        '
+        'optCasePlaintiff
+        '
+        Me.optCasePlaintiff.Location = New System.Drawing.Point(509, 22)
+        Me.optCasePlaintiff.Name = "optCasePlaintiff"
+        Me.optCasePlaintiff.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optCasePlaintiff.Properties.Appearance.Options.UseFont = True
+        Me.optCasePlaintiff.Properties.Caption = "Plaintiff (or Petitioner 1)"
+        Me.optCasePlaintiff.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optCasePlaintiff.Properties.RadioGroupIndex = 1
+        Me.optCasePlaintiff.Size = New System.Drawing.Size(169, 19)
+        Me.optCasePlaintiff.TabIndex = 5
+        Me.optCasePlaintiff.TabStop = False
+        '
+        'txtCaseDocket
+        '
+        Me.txtCaseDocket.Location = New System.Drawing.Point(112, 59)
+        Me.txtCaseDocket.Name = "txtCaseDocket"
+        Me.txtCaseDocket.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCaseDocket.Properties.Appearance.Options.UseFont = True
+        Me.txtCaseDocket.Size = New System.Drawing.Size(151, 22)
+        Me.txtCaseDocket.TabIndex = 3
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl2.Appearance.Options.UseFont = True
+        Me.LabelControl2.Location = New System.Drawing.Point(8, 62)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(87, 15)
+        Me.LabelControl2.TabIndex = 2
+        Me.LabelControl2.Text = "Docket Number:"
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl1.Appearance.Options.UseFont = True
+        Me.LabelControl1.Location = New System.Drawing.Point(8, 25)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(42, 15)
+        Me.LabelControl1.TabIndex = 0
+        Me.LabelControl1.Text = "County:"
+        '
+        'cmbCaseCounty
+        '
+        Me.cmbCaseCounty.Location = New System.Drawing.Point(112, 22)
+        Me.cmbCaseCounty.Name = "cmbCaseCounty"
+        Me.cmbCaseCounty.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbCaseCounty.Properties.Appearance.Options.UseFont = True
+        Me.cmbCaseCounty.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbCaseCounty.Properties.Items.AddRange(New Object() {"Bristol", "Kent", "Newport", "Providence", "Washington"})
+        Me.cmbCaseCounty.Properties.Sorted = True
+        Me.cmbCaseCounty.Size = New System.Drawing.Size(151, 22)
+        Me.cmbCaseCounty.TabIndex = 1
+        '
+        'grpCaseFolder
+        '
+        Me.grpCaseFolder.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grpCaseFolder.BackColor = System.Drawing.Color.Transparent
+        Me.grpCaseFolder.Controls.Add(Me.txtCustomCaseFolder)
+        Me.grpCaseFolder.Controls.Add(Me.lblCustomCaseFolder)
+        Me.grpCaseFolder.Controls.Add(Me.optDefaultCaseFolder)
+        Me.grpCaseFolder.Controls.Add(Me.optCustomCaseFolder)
+        Me.grpCaseFolder.Location = New System.Drawing.Point(3, 277)
+        Me.grpCaseFolder.Name = "grpCaseFolder"
+        Me.grpCaseFolder.Size = New System.Drawing.Size(685, 128)
+        Me.grpCaseFolder.TabIndex = 2
+        Me.grpCaseFolder.TabStop = False
+        Me.grpCaseFolder.Text = "Where will files for this case be saved?"
+        '
+        'txtCustomCaseFolder
+        '
+        Me.txtCustomCaseFolder.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtCustomCaseFolder.Location = New System.Drawing.Point(8, 97)
+        Me.txtCustomCaseFolder.Name = "txtCustomCaseFolder"
+        Me.txtCustomCaseFolder.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCustomCaseFolder.Properties.Appearance.Options.UseFont = True
+        Me.txtCustomCaseFolder.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "Browse...", -1, True, True, False, EditorButtonImageOptions1, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, SerializableAppearanceObject2, SerializableAppearanceObject3, SerializableAppearanceObject4, "", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.Default)})
+        Me.txtCustomCaseFolder.Properties.ReadOnly = True
+        Me.txtCustomCaseFolder.Size = New System.Drawing.Size(670, 22)
+        ToolTipTitleItem1.Text = "Custom Case Folder Location"
+        ToolTipItem2.LeftIndent = 6
+        ToolTipItem2.Text = "The location of where documents created by BranoBex for this case will be saved. " &
+    "Click the ""Browse"" button to choose a folder. (You can choose any folder you want" &
+    ".)"
+        SuperToolTip2.Items.Add(ToolTipTitleItem1)
+        SuperToolTip2.Items.Add(ToolTipItem2)
+        Me.txtCustomCaseFolder.SuperTip = SuperToolTip2
+        Me.txtCustomCaseFolder.TabIndex = 3
+        Me.txtCustomCaseFolder.Visible = False
+        '
+        'lblCustomCaseFolder
+        '
+        Me.lblCustomCaseFolder.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCustomCaseFolder.Appearance.Options.UseFont = True
+        Me.lblCustomCaseFolder.Location = New System.Drawing.Point(8, 76)
+        Me.lblCustomCaseFolder.Name = "lblCustomCaseFolder"
+        Me.lblCustomCaseFolder.Size = New System.Drawing.Size(182, 15)
+        Me.lblCustomCaseFolder.TabIndex = 2
+        Me.lblCustomCaseFolder.Text = "Save documents for this case here:"
+        Me.lblCustomCaseFolder.Visible = False
+        '
+        'optDefaultCaseFolder
+        '
+        Me.optDefaultCaseFolder.EditValue = True
+        Me.optDefaultCaseFolder.Location = New System.Drawing.Point(6, 22)
+        Me.optDefaultCaseFolder.Name = "optDefaultCaseFolder"
+        Me.optDefaultCaseFolder.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optDefaultCaseFolder.Properties.Appearance.Options.UseFont = True
+        Me.optDefaultCaseFolder.Properties.Caption = "I want BranoBex to manage where this case's files will be saved."
+        Me.optDefaultCaseFolder.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optDefaultCaseFolder.Properties.RadioGroupIndex = 1
+        Me.optDefaultCaseFolder.Size = New System.Drawing.Size(475, 19)
+        ToolTipTitleItem2.Text = "Default Case Folder"
+        ToolTipItem3.LeftIndent = 6
+        ToolTipItem3.Text = "BranoBex will choose where the documents you create for this case are saved."
+        SuperToolTip3.Items.Add(ToolTipTitleItem2)
+        SuperToolTip3.Items.Add(ToolTipItem3)
+        Me.optDefaultCaseFolder.SuperTip = SuperToolTip3
+        Me.optDefaultCaseFolder.TabIndex = 0
+        '
+        'optCustomCaseFolder
+        '
+        Me.optCustomCaseFolder.Location = New System.Drawing.Point(6, 48)
+        Me.optCustomCaseFolder.Name = "optCustomCaseFolder"
+        Me.optCustomCaseFolder.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optCustomCaseFolder.Properties.Appearance.Options.UseFont = True
+        Me.optCustomCaseFolder.Properties.Caption = "I want to choose where this case's files will be saved."
+        Me.optCustomCaseFolder.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optCustomCaseFolder.Properties.RadioGroupIndex = 1
+        Me.optCustomCaseFolder.Size = New System.Drawing.Size(475, 19)
+        ToolTipTitleItem3.Text = "Custom Case Folder"
+        ToolTipItem4.LeftIndent = 6
+        ToolTipItem4.Text = "You can choose where BranoBex will save the documents you create for this case (t" &
+    "hey will still be visible and available in BranoBex). You can choose any folder y" &
+    "ou want."
+        SuperToolTip4.Items.Add(ToolTipTitleItem3)
+        SuperToolTip4.Items.Add(ToolTipItem4)
+        Me.optCustomCaseFolder.SuperTip = SuperToolTip4
+        Me.optCustomCaseFolder.TabIndex = 1
+        Me.optCustomCaseFolder.TabStop = False
+        '
+        'grpCaseInfo
+        '
+        Me.grpCaseInfo.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grpCaseInfo.BackColor = System.Drawing.Color.Transparent
+        Me.grpCaseInfo.Controls.Add(Me.grpCaseStatus)
+        Me.grpCaseInfo.Controls.Add(Me.LabelControl5)
+        Me.grpCaseInfo.Controls.Add(Me.cmbCaseAttorney)
+        Me.grpCaseInfo.Controls.Add(Me.LabelControl6)
+        Me.grpCaseInfo.Controls.Add(Me.txtCaseName)
+        Me.grpCaseInfo.Location = New System.Drawing.Point(3, 3)
+        Me.grpCaseInfo.Name = "grpCaseInfo"
+        Me.grpCaseInfo.Size = New System.Drawing.Size(685, 148)
+        Me.grpCaseInfo.TabIndex = 0
+        Me.grpCaseInfo.TabStop = False
+        Me.grpCaseInfo.Text = "Required Information"
+        '
+        'grpCaseStatus
+        '
+        Me.grpCaseStatus.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grpCaseStatus.BackColor = System.Drawing.Color.Transparent
+        Me.grpCaseStatus.Controls.Add(Me.optCaseInactive)
+        Me.grpCaseStatus.Controls.Add(Me.optCaseActive)
+        Me.grpCaseStatus.Location = New System.Drawing.Point(569, 70)
+        Me.grpCaseStatus.Name = "grpCaseStatus"
+        Me.grpCaseStatus.Size = New System.Drawing.Size(109, 72)
+        Me.grpCaseStatus.TabIndex = 4
+        Me.grpCaseStatus.TabStop = False
+        Me.grpCaseStatus.Text = "Case Status"
+        '
+        'optCaseInactive
+        '
+        Me.optCaseInactive.Location = New System.Drawing.Point(7, 47)
+        Me.optCaseInactive.Name = "optCaseInactive"
+        Me.optCaseInactive.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optCaseInactive.Properties.Appearance.Options.UseFont = True
+        Me.optCaseInactive.Properties.Caption = "Inactive"
+        Me.optCaseInactive.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optCaseInactive.Properties.RadioGroupIndex = 1
+        Me.optCaseInactive.Size = New System.Drawing.Size(75, 19)
+        Me.optCaseInactive.TabIndex = 1
+        Me.optCaseInactive.TabStop = False
+        '
+        'optCaseActive
+        '
+        Me.optCaseActive.EditValue = True
+        Me.optCaseActive.Location = New System.Drawing.Point(7, 21)
+        Me.optCaseActive.Name = "optCaseActive"
+        Me.optCaseActive.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optCaseActive.Properties.Appearance.Options.UseFont = True
+        Me.optCaseActive.Properties.Caption = "Active"
+        Me.optCaseActive.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optCaseActive.Properties.RadioGroupIndex = 1
+        Me.optCaseActive.Size = New System.Drawing.Size(75, 19)
+        Me.optCaseActive.TabIndex = 0
+        '
+        'LabelControl5
+        '
+        Me.LabelControl5.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl5.Appearance.Options.UseFont = True
+        Me.LabelControl5.Location = New System.Drawing.Point(6, 22)
+        Me.LabelControl5.Name = "LabelControl5"
+        Me.LabelControl5.Size = New System.Drawing.Size(63, 15)
+        Me.LabelControl5.TabIndex = 0
+        Me.LabelControl5.Text = "Case Name:"
+        '
+        'cmbCaseAttorney
+        '
+        Me.cmbCaseAttorney.Location = New System.Drawing.Point(188, 47)
+        Me.cmbCaseAttorney.Name = "cmbCaseAttorney"
+        Me.cmbCaseAttorney.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbCaseAttorney.Properties.Appearance.Options.UseFont = True
+        Me.cmbCaseAttorney.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbCaseAttorney.Properties.Sorted = True
+        Me.cmbCaseAttorney.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbCaseAttorney.Size = New System.Drawing.Size(246, 22)
+        ToolTipTitleItem4.Text = "Attorney for this Case"
+        ToolTipItem5.LeftIndent = 6
+        ToolTipItem5.Text = "Select an attorney from your firm. This case will be assigned to the attorney you" &
+    " select."
+        SuperToolTip5.Items.Add(ToolTipTitleItem4)
+        SuperToolTip5.Items.Add(ToolTipItem5)
+        Me.cmbCaseAttorney.SuperTip = SuperToolTip5
+        Me.cmbCaseAttorney.TabIndex = 3
+        '
+        'LabelControl6
+        '
+        Me.LabelControl6.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl6.Appearance.Options.UseFont = True
+        Me.LabelControl6.Location = New System.Drawing.Point(6, 50)
+        Me.LabelControl6.Name = "LabelControl6"
+        Me.LabelControl6.Size = New System.Drawing.Size(160, 15)
+        Me.LabelControl6.TabIndex = 2
+        Me.LabelControl6.Text = "Attorney assigned to this case:"
+        '
+        'txtCaseName
+        '
+        Me.txtCaseName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtCaseName.Location = New System.Drawing.Point(80, 19)
+        Me.txtCaseName.Name = "txtCaseName"
+        Me.txtCaseName.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCaseName.Properties.Appearance.Options.UseFont = True
+        Me.txtCaseName.Size = New System.Drawing.Size(598, 22)
+        ToolTipTitleItem5.Text = "Case Name"
+        ToolTipItem6.LeftIndent = 6
+        ToolTipItem6.Text = "The name of your case, as you would like it to appear."
+        SuperToolTip6.Items.Add(ToolTipTitleItem5)
+        SuperToolTip6.Items.Add(ToolTipItem6)
+        Me.txtCaseName.SuperTip = SuperToolTip6
+        Me.txtCaseName.TabIndex = 1
+        '
+        'WizardPageChildren
+        '
+        Me.WizardPageChildren.Controls.Add(Me.PanelChildrenConvertedLayout)
+        Me.WizardPageChildren.Name = "WizardPageChildren"
+        Me.WizardPageChildren.Size = New System.Drawing.Size(691, 408)
+        Me.WizardPageChildren.Text = "Children involved in this case"
+        '
+        'PanelChildrenConvertedLayout
+        '
+        Me.PanelChildrenConvertedLayout.AllowCustomization = False
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.lstChildren)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.txtChildFather)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.txtChildName)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.txtChildMother)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.txtChildAddress)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.txtChildSSN)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.dtChildDOB)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.btnDeleteChild)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.optOtherAddress)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.optCaretakerAddress)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.optDefendantAddress)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.optPlaintiffAddress)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.optChildFemale)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.optChildMale)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.cmbChildBirthState)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.txtChildBirthCountry)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.txtChildBirthCounty)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.txtChildBirthCity)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.btnSaveChild)
+        Me.PanelChildrenConvertedLayout.Controls.Add(Me.btnClearFields)
+        Me.PanelChildrenConvertedLayout.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelChildrenConvertedLayout.Location = New System.Drawing.Point(0, 0)
+        Me.PanelChildrenConvertedLayout.Name = "PanelChildrenConvertedLayout"
+        Me.PanelChildrenConvertedLayout.OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Nullable(Of System.Drawing.Rectangle)(New System.Drawing.Rectangle(589, 306, 314, 522))
+        Me.PanelChildrenConvertedLayout.OptionsFocus.EnableAutoTabOrder = False
+        Me.PanelChildrenConvertedLayout.Root = Me.LayoutControlGroup1
+        Me.PanelChildrenConvertedLayout.Size = New System.Drawing.Size(691, 408)
+        Me.PanelChildrenConvertedLayout.TabIndex = 0
+        '
+        'lstChildren
+        '
+        Me.lstChildren.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lstChildren.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.colName})
+        Me.lstChildren.FullRowSelect = True
+        Me.lstChildren.HideSelection = False
+        Me.lstChildren.Location = New System.Drawing.Point(457, 2)
+        Me.lstChildren.Name = "lstChildren"
+        Me.lstChildren.Size = New System.Drawing.Size(232, 366)
+        Me.lstChildren.TabIndex = 18
+        Me.lstChildren.UseCompatibleStateImageBehavior = False
+        Me.lstChildren.View = System.Windows.Forms.View.Details
+        '
+        'colName
+        '
+        Me.colName.Text = "Child Name"
+        Me.colName.Width = 228
+        '
+        'txtChildFather
+        '
+        Me.txtChildFather.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtChildFather.Location = New System.Drawing.Point(47, 244)
+        Me.txtChildFather.Name = "txtChildFather"
+        Me.txtChildFather.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtChildFather.Properties.Appearance.Options.UseFont = True
+        Me.txtChildFather.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "Edit...", -1, True, True, False, EditorButtonImageOptions2, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject5, SerializableAppearanceObject6, SerializableAppearanceObject7, SerializableAppearanceObject8, "", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.Default)})
+        Me.txtChildFather.Properties.ReadOnly = True
+        Me.txtChildFather.Size = New System.Drawing.Size(401, 22)
+        Me.txtChildFather.StyleController = Me.PanelChildrenConvertedLayout
+        Me.txtChildFather.TabIndex = 15
+        '
+        'txtChildName
+        '
+        Me.txtChildName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtChildName.Location = New System.Drawing.Point(50, 2)
+        Me.txtChildName.Name = "txtChildName"
+        Me.txtChildName.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtChildName.Properties.Appearance.Options.UseFont = True
+        InitializeComponentPart2()
+        InitializeComponentPart3()
+        InitializeComponentPart4()
+    End Sub
+
+End Class

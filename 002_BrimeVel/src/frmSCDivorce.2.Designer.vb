@@ -1,0 +1,57 @@
+Partial Class frmSCDivorce
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents CaseWizard As DevExpress.XtraWizard.WizardControl
+    Friend WithEvents WizardPageCase As DevExpress.XtraWizard.WelcomeWizardPage
+    Friend WithEvents WizardPageChildren As DevExpress.XtraWizard.CompletionWizardPage
+    Friend WithEvents grpCaseInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents grpCaseStatus As System.Windows.Forms.GroupBox
+    Friend WithEvents optCaseInactive As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCaseActive As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCaseAttorney As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCaseName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grpCaseFolder As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCustomCaseFolder As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblCustomCaseFolder As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optDefaultCaseFolder As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCustomCaseFolder As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpCaseOptional As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCaseDocket As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lstChildren As System.Windows.Forms.ListView
+    Friend WithEvents colName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnDeleteChild As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents optChildFemale As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optChildMale As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents dtChildDOB As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtChildSSN As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtChildAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtChildName As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents tipWizard As System.Windows.Forms.ToolTip
+    Friend WithEvents btnSaveChild As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnClearChildFields As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optCaseNeither As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCaseDefendant As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCasePlaintiff As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents WizardPageParties As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents WizardPageMarriage As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents txtChildBirthCountry As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtChildBirthCounty As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtChildBirthCity As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbChildBirthState As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents dtCaseDLL As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtCaseMarriedLastAddress As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtCaseMarriageCounty As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbCaseMarriageState As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtCaseMarriageCity As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtCaseDOM As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents PanelChildrenConvertedLayout As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+End Class
