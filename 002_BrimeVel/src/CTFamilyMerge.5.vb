@@ -2,11 +2,11 @@ Imports System.Math
 Imports Microsoft.Office.Interop
 Imports DevExpress.Spreadsheet
 Imports GemBox.Document
-Imports TurboLawDB.Divorce.Common
+Imports BranoBexDB.Divorce.Common
 
 Partial Module CTFamilyMerge
 #Region "Shared Excel Functions"
-    Private Sub FillChildExcel(ByRef thisCellName As String, ByVal field_code As String, ByRef thisChild As TurboLawDB.Divorce.Common.Child)
+    Private Sub FillChildExcel(ByRef thisCellName As String, ByVal field_code As String, ByRef thisChild As BranoBexDB.Divorce.Common.Child)
         With thisChild
             Select Case field_code
                 ' NAME and NLFM both write fullName, so the two codes give the same output.

@@ -232,7 +232,7 @@ Partial Class CaseListReport
         '
         'BindingSource1
         '
-        Me.BindingSource1.DataSource = GetType(TurboLawDB.TLCase)
+        Me.BindingSource1.DataSource = GetType(BranoBexDB.TLCase)
         '
         'OpenCase
         '

@@ -5,7 +5,7 @@ Public Class CaseListReport
         ' With no current row, the label keeps its placeholder text.
         If Me.GetCurrentRow IsNot Nothing Then
             ' The row object is late-bound, so aReference resolves only at run time.
-            Me.XrCaseAttorney.Text = TurboLawDB.Attorney.GetAttorney(CStr(Me.GetCurrentRow.aReference)).fullName
+            Me.XrCaseAttorney.Text = BranoBexDB.Attorney.GetAttorney(CStr(Me.GetCurrentRow.aReference)).fullName
         End If
     End Sub
 

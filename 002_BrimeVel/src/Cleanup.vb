@@ -27,7 +27,7 @@ Module Cleanup
         theFileType = theFileType.TrimStart(".")
 
         ' Linear scan of the whole document list for every file checked.
-        For Each doc As TurboLawDB.Document In AllDocuments
+        For Each doc As BranoBexDB.Document In AllDocuments
             If doc.documentFileName.Equals(theDocName, StringComparison.CurrentCultureIgnoreCase) And
                doc.formType.Equals(theCategory, StringComparison.CurrentCultureIgnoreCase) And
                doc.aop.Equals(theAOP, StringComparison.CurrentCultureIgnoreCase) And
@@ -129,7 +129,7 @@ Module Cleanup
         'We are going to move all docs in the documents folder that are not in the database
         'into a new folder...
 
-        AllDocuments = TurboLawDB.Document.GetDocuments("", "", "")
+        AllDocuments = BranoBexDB.Document.GetDocuments("", "", "")
 
         ' If My Documents cannot be found, old forms go to the Desktop instead. Any other error is
         ' rethrown to the worker.

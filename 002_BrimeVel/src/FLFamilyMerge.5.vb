@@ -1,13 +1,13 @@
 Imports DevExpress.XtraRichEdit
 Imports DevExpress.XtraRichEdit.API.Native
-Imports TurboLawDB
+Imports BranoBexDB
 Partial Module FLFamilyMerge
 
     ''' <summary>
     ''' This fills one cell with a single value from the child, picked by a short field code.
     ''' Each code sets at most one cell, and the child's values are passed through as they are.
     ''' </summary>
-    Private Sub FillChildExcel(ByRef thisCellName As String, ByVal field_code As String, ByRef thisChild As TurboLawDB.Divorce.Common.Child)
+    Private Sub FillChildExcel(ByRef thisCellName As String, ByVal field_code As String, ByRef thisChild As BranoBexDB.Divorce.Common.Child)
         With thisChild
             ' There is no Case Else, so an unrecognised field code writes nothing and leaves
             ' the cell as it was.

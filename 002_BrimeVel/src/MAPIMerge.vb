@@ -5,7 +5,7 @@ Module MAPIMerge
     ''' ranges, fills case and date fields, each party group, and finally the client and non-client
     ''' groups. It returns early with e.Cancel set when cancellation is requested.
     ''' </summary>
-    Friend Sub MergeDocument(ByRef theCase As TurboLawDB.TLCase, ByRef myBackgroundWorker As System.ComponentModel.BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Friend Sub MergeDocument(ByRef theCase As BranoBexDB.TLCase, ByRef myBackgroundWorker As System.ComponentModel.BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs)
         Dim watch As Stopwatch = New Stopwatch()
 
         Dim percentComplete As Integer
@@ -42,11 +42,11 @@ Module MAPIMerge
         Dim sbFML_AllC As New System.Text.StringBuilder
         Dim sbFML_AllNonC As New System.Text.StringBuilder
 
-        AllPeopleArrayList = TurboLawDB.PersonalInjury.MA.Person.GetPeople(theCase.index)
+        AllPeopleArrayList = BranoBexDB.PersonalInjury.MA.Person.GetPeople(theCase.index)
         ' A person goes into the "All" lists by type alone. Only selected people go into the
         ' per-type lists and the client lists. A selected person of a type other than the six
         ' named is in no per-type list but still goes through the client split below.
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In AllPeopleArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In AllPeopleArrayList
             If aPartyObject.pType = "Plaintiff" Then
                 AllPluntiffArrayList.Add(aPartyObject)
             ElseIf aPartyObject.pType = "Defendant" Then
@@ -69,12 +69,12 @@ Module MAPIMerge
                         PhysiciansArrayList.Add(aPartyObject)
                 End Select
 
-                Dim thisAttorney As TurboLawDB.PersonalInjury.MA.Attorney = TurboLawDB.PersonalInjury.MA.Attorney.GetAttorney(aPartyObject.aReference)
+                Dim thisAttorney As BranoBexDB.PersonalInjury.MA.Attorney = BranoBexDB.PersonalInjury.MA.Attorney.GetAttorney(aPartyObject.aReference)
                 ' A party whose attorney has id 0 goes into neither MyClients nor NotMyClients.
                 ' The split depends on whether the attorney's bboNum belongs to the firm, not on
                 ' party type, so one client list can hold both plaintiffs and defendants.
                 If thisAttorney.id <> 0 Then
-                    If TurboLawDB.Attorney.IsAttorneyInMyFirm(thisAttorney.bboNum) Then
+                    If BranoBexDB.Attorney.IsAttorneyInMyFirm(thisAttorney.bboNum) Then
                         MyClientsArrayList.Add(aPartyObject)
                     Else
                         NotMyClientsArrayList.Add(aPartyObject)
@@ -86,7 +86,7 @@ Module MAPIMerge
         ' PNameFML, PAll, DNameFML and DAll are built from these "All" lists, so they name every
         ' plaintiff or defendant on the case, selected or not. The other groups join only selected
         ' people.
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In AllPluntiffArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In AllPluntiffArrayList
             If sbFML_P.Length > 0 Then
                 sbFML_P.Append(", ")
             End If
@@ -95,63 +95,63 @@ Module MAPIMerge
             sbFML_P.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PluntiffArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PluntiffArrayList
             If sbFML_AllP.Length > 0 Then
                 sbFML_AllP.Append(", ")
             End If
             sbFML_AllP.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In AllDefendantArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In AllDefendantArrayList
             If sbFML_D.Length > 0 Then
                 sbFML_D.Append(", ")
             End If
             sbFML_D.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DefendantArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DefendantArrayList
             If sbFML_AllD.Length > 0 Then
                 sbFML_AllD.Append(", ")
             End If
             sbFML_AllD.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PlaintiffInsurersArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PlaintiffInsurersArrayList
             If sbFML_PI.Length > 0 Then
                 sbFML_PI.Append(", ")
             End If
             sbFML_PI.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DefendantInsurersArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DefendantInsurersArrayList
             If sbFML_DI.Length > 0 Then
                 sbFML_DI.Append(", ")
             End If
             sbFML_DI.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DecedentArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DecedentArrayList
             If sbFML_Dec.Length > 0 Then
                 sbFML_Dec.Append(", ")
             End If
             sbFML_Dec.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PhysiciansArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PhysiciansArrayList
             If sbFML_Phys.Length > 0 Then
                 sbFML_Phys.Append(", ")
             End If
             sbFML_Phys.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In MyClientsArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In MyClientsArrayList
             If sbFML_AllC.Length > 0 Then
                 sbFML_AllC.Append(", ")
             End If
             sbFML_AllC.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In NotMyClientsArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In NotMyClientsArrayList
             If sbFML_AllNonC.Length > 0 Then
                 sbFML_AllNonC.Append(", ")
             End If
@@ -230,7 +230,7 @@ Module MAPIMerge
             ' The first selected plaintiff in GetPeople order supplies the case-wide accident,
             ' admission and disability dates. With no selected plaintiff, these fields are not
             ' filled.
-            Dim thisPerson As TurboLawDB.PersonalInjury.MA.Person = PluntiffArrayList.Item(0)
+            Dim thisPerson As BranoBexDB.PersonalInjury.MA.Person = PluntiffArrayList.Item(0)
             FillField("DateAccident", thisPerson.doa)
             FillField("DateAdmission", thisPerson.doh)
             FillField("DateDisability", thisPerson.ddb)
@@ -248,7 +248,7 @@ Module MAPIMerge
         Dim x As Integer
 
         x = 1
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PluntiffArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PluntiffArrayList
             ' Cancellation is checked once per party. Setting e.Cancel makes the BackgroundWorker
             ' report the run as cancelled. Anything already filled stays in the document.
             If myBackgroundWorker.CancellationPending Then
@@ -283,7 +283,7 @@ Module MAPIMerge
         End If
 
         x = 1
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DefendantArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DefendantArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -304,7 +304,7 @@ Module MAPIMerge
 
 
         x = 1
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PlaintiffInsurersArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PlaintiffInsurersArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -324,7 +324,7 @@ Module MAPIMerge
         End If
 
         x = 1
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DefendantInsurersArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DefendantInsurersArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -344,7 +344,7 @@ Module MAPIMerge
         End If
 
         x = 1
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DecedentArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DecedentArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -364,7 +364,7 @@ Module MAPIMerge
         End If
 
         x = 1
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PhysiciansArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PhysiciansArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -390,7 +390,7 @@ Module MAPIMerge
         myBackgroundWorker.ReportProgress(0, "Merging data, please wait...")
 
         x = 1
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In MyClientsArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In MyClientsArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -421,7 +421,7 @@ Module MAPIMerge
             ' The position is judged from the first client's type only. Plaintiff clients select
             ' index 1 for one client and 2 for several. Defendant clients select 3 and 4. Any
             ' other type leaves ClientPosition untouched.
-            Dim partyType As String = CType(MyClientsArrayList.Item(0), TurboLawDB.PersonalInjury.MA.Person).pType
+            Dim partyType As String = CType(MyClientsArrayList.Item(0), BranoBexDB.PersonalInjury.MA.Person).pType
             Select Case partyType
                 Case "Plaintiff"
                     If MyClientsArrayList.Count > 1 Then
@@ -442,7 +442,7 @@ Module MAPIMerge
         myBackgroundWorker.ReportProgress(0, "Merging data, please wait...")
 
         x = 1
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In NotMyClientsArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In NotMyClientsArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -464,7 +464,7 @@ Module MAPIMerge
             FillPartyDropdowns("NMC", NotMyClientsArrayList.Item(0), NotMyClientsArrayList.Count)
 
             ' Same index scheme as ClientPosition, judged from the first non-client's type.
-            Dim partyType As String = CType(NotMyClientsArrayList.Item(0), TurboLawDB.PersonalInjury.MA.Person).pType
+            Dim partyType As String = CType(NotMyClientsArrayList.Item(0), BranoBexDB.PersonalInjury.MA.Person).pType
             Select Case partyType
                 Case "Plaintiff"
                     If NotMyClientsArrayList.Count > 1 Then
@@ -490,7 +490,7 @@ Module MAPIMerge
     ''' no mail-merge ranges, sets no dropdowns or checkboxes, and writes no numbered copies such as
     ''' P1 or D2, so every party in a group writes to the same cell names.
     ''' </summary>
-    Friend Sub MergeSpreadsheet(ByRef theCase As TurboLawDB.TLCase, ByRef myBackgroundWorker As System.ComponentModel.BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Friend Sub MergeSpreadsheet(ByRef theCase As BranoBexDB.TLCase, ByRef myBackgroundWorker As System.ComponentModel.BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs)
         Dim watch As Stopwatch = New Stopwatch()
 
         Dim percentComplete As Integer
@@ -525,9 +525,9 @@ Module MAPIMerge
         Dim sbFML_AllC As New System.Text.StringBuilder
         Dim sbFML_AllNonC As New System.Text.StringBuilder
 
-        AllPeopleArrayList = TurboLawDB.PersonalInjury.MA.Person.GetPeople(theCase.index)
+        AllPeopleArrayList = BranoBexDB.PersonalInjury.MA.Person.GetPeople(theCase.index)
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In AllPeopleArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In AllPeopleArrayList
             If aPartyObject.pType = "Plaintiff" Then
                 AllPluntiffArrayList.Add(aPartyObject)
             ElseIf aPartyObject.pType = "Defendant" Then
@@ -550,9 +550,9 @@ Module MAPIMerge
                         PhysiciansArrayList.Add(aPartyObject)
                 End Select
 
-                Dim thisAttorney As TurboLawDB.PersonalInjury.MA.Attorney = TurboLawDB.PersonalInjury.MA.Attorney.GetAttorney(aPartyObject.aReference)
+                Dim thisAttorney As BranoBexDB.PersonalInjury.MA.Attorney = BranoBexDB.PersonalInjury.MA.Attorney.GetAttorney(aPartyObject.aReference)
                 If thisAttorney.id <> 0 Then
-                    If TurboLawDB.Attorney.IsAttorneyInMyFirm(thisAttorney.bboNum) Then
+                    If BranoBexDB.Attorney.IsAttorneyInMyFirm(thisAttorney.bboNum) Then
                         MyClientsArrayList.Add(aPartyObject)
                     Else
                         NotMyClientsArrayList.Add(aPartyObject)
@@ -561,70 +561,70 @@ Module MAPIMerge
             End If
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In AllPluntiffArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In AllPluntiffArrayList
             If sbFML_P.Length > 0 Then
                 sbFML_P.Append(", ")
             End If
             sbFML_P.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PluntiffArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PluntiffArrayList
             If sbFML_AllP.Length > 0 Then
                 sbFML_AllP.Append(", ")
             End If
             sbFML_AllP.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In AllDefendantArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In AllDefendantArrayList
             If sbFML_D.Length > 0 Then
                 sbFML_D.Append(", ")
             End If
             sbFML_D.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DefendantArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DefendantArrayList
             If sbFML_AllD.Length > 0 Then
                 sbFML_AllD.Append(", ")
             End If
             sbFML_AllD.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PlaintiffInsurersArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PlaintiffInsurersArrayList
             If sbFML_PI.Length > 0 Then
                 sbFML_PI.Append(", ")
             End If
             sbFML_PI.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DefendantInsurersArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DefendantInsurersArrayList
             If sbFML_DI.Length > 0 Then
                 sbFML_DI.Append(", ")
             End If
             sbFML_DI.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DecedentArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DecedentArrayList
             If sbFML_Dec.Length > 0 Then
                 sbFML_Dec.Append(", ")
             End If
             sbFML_Dec.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PhysiciansArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PhysiciansArrayList
             If sbFML_Phys.Length > 0 Then
                 sbFML_Phys.Append(", ")
             End If
             sbFML_Phys.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In MyClientsArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In MyClientsArrayList
             If sbFML_AllC.Length > 0 Then
                 sbFML_AllC.Append(", ")
             End If
             sbFML_AllC.Append(aPartyObject.fml)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In NotMyClientsArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In NotMyClientsArrayList
             If sbFML_AllNonC.Length > 0 Then
                 sbFML_AllNonC.Append(", ")
             End If
@@ -656,7 +656,7 @@ Module MAPIMerge
 
         'Assumes that the first selected plaintiff is the "client"
         If PluntiffArrayList.Count > 0 Then
-            Dim thisPerson As TurboLawDB.PersonalInjury.MA.Person = PluntiffArrayList.Item(0)
+            Dim thisPerson As BranoBexDB.PersonalInjury.MA.Person = PluntiffArrayList.Item(0)
             FillCell("DateAccident", thisPerson.doa)
             FillCell("DateAdmission", thisPerson.doh)
             FillCell("DateDisability", thisPerson.ddb)
@@ -671,7 +671,7 @@ Module MAPIMerge
 
         ' Every selected plaintiff writes to the same P cells, because there is no numbered prefix
         ' in the spreadsheet path.
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PluntiffArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PluntiffArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -686,7 +686,7 @@ Module MAPIMerge
             FillCell("PAll", sbFML_P.ToString)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DefendantArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DefendantArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -701,7 +701,7 @@ Module MAPIMerge
             FillCell("DAll", sbFML_D.ToString)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PlaintiffInsurersArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PlaintiffInsurersArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -715,7 +715,7 @@ Module MAPIMerge
             FillCell("PIAll", sbFML_PI.ToString)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DefendantInsurersArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DefendantInsurersArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -729,7 +729,7 @@ Module MAPIMerge
             FillCell("DIAll", sbFML_DI.ToString)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In DecedentArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In DecedentArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -743,7 +743,7 @@ Module MAPIMerge
             FillCell("DecAll", sbFML_Dec.ToString)
         Next
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In PhysiciansArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In PhysiciansArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -761,7 +761,7 @@ Module MAPIMerge
         percentComplete = 0
         myBackgroundWorker.ReportProgress(0, "Merging data, please wait...")
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In MyClientsArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In MyClientsArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -778,7 +778,7 @@ Module MAPIMerge
         percentComplete = 0
         myBackgroundWorker.ReportProgress(0, "Merging data, please wait...")
 
-        For Each aPartyObject As TurboLawDB.PersonalInjury.MA.Person In NotMyClientsArrayList
+        For Each aPartyObject As BranoBexDB.PersonalInjury.MA.Person In NotMyClientsArrayList
             If myBackgroundWorker.CancellationPending Then
                 e.Cancel = True
                 Exit Sub
@@ -800,7 +800,7 @@ Module MAPIMerge
     ''' Writes one party's values under many field-name spellings with the given prefix. Each write
     ''' goes through DoField, so numbered copies 1 to 20 are filled as well.
     ''' </summary>
-    Private Sub FillParty(ByVal field_prefix As String, ByRef thisParty As TurboLawDB.PersonalInjury.MA.Person)
+    Private Sub FillParty(ByVal field_prefix As String, ByRef thisParty As BranoBexDB.PersonalInjury.MA.Person)
         DoField(field_prefix & "FullName", thisParty.fml)
 
         DoField(field_prefix & "Name", thisParty.fml)
@@ -864,7 +864,7 @@ Module MAPIMerge
 
         ' This runs for every party, including those whose attorney has id 0, so attorney fields
         ' are filled from whatever record GetAttorney returns.
-        Dim thisAttorney As TurboLawDB.PersonalInjury.MA.Attorney = TurboLawDB.PersonalInjury.MA.Attorney.GetAttorney(thisParty.aReference)
+        Dim thisAttorney As BranoBexDB.PersonalInjury.MA.Attorney = BranoBexDB.PersonalInjury.MA.Attorney.GetAttorney(thisParty.aReference)
         ' The attorney prefix is the party prefix plus "A": a plaintiff's attorney fills
         ' PAFullName, and the attorney of party P2 fills P2AFullName.
         FillAttorney(field_prefix & "A", thisAttorney)
@@ -873,7 +873,7 @@ Module MAPIMerge
     ''' Spreadsheet version of FillParty. It sets no checkboxes and has no CityStateZ, StAddr,
     ''' FullStAddr or BlkAddr cells.
     ''' </summary>
-    Private Sub FillPartyExcel(ByVal field_prefix As String, ByRef thisParty As TurboLawDB.PersonalInjury.MA.Person)
+    Private Sub FillPartyExcel(ByVal field_prefix As String, ByRef thisParty As BranoBexDB.PersonalInjury.MA.Person)
         FillCell(field_prefix & "FullName", thisParty.fml)
 
         FillCell(field_prefix & "Name", thisParty.fml)
@@ -916,10 +916,10 @@ Module MAPIMerge
         FillCell(field_prefix & "DDB", thisParty.ddb)
         FillCell(field_prefix & "DOA", thisParty.doa)
 
-        Dim thisAttorney As TurboLawDB.PersonalInjury.MA.Attorney = TurboLawDB.PersonalInjury.MA.Attorney.GetAttorney(thisParty.aReference)
+        Dim thisAttorney As BranoBexDB.PersonalInjury.MA.Attorney = BranoBexDB.PersonalInjury.MA.Attorney.GetAttorney(thisParty.aReference)
         FillAttorneyExcel(field_prefix & "A", thisAttorney)
     End Sub
-    Private Sub FillPartyDropdowns(ByVal field_prefix As String, ByRef thisParty As TurboLawDB.PersonalInjury.MA.Person, ByVal party_count As Integer)
+    Private Sub FillPartyDropdowns(ByVal field_prefix As String, ByRef thisParty As BranoBexDB.PersonalInjury.MA.Person, ByVal party_count As Integer)
         ' With several parties, Party, PParty and sp select index 1, while ssp and the four
         ' pronoun dropdowns select index 2. With one party, Party, PParty and sp select 0, and the
         ' pronouns and ssp follow gender.
@@ -968,7 +968,7 @@ Module MAPIMerge
     ''' <summary>
     ''' Attorney fields for one party, named with the party prefix plus "A".
     ''' </summary>
-    Private Sub FillAttorney(ByVal field_prefix As String, ByRef thisParty As TurboLawDB.PersonalInjury.MA.Attorney)
+    Private Sub FillAttorney(ByVal field_prefix As String, ByRef thisParty As BranoBexDB.PersonalInjury.MA.Attorney)
         DoField(field_prefix & "FullName", thisParty.fullName)
         DoField(field_prefix & "NameFML", thisParty.fullName)
         DoField(field_prefix & "Name", thisParty.fullName)
@@ -1012,7 +1012,7 @@ Module MAPIMerge
     ''' Spreadsheet version of FillAttorney. It has no CityStateZ, StAddr, FullStAddr or BlkAddr
     ''' cells.
     ''' </summary>
-    Private Sub FillAttorneyExcel(ByVal field_prefix As String, ByRef thisParty As TurboLawDB.PersonalInjury.MA.Attorney)
+    Private Sub FillAttorneyExcel(ByVal field_prefix As String, ByRef thisParty As BranoBexDB.PersonalInjury.MA.Attorney)
         FillCell(field_prefix & "FullName", thisParty.fullName)
         FillCell(field_prefix & "NameFML", thisParty.fullName)
         FillCell(field_prefix & "Name", thisParty.fullName)

@@ -1,4 +1,4 @@
-Imports TurboLawDB.Divorce
+Imports BranoBexDB.Divorce
 
 Partial Module MEFamilyMerge
 

@@ -7,7 +7,7 @@ Partial Module MEFamilyMerge
     ''' Excel routine below accepts the same code set, so a code added here should be added there
     ''' too.
     ''' </summary>
-    Private Sub FillOpposingCounsel(ByRef thisField As Field, ByVal field_code As String, ByRef thisAttorney As TurboLawDB.Divorce.Common.OpposingCounsel)
+    Private Sub FillOpposingCounsel(ByRef thisField As Field, ByVal field_code As String, ByRef thisAttorney As BranoBexDB.Divorce.Common.OpposingCounsel)
         With thisAttorney
             Select Case field_code
                 Case "NAME" : MergeUtils.FillField(thisField.FormData.Name, .fullName)
@@ -35,7 +35,7 @@ Partial Module MEFamilyMerge
     ''' This uses the same codes as the document routine but targets a spreadsheet cell by name. An
     ''' unmatched code leaves the cell untouched.
     ''' </summary>
-    Private Sub FillOpposingCounselExcel(ByRef thisCellName As String, ByVal field_code As String, ByRef thisAttorney As TurboLawDB.Divorce.Common.OpposingCounsel)
+    Private Sub FillOpposingCounselExcel(ByRef thisCellName As String, ByVal field_code As String, ByRef thisAttorney As BranoBexDB.Divorce.Common.OpposingCounsel)
         With thisAttorney
             Select Case field_code
                 Case "NAME" : MergeUtils.FillCell(thisCellName, .fullName)
@@ -65,7 +65,7 @@ Partial Module MEFamilyMerge
     ''' This fills one form field from the child record. Codes that match no Case are ignored, so
     ''' the field keeps whatever the template already held.
     ''' </summary>
-    Private Sub FillChild(ByRef thisField As Field, ByVal field_code As String, ByRef thisChild As TurboLawDB.Divorce.Common.Child)
+    Private Sub FillChild(ByRef thisField As Field, ByVal field_code As String, ByRef thisChild As BranoBexDB.Divorce.Common.Child)
         With thisChild
             Select Case field_code
                 Case "NAME" : MergeUtils.FillField(thisField.FormData.Name, .fullName)

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports LEAP.Analytics.Google
-Imports TurboLawDB
-Imports TurboLawDB.Divorce.Common
+Imports BranoBexDB
+Imports BranoBexDB.Divorce.Common
 
 Partial Module MEFamilyMerge
 #Region "Child"

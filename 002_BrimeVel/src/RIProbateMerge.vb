@@ -3,8 +3,8 @@ Imports GemBox.Document
 Imports System.Globalization
 Imports System.ComponentModel
 Imports System.Text
-Imports TurboLawDB.Probate.Common
-Imports TurboLawDB
+Imports BranoBexDB.Probate.Common
+Imports BranoBexDB
 Module RIProbateMerge
 
     ''' <summary>
@@ -22,7 +22,7 @@ Module RIProbateMerge
         Dim respondents As New ArrayList
         ' Starting from a new Person means FillParty gets an empty record rather than Nothing when
         ' the case has no decedent.
-        Dim deceased As New TurboLawDB.Probate.Common.Person
+        Dim deceased As New BranoBexDB.Probate.Common.Person
         Dim adminParties As New ArrayList
         Dim executorParties As New ArrayList
         Dim beneParties As New ArrayList
@@ -44,7 +44,7 @@ Module RIProbateMerge
         PartyList = Probate.Common.Person.GetPeople(theCase.index)
 
         ' sort Parties out by type
-        For Each p As TurboLawDB.Probate.Common.Person In PartyList
+        For Each p As BranoBexDB.Probate.Common.Person In PartyList
             ' Position and type are sorted independently. One party can land in a position list
             ' (petitioners, respondents or nominees) and also in a type list. Such a party is then
             ' filled under both prefixes.
@@ -92,12 +92,12 @@ Module RIProbateMerge
                     spouse = p
             End Select
 
-            Dim att As TurboLawDB.Probate.Common.Attorney = TurboLawDB.Probate.Common.Attorney.GetAttorney(p.aRef)
+            Dim att As BranoBexDB.Probate.Common.Attorney = BranoBexDB.Probate.Common.Attorney.GetAttorney(p.aRef)
             ' The attorney id is converted to Boolean. A party whose id converts to False lands in
             ' neither client list, so myClients and notMyClients together can hold fewer parties
             ' than PartyList.
             If att.id Then
-                If TurboLawDB.Attorney.IsAttorneyInMyFirm(att.bboNum) Then
+                If BranoBexDB.Attorney.IsAttorneyInMyFirm(att.bboNum) Then
                     myClients.Add(p)
                 Else
                     notMyClients.Add(p)
@@ -527,7 +527,7 @@ Module RIProbateMerge
         myBackgroundWorker.ReportProgress(0)
         Dim petitioners As New ArrayList
         Dim respondents As New ArrayList
-        Dim deceased As New TurboLawDB.Probate.Common.Person
+        Dim deceased As New BranoBexDB.Probate.Common.Person
         Dim adminParties As New ArrayList
         Dim executorParties As New ArrayList
         Dim nomineeParties As New ArrayList
@@ -546,7 +546,7 @@ Module RIProbateMerge
         PartyList = Probate.Common.Person.GetPeople(theCase.index)
 
         ' sort Parties out by type
-        For Each p As TurboLawDB.Probate.Common.Person In PartyList
+        For Each p As BranoBexDB.Probate.Common.Person In PartyList
             Select Case p.pPosition
                 Case "P"
                     petitioners.Add(p)
@@ -586,9 +586,9 @@ Module RIProbateMerge
                     spouse = p
             End Select
 
-            Dim att As TurboLawDB.Probate.Common.Attorney = TurboLawDB.Probate.Common.Attorney.GetAttorney(p.aRef)
+            Dim att As BranoBexDB.Probate.Common.Attorney = BranoBexDB.Probate.Common.Attorney.GetAttorney(p.aRef)
             If att.id Then
-                If TurboLawDB.Attorney.IsAttorneyInMyFirm(att.bboNum) Then
+                If BranoBexDB.Attorney.IsAttorneyInMyFirm(att.bboNum) Then
                     myClients.Add(p)
                 Else
                     notMyClients.Add(p)
@@ -897,7 +897,7 @@ Module RIProbateMerge
     ''' Writes one party's details under the given prefix, followed by the details of the party's
     ''' attorney. Every value goes through DoField, so numbered copies of each field are filled too.
     ''' </summary>
-    Private Sub FillParty(field_prefix As String, ByRef thisParty As TurboLawDB.Probate.Common.Person)
+    Private Sub FillParty(field_prefix As String, ByRef thisParty As BranoBexDB.Probate.Common.Person)
 
         ' party 
         DoField(field_prefix & "FullName", thisParty.fml) ' general for fill_person_info
@@ -958,7 +958,7 @@ Module RIProbateMerge
             End If
         End If
 
-        Dim att As TurboLawDB.Probate.Common.Attorney = TurboLawDB.Probate.Common.Attorney.GetAttorney(thisParty.aRef)
+        Dim att As BranoBexDB.Probate.Common.Attorney = BranoBexDB.Probate.Common.Attorney.GetAttorney(thisParty.aRef)
         ' The attorney prefix appends "A" to the party's prefix. The first petitioner's attorney
         ' name goes to "PE1AFullName".
         FillAttorney(field_prefix & "A", att)
@@ -968,7 +968,7 @@ Module RIProbateMerge
     ''' Spreadsheet counterpart of FillParty. Values are written with FillCell directly, without the
     ''' numbered copies that DoField adds.
     ''' </summary>
-    Private Sub FillPartyExcel(field_prefix As String, ByRef thisParty As TurboLawDB.Probate.Common.Person)
+    Private Sub FillPartyExcel(field_prefix As String, ByRef thisParty As BranoBexDB.Probate.Common.Person)
 
         ' party 
         FillCell(field_prefix & "FullName", thisParty.fml) ' general for fill_person_info
@@ -1025,14 +1025,14 @@ Module RIProbateMerge
             End If
         End If
 
-        Dim att As TurboLawDB.Probate.Common.Attorney = TurboLawDB.Probate.Common.Attorney.GetAttorney(thisParty.aRef)
+        Dim att As BranoBexDB.Probate.Common.Attorney = BranoBexDB.Probate.Common.Attorney.GetAttorney(thisParty.aRef)
         FillAttorneyExcel(field_prefix & "A", att)
     End Sub
 
     ''' <summary>
     ''' Writes attorney details under the given prefix, which already ends in "A".
     ''' </summary>
-    Private Sub FillAttorney(field_prefix As String, ByRef thisParty As TurboLawDB.Probate.Common.Attorney)
+    Private Sub FillAttorney(field_prefix As String, ByRef thisParty As BranoBexDB.Probate.Common.Attorney)
 
         DoField(field_prefix & "FullName", thisParty.fullName) ' general for fill_person_info
         DoField(field_prefix & "NameFML", thisParty.fullName)
@@ -1070,7 +1070,7 @@ Module RIProbateMerge
     ''' <summary>
     ''' Spreadsheet counterpart of FillAttorney, using FillCell for each value.
     ''' </summary>
-    Private Sub FillAttorneyExcel(field_prefix As String, ByRef thisParty As TurboLawDB.Probate.Common.Attorney)
+    Private Sub FillAttorneyExcel(field_prefix As String, ByRef thisParty As BranoBexDB.Probate.Common.Attorney)
 
         FillCell(field_prefix & "FullName", thisParty.fullName) ' general for fill_person_info
         FillCell(field_prefix & "NameFML", thisParty.fullName)

@@ -1,4 +1,4 @@
-Imports TurboLawDB.Divorce.Common
+Imports BranoBexDB.Divorce.Common
 
 Module SCFamilyMerge
     ''' <summary>

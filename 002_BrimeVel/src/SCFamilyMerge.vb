@@ -1,5 +1,5 @@
 Imports GemBox.Document
-Imports TurboLawDB
+Imports BranoBexDB
 Imports System.ComponentModel
 Imports System.Text
 

@@ -12,7 +12,7 @@ Module Utilities
     ''' <param name="DocumentsPath">The path to the Documents folder to use</param>
     ''' <returns>A string representing the path for that document</returns>
     ''' <remarks></remarks>
-    Friend Function GetTemplatePath(ByRef thisTemplate As TurboLawDB.Document, ByRef DocumentsPath As String) As String
+    Friend Function GetTemplatePath(ByRef thisTemplate As BranoBexDB.Document, ByRef DocumentsPath As String) As String
         ' Example: DocumentsPath "C:\Docs", state "MA", aop "GenLit", formType "Pleadings",
         ' documentFileName "Complaint" and fileType "docx" give
         ' "C:\Docs\MA\GenLit\Pleadings\Complaint.docx". If any later segment is rooted,
@@ -26,13 +26,13 @@ Module Utilities
     ''' </summary>
     ''' <param name="myFirm">The firm info to check against</param>
     ''' <remarks></remarks>
-    Friend Sub ForceFirmInfoUpdate(myFirm As TurboLawDB.FirmInfo)
+    Friend Sub ForceFirmInfoUpdate(myFirm As BranoBexDB.FirmInfo)
         ' -1 Create a list of attorneys by BBO Number
         Dim myBBOList As New List(Of String)
         ' Only main-list attorneys with a non-empty BBO number are collected, so records with an
         ' empty BBO number are never updated below. myFirm is only the source of the copied
         ' values; it plays no part in choosing which records are updated.
-        For Each thisRecord As TurboLawDB.Attorney In TurboLawDB.Attorney.GetAttorneys
+        For Each thisRecord As BranoBexDB.Attorney In BranoBexDB.Attorney.GetAttorneys
             If thisRecord.bboNum.Length > 0 Then myBBOList.Add(thisRecord.bboNum)
         Next
 
@@ -44,7 +44,7 @@ Module Utilities
         ' 35 WC
 
         ' 10 Genlit
-        For Each thisAtty As TurboLawDB.GenLit.MA.Attorney In TurboLawDB.GenLit.MA.Attorney.GetAttorneys
+        For Each thisAtty As BranoBexDB.GenLit.MA.Attorney In BranoBexDB.GenLit.MA.Attorney.GetAttorneys
             ' List.Contains uses exact, case-sensitive string equality, so a BBO number with extra
             ' spaces or different casing is not matched.
             If myBBOList.Contains(thisAtty.bboNum) Then
@@ -65,7 +65,7 @@ Module Utilities
         Next
 
         ' 15 PI
-        For Each thisAtty As TurboLawDB.PersonalInjury.MA.Attorney In TurboLawDB.PersonalInjury.MA.Attorney.GetAttorneys
+        For Each thisAtty As BranoBexDB.PersonalInjury.MA.Attorney In BranoBexDB.PersonalInjury.MA.Attorney.GetAttorneys
             If myBBOList.Contains(thisAtty.bboNum) Then
                 ' Connected
                 thisAtty.firmName = myFirm.name
@@ -83,7 +83,7 @@ Module Utilities
 
 
         ' 20 Probate
-        For Each thisAtty As TurboLawDB.Probate.Common.Attorney In TurboLawDB.Probate.Common.Attorney.GetAttorneys
+        For Each thisAtty As BranoBexDB.Probate.Common.Attorney In BranoBexDB.Probate.Common.Attorney.GetAttorneys
             If myBBOList.Contains(thisAtty.bboNum) Then
                 ' Connected
                 thisAtty.firmName = myFirm.name
@@ -100,7 +100,7 @@ Module Utilities
         Next
 
         ' 25 Criminal
-        For Each thisAtty As TurboLawDB.Criminal.MA.Attorney In TurboLawDB.Criminal.MA.Attorney.GetAttorneys
+        For Each thisAtty As BranoBexDB.Criminal.MA.Attorney In BranoBexDB.Criminal.MA.Attorney.GetAttorneys
             ' Criminal attorneys keep their BBO number in bbo rather than bboNum.
             If myBBOList.Contains(thisAtty.bbo) Then
                 ' Connected
@@ -118,7 +118,7 @@ Module Utilities
         Next
 
         ' 30 RealEstate
-        For Each thisAtty As TurboLawDB.RealEstate.Common.Attorney In TurboLawDB.RealEstate.Common.Attorney.GetAttorneys
+        For Each thisAtty As BranoBexDB.RealEstate.Common.Attorney In BranoBexDB.RealEstate.Common.Attorney.GetAttorneys
             If myBBOList.Contains(thisAtty.bboNum) Then
                 thisAtty.firmName = myFirm.name
                 thisAtty.address1 = myFirm.address1
@@ -135,7 +135,7 @@ Module Utilities
 
         ' 35 WC
 
-        For Each thisPerson As TurboLawDB.WorkersComp.MA.Employee In TurboLawDB.WorkersComp.MA.Employee.GetAllPeople()
+        For Each thisPerson As BranoBexDB.WorkersComp.MA.Employee In BranoBexDB.WorkersComp.MA.Employee.GetAllPeople()
             ' Workers' compensation people hold their attorney's details in the a-prefixed fields.
             If myBBOList.Contains(thisPerson.aBBONum) Then
                 thisPerson.aFirm = myFirm.name
@@ -151,7 +151,7 @@ Module Utilities
             End If
         Next
 
-        For Each thisPerson As TurboLawDB.WorkersComp.MA.Employer In TurboLawDB.WorkersComp.MA.Employer.GetAllPeople
+        For Each thisPerson As BranoBexDB.WorkersComp.MA.Employer In BranoBexDB.WorkersComp.MA.Employer.GetAllPeople
             If myBBOList.Contains(thisPerson.aBBONum) Then
                 thisPerson.aFirm = myFirm.name
                 thisPerson.aAddress1 = myFirm.address1
@@ -166,7 +166,7 @@ Module Utilities
             End If
         Next
 
-        For Each thisPerson As TurboLawDB.WorkersComp.MA.Insurer In TurboLawDB.WorkersComp.MA.Insurer.GetAllInsurers
+        For Each thisPerson As BranoBexDB.WorkersComp.MA.Insurer In BranoBexDB.WorkersComp.MA.Insurer.GetAllInsurers
             If myBBOList.Contains(thisPerson.aBBONum) Then
                 thisPerson.aFirm = myFirm.name
                 thisPerson.aAddress1 = myFirm.address1
@@ -181,7 +181,7 @@ Module Utilities
             End If
         Next
 
-        For Each thisPerson As TurboLawDB.WorkersComp.MA.ThirdParty In TurboLawDB.WorkersComp.MA.ThirdParty.GetAllPeople
+        For Each thisPerson As BranoBexDB.WorkersComp.MA.ThirdParty In BranoBexDB.WorkersComp.MA.ThirdParty.GetAllPeople
             If myBBOList.Contains(thisPerson.aBBONum) Then
                 thisPerson.aFirm = myFirm.name
                 thisPerson.aAddress1 = myFirm.address1
@@ -196,7 +196,7 @@ Module Utilities
             End If
         Next
 
-        For Each thisPerson As TurboLawDB.WorkersComp.MA.ThirdPartyInsurer In TurboLawDB.WorkersComp.MA.ThirdPartyInsurer.GetAllInsurers
+        For Each thisPerson As BranoBexDB.WorkersComp.MA.ThirdPartyInsurer In BranoBexDB.WorkersComp.MA.ThirdPartyInsurer.GetAllInsurers
             If myBBOList.Contains(thisPerson.aBBONum) Then
                 thisPerson.aFirm = myFirm.name
                 thisPerson.aAddress1 = myFirm.address1
@@ -215,7 +215,7 @@ Module Utilities
     ''' <summary>
     ''' theDocInfo must not be Nothing. This method does not create MyUXGUID; LogUXEvent does.
     ''' </summary>
-    Friend Sub LogAnalyticsEvent(ByVal theEventType As AnalyticsEvent, ByVal theDocInfo As TurboLawDB.Document, ByVal IsCustom As Boolean)
+    Friend Sub LogAnalyticsEvent(ByVal theEventType As AnalyticsEvent, ByVal theDocInfo As BranoBexDB.Document, ByVal IsCustom As Boolean)
         ' With all three enum members handled below, "Open Document" remains only for an
         ' AnalyticsEvent value outside those three.
         Dim Event_Type As String = "Open Document"
@@ -1212,14 +1212,14 @@ Module Utilities
     ''' <remarks></remarks>
     Sub InstallModule(ByVal theMDBFileName As String, Optional ByVal theWorker As System.ComponentModel.BackgroundWorker = Nothing)
         ' Exit if the database isn't ready
-        If Not TurboLawDB.DocumentsDB.DatabaseReady Then Exit Sub
+        If Not BranoBexDB.DocumentsDB.DatabaseReady Then Exit Sub
 
         ' Set up database connection
-        Dim theMDBDBC As New OleDb.OleDbConnection
-        Dim theMDBDBCsb As OleDb.OleDbConnectionStringBuilder
+        Dim theMDBDBC As New Mono.Data.Sqlite.SqliteConnection
+        Dim theMDBDBCsb As Mono.Data.Sqlite.SqliteConnectionStringBuilder
         Try
             ' Pre-Compile the appropriate Connection String Builder
-            theMDBDBCsb = DirectCast(System.Data.Common.DbProviderFactories.GetFactory("System.Data.OleDb").CreateConnectionStringBuilder, OleDb.OleDbConnectionStringBuilder)
+            theMDBDBCsb = DirectCast(System.Data.Common.DbProviderFactories.GetFactory("Mono.Data.Sqlite").CreateConnectionStringBuilder, Mono.Data.Sqlite.SqliteConnectionStringBuilder)
         Catch ex As Exception
             My.Application.Log.WriteEntry("Error creating database factory for module installation")
             My.Application.Log.WriteException(ex)
@@ -1227,11 +1227,10 @@ Module Utilities
         End Try
 
         ' Specify the Connection Properties
-        theMDBDBCsb.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;User Id=Admin;Password=;"
+        theMDBDBCsb.ConnectionString = "Version=3;"
         ' Assigning ConnectionString replaces every key in the builder, so Data Source must be
         ' added after it. Adding it through the builder quotes paths that contain special
-        ' characters. Jet 4.0 exists only as a 32-bit provider, so this connection only opens in a
-        ' 32-bit process.
+        ' characters.
         theMDBDBCsb.Add("Data Source", theMDBFileName)
 
         ' Indicate that the connection is via an .MDB or Access 2007 file
@@ -1248,13 +1247,13 @@ Module Utilities
         ' Determine the State and AOP for the Module
         Dim myState As String = String.Empty
         Dim myAOP As String = String.Empty
-        Dim myQuery As OleDb.OleDbCommand
-        Dim myReader As OleDb.OleDbDataReader
+        Dim myQuery As Mono.Data.Sqlite.SqliteCommand
+        Dim myReader As Mono.Data.Sqlite.SqliteDataReader
 
         ' The module must hold a single State/AOP pair. Only the first distinct row is read, yet
         ' every DocumentInfo row is inserted below, while only documents matching this pair are
         ' deleted first.
-        myQuery = New OleDb.OleDbCommand("SELECT DISTINCT AOP,State FROM [DocumentInfo]", theMDBDBC)
+        myQuery = New Mono.Data.Sqlite.SqliteCommand("SELECT DISTINCT AOP,State FROM [DocumentInfo]", theMDBDBC)
 
         Try
             myReader = myQuery.ExecuteReader
@@ -1289,19 +1288,19 @@ Module Utilities
 
         ' Get the Documents from the PRIMARY Database
         Dim theDocs As New ArrayList
-        theDocs = TurboLawDB.Document.GetDocuments(myState, myAOP, "")
+        theDocs = BranoBexDB.Document.GetDocuments(myState, myAOP, "")
 
         ' Get the Favorites from the PRIMARY DB
         Dim theFaves As New ArrayList
         ' Favorites are captured before the delete so that matches can be saved to favorites again
         ' after each new document is saved.
-        theFaves = TurboLawDB.FavoriteDocs.GetFavorites(myState, myAOP)
+        theFaves = BranoBexDB.FavoriteDocs.GetFavorites(myState, myAOP)
 
         ' Clear the Documents from the PRIMARY DB
         Try
             ' Once this delete succeeds, any later exit, whether from a read error or a
             ' cancellation, leaves this State/AOP with none of its previous documents.
-            TurboLawDB.Document.DeleteDocuments(myState, myAOP)
+            BranoBexDB.Document.DeleteDocuments(myState, myAOP)
         Catch ex As Exception
             My.Application.Log.WriteEntry("Error deleting documents for module installation")
             My.Application.Log.WriteException(ex)
@@ -1313,13 +1312,13 @@ Module Utilities
         theDocs.Clear()
 
         ' Read the Documents from the .MDB
-        myQuery = New OleDb.OleDbCommand("SELECT * FROM [DocumentInfo]", theMDBDBC)
+        myQuery = New Mono.Data.Sqlite.SqliteCommand("SELECT * FROM [DocumentInfo]", theMDBDBC)
 
         Try
             myReader = myQuery.ExecuteReader
             If myReader.HasRows Then
                 While myReader.Read
-                    Dim theDocToAdd As TurboLawDB.Document
+                    Dim theDocToAdd As BranoBexDB.Document
                     theDocToAdd = LoadDocumentData(myReader)
                     theDocs.Add(theDocToAdd)
 
@@ -1348,12 +1347,12 @@ Module Utilities
         Try
             ' BeginLargeWrite and EndLargeWrite are paired through the Finally below, which runs
             ' even on the cancellation Exit Sub or if BeginLargeWrite itself throws.
-            TurboLawDB.DocumentsDB.BeginLargeWrite()
-            For Each doc As TurboLawDB.Document In theDocs
+            BranoBexDB.DocumentsDB.BeginLargeWrite()
+            For Each doc As BranoBexDB.Document In theDocs
                 ' Save the Document to the PRIMARY DB
                 doc.SaveAsNew()
                 ' If the Document was in the Favorites, restore it there
-                For Each fav As TurboLawDB.Document In theFaves
+                For Each fav As BranoBexDB.Document In theFaves
                     ' A favorite matches only when all five fields are equal. Its message and
                     ' showMessage are then taken from the newly installed document.
                     If fav.aop = doc.aop And fav.state = doc.state And
@@ -1362,7 +1361,7 @@ Module Utilities
                         fav.fileType = doc.fileType Then
                         fav.message = doc.message
                         fav.showMessage = doc.showMessage
-                        TurboLawDB.FavoriteDocs.SaveToFavorites(fav) 'This may raise events, so we need to lock the DB first
+                        BranoBexDB.FavoriteDocs.SaveToFavorites(fav) 'This may raise events, so we need to lock the DB first
                     End If
                 Next
 
@@ -1380,7 +1379,7 @@ Module Utilities
             My.Application.Log.WriteEntry("Error saving document data for module installation")
             My.Application.Log.WriteException(ex)
         Finally
-            TurboLawDB.DocumentsDB.EndLargeWrite()
+            BranoBexDB.DocumentsDB.EndLargeWrite()
         End Try
     End Sub
 
@@ -1389,8 +1388,8 @@ Module Utilities
     ''' and InstallModule then logs the error and stops. A DBNull column leaves that Document
     ''' property at its default value.
     ''' </summary>
-    Private Function LoadDocumentData(ByRef theData As System.Data.Common.DbDataReader) As TurboLawDB.Document
-        Dim thisDoc As New TurboLawDB.Document
+    Private Function LoadDocumentData(ByRef theData As System.Data.Common.DbDataReader) As BranoBexDB.Document
+        Dim thisDoc As New BranoBexDB.Document
         With thisDoc
             If Not IsDBNull(theData("state")) Then .state = CType(theData("state"), String)
             If Not IsDBNull(theData("aop")) Then .aop = CType(theData("aop"), String)

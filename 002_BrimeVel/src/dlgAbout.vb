@@ -29,11 +29,11 @@ Friend Class dlgAbout
             If s.Length > 0 Then
                 ' Whole days from today to the code's date. A date ten days ahead gives 10, today
                 ' gives 0 and still counts as remaining, and yesterday gives -1.
-                Dim LicenseExpires = CInt(DateDiff(DateInterval.Day, Today, BranoBexCode.extractDateFromCode(s)))
+                Dim LicenseExpires = CInt(DateDiff(DateInterval.Day, Today, TurboLawCode.extractDateFromCode(s)))
                 If LicenseExpires < 0 Then
-                    lblLicenseStatus.Text = "Support expired on " & BranoBexCode.extractDateFromCode(s).ToShortDateString & " (no support remaining)"
+                    lblLicenseStatus.Text = "Support expired on " & TurboLawCode.extractDateFromCode(s).ToShortDateString & " (no support remaining)"
                 Else
-                    lblLicenseStatus.Text = "Support expires on " & BranoBexCode.extractDateFromCode(s).ToShortDateString & " (" & CStr(LicenseExpires) & " day(s) remaining)"
+                    lblLicenseStatus.Text = "Support expires on " & TurboLawCode.extractDateFromCode(s).ToShortDateString & " (" & CStr(LicenseExpires) & " day(s) remaining)"
                 End If
             Else
                 lblLicenseStatus.Text = "No License Number Entered"

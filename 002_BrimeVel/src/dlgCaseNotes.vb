@@ -1,6 +1,6 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraPrinting
-Imports TurboLawDB
+Imports BranoBexDB
 
 Public Class dlgCaseNotes
     ''' <summary>

@@ -8,7 +8,7 @@ Public Class dlgMACorporate_PC
     Private Sub dlgMACorporate_PC_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Tag must hold the case. Without one the dialog closes with OK rather than Cancel, so the
         ' caller carries on and no applicant flags are written.
-        If Not TypeOf Me.Tag Is TurboLawDB.TLCase Then
+        If Not TypeOf Me.Tag Is BranoBexDB.TLCase Then
             Me.DialogResult = DialogResult.OK
             Me.Close()
             Return
@@ -21,11 +21,11 @@ Public Class dlgMACorporate_PC
         lstDocumentParties.ListViewItemSorter = m_docPartiesListSorter
 
 
-        Dim thisCase As TurboLawDB.TLCase = Me.Tag
+        Dim thisCase As BranoBexDB.TLCase = Me.Tag
         'Add each of the parties to a listview...
         'Grab a list of all the parties...
         Dim listOfPartiesInCase As New ArrayList
-        listOfPartiesInCase = TurboLawDB.Corporate.MA.Party.GetParties(thisCase.index)
+        listOfPartiesInCase = BranoBexDB.Corporate.MA.Party.GetParties(thisCase.index)
 
         'If there are no parties for this case then don't show this dialog at all...just close it
         If listOfPartiesInCase.Count = 0 Then
@@ -34,7 +34,7 @@ Public Class dlgMACorporate_PC
         End If
 
         Dim partyItemList As New List(Of ListViewItem)
-        For Each thisItem As TurboLawDB.Corporate.MA.Party In listOfPartiesInCase
+        For Each thisItem As BranoBexDB.Corporate.MA.Party In listOfPartiesInCase
             Dim listItem As New ListViewItem
             listItem.Tag = thisItem
             ' Column 0 holds this combined text, so sorting on column 0 orders by it.
@@ -71,14 +71,14 @@ Public Class dlgMACorporate_PC
         ' Every party ends up in one of the two lists, so both loops together rewrite the flag for
         ' every party loaded. A party moved back out is reset to False. Each Tag must be a Party.
         For Each thisItem As ListViewItem In lstDocumentParties.Items
-            Dim thisParty As TurboLawDB.Corporate.MA.Party = thisItem.Tag
+            Dim thisParty As BranoBexDB.Corporate.MA.Party = thisItem.Tag
             thisParty.isApplicant = True
             thisParty.Save()
         Next
 
         ' Saves happen one by one. If one throws, the parties saved before it keep their new flag.
         For Each thisItem As ListViewItem In lstCaseParties.Items
-            Dim thisParty As TurboLawDB.Corporate.MA.Party = thisItem.Tag
+            Dim thisParty As BranoBexDB.Corporate.MA.Party = thisItem.Tag
             thisParty.isApplicant = False
             thisParty.Save()
         Next

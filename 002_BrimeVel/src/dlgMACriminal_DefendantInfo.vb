@@ -1,5 +1,5 @@
-Imports TurboLawDB.Criminal.MA
-Imports TurboLawDB
+Imports BranoBexDB.Criminal.MA
+Imports BranoBexDB
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class dlgMACriminal_DefendantInfo

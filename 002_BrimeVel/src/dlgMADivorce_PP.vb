@@ -1,7 +1,7 @@
 Public Class dlgMADivorce_PP
-    Private m_plaintiff As New TurboLawDB.Divorce.Common.Party
-    Private m_defendant As New TurboLawDB.Divorce.Common.Party
-    Private m_case As New TurboLawDB.TLCase
+    Private m_plaintiff As New BranoBexDB.Divorce.Common.Party
+    Private m_defendant As New BranoBexDB.Divorce.Common.Party
+    Private m_case As New BranoBexDB.TLCase
 
     Private Sub SwapParties()
         '   We have to switch the party's position in the case
@@ -33,8 +33,8 @@ Public Class dlgMADivorce_PP
 
         m_case.Save()
         ' The parties are reloaded by the case's new references after the case is saved.
-        m_plaintiff = TurboLawDB.Divorce.Common.Party.GetParty(m_case.pReference)
-        m_defendant = TurboLawDB.Divorce.Common.Party.GetParty(m_case.dReference)
+        m_plaintiff = BranoBexDB.Divorce.Common.Party.GetParty(m_case.pReference)
+        m_defendant = BranoBexDB.Divorce.Common.Party.GetParty(m_case.dReference)
 
         ShowParties()
 
@@ -96,10 +96,10 @@ Public Class dlgMADivorce_PP
 
 
         ' When Tag is not a TLCase, the dialog keeps its empty case and party objects.
-        If TypeOf (Me.Tag) Is TurboLawDB.TLCase Then
+        If TypeOf (Me.Tag) Is BranoBexDB.TLCase Then
             m_case = Me.Tag
-            m_plaintiff = TurboLawDB.Divorce.Common.Party.GetParty(m_case.pReference)
-            m_defendant = TurboLawDB.Divorce.Common.Party.GetParty(m_case.dReference)
+            m_plaintiff = BranoBexDB.Divorce.Common.Party.GetParty(m_case.pReference)
+            m_defendant = BranoBexDB.Divorce.Common.Party.GetParty(m_case.dReference)
         End If
 
         ' I should not have gotten to this condition, Probably

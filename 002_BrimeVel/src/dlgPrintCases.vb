@@ -1,6 +1,6 @@
 Imports DevExpress.XtraReports.UI
 Imports DevExpress.XtraPrinting
-Imports TurboLawDB
+Imports BranoBexDB
 Public Class dlgPrintCases
     ''' <summary>
     ''' Sort keys a caller may choose; each maps to one report field in PrepareCasesReport.
@@ -103,7 +103,7 @@ Public Class dlgPrintCases
                 ' This fetches every case and keeps the inactive ones, so the True call must
                 ' include inactive cases.
                 Dim arrAllCases As ArrayList = TLCase.GetCases(True, "")
-                For Each currentCase As TurboLawDB.TLCase In arrAllCases
+                For Each currentCase As BranoBexDB.TLCase In arrAllCases
                     If currentCase.active = False Then arrCases.Add(currentCase)
                 Next
             ElseIf Me.RadioGroupInclude.SelectedIndex = 2 Then 'All
@@ -132,7 +132,7 @@ Public Class dlgPrintCases
             arrCases = TLCase.GetCases(False, "")
         ElseIf Me.RadioGroupInclude.SelectedIndex = 1 Then 'Inactive
             Dim arrAllCases As ArrayList = TLCase.GetCases(True, "")
-            For Each currentCase As TurboLawDB.TLCase In arrAllCases
+            For Each currentCase As BranoBexDB.TLCase In arrAllCases
                 If currentCase.active = False Then arrCases.Add(currentCase)
             Next
         ElseIf Me.RadioGroupInclude.SelectedIndex = 3 Then 'Selected Cases Only

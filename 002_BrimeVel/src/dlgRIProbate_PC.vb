@@ -17,7 +17,7 @@ Public Class dlgRIProbate_PC
     ''' case has no people, the dialog closes with OK, so drafting goes on with no parties chosen.
     ''' </summary>
     Private Sub dlgCommonProbate_PC_Load(sender As Object, e As EventArgs) Handles Me.Load
-        If Not TypeOf Me.Tag Is TurboLawDB.TLCase Then
+        If Not TypeOf Me.Tag Is BranoBexDB.TLCase Then
             Me.DialogResult = DialogResult.OK
             Me.Close()
             Return
@@ -34,10 +34,10 @@ Public Class dlgRIProbate_PC
         Me.lstNominees.ListViewItemSorter = Me.m_nomineesListSorter
 
 
-        Dim l_case As TurboLawDB.TLCase = Me.Tag
+        Dim l_case As BranoBexDB.TLCase = Me.Tag
 
         Dim l_parties As ArrayList = New ArrayList  'A generic list of Person objects...
-        l_parties = TurboLawDB.Probate.Common.Person.GetPeople(l_case.index)
+        l_parties = BranoBexDB.Probate.Common.Person.GetPeople(l_case.index)
         If l_parties.Count = 0 Then
             Me.DialogResult = DialogResult.OK
             Me.Close()
@@ -51,7 +51,7 @@ Public Class dlgRIProbate_PC
         ' Position codes: "P" petitioner, "R" respondent, "N" nominee or fiduciary. Any other
         ' value, empty included, lands in the general parties list. All four lists build the same
         ' row: the Person in Tag, lfm as the name, and pType as the role column.
-        For Each p As TurboLawDB.Probate.Common.Person In l_parties
+        For Each p As BranoBexDB.Probate.Common.Person In l_parties
             Dim lvi As New ListViewItem
             If p.pPosition = "P" Then
                 lvi.Tag = p
@@ -134,7 +134,7 @@ Public Class dlgRIProbate_PC
     Private Sub btnContinue_Click(sender As Object, e As EventArgs) Handles btnContinue.Click
         Utilities.LogUXEvent(System.Reflection.MethodBase.GetCurrentMethod().Name, Me.Name)
         For Each lvi As ListViewItem In Me.lstRespondents.Items
-            Dim person As TurboLawDB.Probate.Common.Person = lvi.Tag
+            Dim person As BranoBexDB.Probate.Common.Person = lvi.Tag
             person.pPosition = "R"
             Try
                 person.Save()
@@ -144,7 +144,7 @@ Public Class dlgRIProbate_PC
         Next lvi
 
         For Each lvi As ListViewItem In Me.lstPetitioners.Items
-            Dim person As TurboLawDB.Probate.Common.Person = lvi.Tag
+            Dim person As BranoBexDB.Probate.Common.Person = lvi.Tag
             person.pPosition = "P"
             Try
                 person.Save()
@@ -154,7 +154,7 @@ Public Class dlgRIProbate_PC
         Next lvi
 
         For Each lvi As ListViewItem In Me.lstNominees.Items
-            Dim person As TurboLawDB.Probate.Common.Person = lvi.Tag
+            Dim person As BranoBexDB.Probate.Common.Person = lvi.Tag
             person.pPosition = "N"
             Try
                 person.Save()
@@ -164,7 +164,7 @@ Public Class dlgRIProbate_PC
         Next lvi
 
         For Each lvi As ListViewItem In Me.lstParties.Items
-            Dim person As TurboLawDB.Probate.Common.Person = lvi.Tag
+            Dim person As BranoBexDB.Probate.Common.Person = lvi.Tag
             ' Anyone left in the general list is written back with an empty position, including
             ' people whose stored code was not P, R or N.
             person.pPosition = String.Empty

@@ -12,7 +12,7 @@ Public Class dlgReminder
             Exit Sub
         End If
 
-        Dim dExpirationDate As DateTime = BranoBexCode.extractDateFromCode(sRegistrationCode)
+        Dim dExpirationDate As DateTime = TurboLawCode.extractDateFromCode(sRegistrationCode)
         ' Counts whole calendar days from today, so an expiration date of today gives 0 and falls
         ' into the expired branch; one three days ahead gives 3.
         Dim iDaysTilExpire As Integer = DateDiff(DateInterval.Day, DateTime.Today, dExpirationDate)     'remaining days on subscription

@@ -1,6 +1,6 @@
-Imports TurboLawDB
-Imports TurboLawDB.Divorce.Common
-Imports TurboLawDB.SharedClasses
+Imports BranoBexDB
+Imports BranoBexDB.Divorce.Common
+Imports BranoBexDB.SharedClasses
 
 Imports DevExpress.XtraEditors.DXErrorProvider
 Imports DevExpress.XtraEditors.Controls

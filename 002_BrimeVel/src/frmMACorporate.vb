@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraEditors.Controls
-Imports TurboLawDB
+Imports BranoBexDB
 Imports GemBox.Document
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -62,9 +62,9 @@ Partial Public Class frmMACorporate
     ''' InitializeComponent and before any event it raises. Each new form starts with fresh, empty
     ''' objects.
     ''' </summary>
-    Private m_case As New TurboLawDB.TLCase
-    Private m_currentParty As New TurboLawDB.Corporate.MA.Party
-    Private m_corporation As New TurboLawDB.Corporate.MA.Corporation
+    Private m_case As New BranoBexDB.TLCase
+    Private m_currentParty As New BranoBexDB.Corporate.MA.Party
+    Private m_corporation As New BranoBexDB.Corporate.MA.Corporation
 
     ''' <summary>
     ''' This stays False until set elsewhere. It is declared explicitly for readability, because

@@ -1,5 +1,5 @@
 Imports DevExpress.XtraEditors
-Imports TurboLawDB
+Imports BranoBexDB
 
 Partial Public Class frmMADivorce
     Inherits DevExpress.XtraEditors.XtraForm
@@ -7,7 +7,7 @@ Partial Public Class frmMADivorce
     Private Sub DoConflictCheck(ByVal theSSN As String, ByVal theName As String, ByVal thisCaseID As Integer)
         Dim AL As New ArrayList
 
-        AL = TurboLawDB.TL2Database.CheckForConflictsOfInterest(theSSN, theName, thisCaseID)
+        AL = BranoBexDB.TL2Database.CheckForConflictsOfInterest(theSSN, theName, thisCaseID)
 
         ' The dialog appears only when the database reports at least one party sharing this name
         ' or SSN/tax ID.
@@ -126,8 +126,8 @@ Partial Public Class frmMADivorce
             m_case.state = "MA"
             m_case.stateFull = "Massachusetts"
             m_case.aop = "Divorce and Family Law"
-        ElseIf TypeOf Me.Tag Is TurboLawDB.TLCase Then
-            m_case = CType(Me.Tag, TurboLawDB.TLCase)
+        ElseIf TypeOf Me.Tag Is BranoBexDB.TLCase Then
+            m_case = CType(Me.Tag, BranoBexDB.TLCase)
             m_plaintiff = Divorce.Common.Party.GetParty(m_case.pReference)
             m_defendant = Divorce.Common.Party.GetParty(m_case.dReference)
             Me.btnSwapPlaintiff.Visible = True
@@ -209,7 +209,7 @@ Partial Public Class frmMADivorce
         End Try
         ' custom5 holds the party's attorney reference. Only an attorney outside this firm is
         ' stored as opposing counsel, linked to this case and this party's id.
-        If Not TurboLawDB.Attorney.IsAttorneyInMyFirm(m_defendant.custom5) Then
+        If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_defendant.custom5) Then
             Dim oc As Divorce.Common.OpposingCounsel = Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_defendant.custom5)
             oc.case_id = CInt(m_case.index)
             oc.client_id = CInt(m_defendant.id)
@@ -263,7 +263,7 @@ Partial Public Class frmMADivorce
             XtraMessageBox.Show("There was a problem saving the Plaintiff: " & ControlChars.NewLine & ControlChars.NewLine & ex.Message, "Error Saving Plaintiff", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End Try
-        If Not TurboLawDB.Attorney.IsAttorneyInMyFirm(m_plaintiff.custom5) Then
+        If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_plaintiff.custom5) Then
             Dim oc As Divorce.Common.OpposingCounsel = Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_plaintiff.custom5)
             oc.case_id = CInt(m_case.index)
             oc.client_id = CInt(m_plaintiff.id)
@@ -339,15 +339,15 @@ Partial Public Class frmMADivorce
         ElseIf m_defendant.gender = "1" Then
             optDefendantMale.Checked = True
         End If
-        If TurboLawDB.Attorney.IsAttorneyInMyFirm(m_defendant.custom5) Then
-            txtDefendantAttorney.Text = TurboLawDB.Attorney.GetAttorney(m_defendant.custom5).fullName
+        If BranoBexDB.Attorney.IsAttorneyInMyFirm(m_defendant.custom5) Then
+            txtDefendantAttorney.Text = BranoBexDB.Attorney.GetAttorney(m_defendant.custom5).fullName
         Else
-            Dim oc As New TurboLawDB.Divorce.Common.OpposingCounsel
-            oc = TurboLawDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_defendant.custom5)
+            Dim oc As New BranoBexDB.Divorce.Common.OpposingCounsel
+            oc = BranoBexDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_defendant.custom5)
             ' When the defendant's own attorney reference finds no counsel (id 0), the case-level
             ' counsel is tried. custom5 is rewritten only when that fallback finds a record.
             If oc.id = 0 And m_case.ocReference.Length > 0 Then
-                oc = TurboLawDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_case.ocReference)
+                oc = BranoBexDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_case.ocReference)
                 If oc.id <> 0 Then m_defendant.custom5 = m_case.ocReference
             End If
             txtDefendantAttorney.Text = oc.fullName

@@ -1,5 +1,5 @@
 Imports DevExpress.XtraWizard
-Imports TurboLawDB.Divorce
+Imports BranoBexDB.Divorce
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmMADivorce
@@ -43,7 +43,7 @@ Partial Public Class frmMADivorce
     ''' InitializeComponent builds the controls. Each form instance gets its own case, child and
     ''' party objects, none shared between forms.
     ''' </summary>
-    Private m_case As New TurboLawDB.TLCase
+    Private m_case As New BranoBexDB.TLCase
     ''' <summary>
     ''' A single Child instance is created with the form rather than one per child in the list.
     ''' </summary>

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports DevExpress.XtraEditors
-Imports TurboLawDB.PersonalInjury.MA
+Imports BranoBexDB.PersonalInjury.MA
 
 Partial Public Class frmMAPI
     Inherits DevExpress.XtraEditors.XtraForm
@@ -160,10 +160,10 @@ Partial Public Class frmMAPI
     End Sub
     Private Sub SaveCase()
         'only save an attorney if we have one
-        If cmbCaseAttorney.SelectedItem IsNot Nothing And TypeOf (cmbCaseAttorney.SelectedItem) Is TurboLawDB.Attorney Then
+        If cmbCaseAttorney.SelectedItem IsNot Nothing And TypeOf (cmbCaseAttorney.SelectedItem) Is BranoBexDB.Attorney Then
             ' With no attorney selected, the reference already on the case is kept rather than
             ' cleared.
-            m_case.aReference = CType(cmbCaseAttorney.SelectedItem, TurboLawDB.Attorney).bboNum
+            m_case.aReference = CType(cmbCaseAttorney.SelectedItem, BranoBexDB.Attorney).bboNum
         End If
 
         'save the active/inactive status
@@ -197,7 +197,7 @@ Partial Public Class frmMAPI
     Private Sub ShowCase()
 
         'Show the attorney on screen
-        For Each L As TurboLawDB.Attorney In cmbCaseAttorney.Properties.Items
+        For Each L As BranoBexDB.Attorney In cmbCaseAttorney.Properties.Items
             ' Every item in the attorney list must be an Attorney, because the loop casts each
             ' one.
             If L.bboNum = m_case.aReference Then
@@ -286,7 +286,7 @@ Partial Public Class frmMAPI
     End Sub
     Private Sub LoadMyAttorneys()
         'Populates the attorneyboxes on the add case and edit case screens
-        Dim attlist As ArrayList = TurboLawDB.Attorney.GetAttorneys
+        Dim attlist As ArrayList = BranoBexDB.Attorney.GetAttorneys
         cmbCaseAttorney.Properties.Items.Clear()
         cmbCaseAttorney.Properties.Items.AddRange(attlist)
         ' A lone attorney is selected automatically. With several, or none, the selection is left

@@ -1,7 +1,7 @@
 Option Explicit On
 
 Imports DevExpress.XtraEditors
-Imports TurboLawDB
+Imports BranoBexDB
 Imports System.ComponentModel
 
 Partial Class frmMAPI
@@ -278,7 +278,7 @@ Partial Class frmMAPI
     Private Sub EditAttorney()
 
         'One place to store whatever attorney we're hacking around with during this exercise
-        Dim currentAttorney As New TurboLawDB.PersonalInjury.MA.Attorney
+        Dim currentAttorney As New BranoBexDB.PersonalInjury.MA.Attorney
 
         Using dialog As New dlgPartyAttorney
 
@@ -302,7 +302,7 @@ Partial Class frmMAPI
             If txtAttorney.Text.Length > 0 Then
 
                 'Figure out what type of attorney we're dealing with.
-                currentAttorney = TurboLawDB.PersonalInjury.MA.Attorney.GetAttorney(m_currentParty.aReference)
+                currentAttorney = BranoBexDB.PersonalInjury.MA.Attorney.GetAttorney(m_currentParty.aReference)
 
                 'Are we representing ourselves pro se?
                 If currentAttorney.id = 0 Then
@@ -370,7 +370,7 @@ Partial Class frmMAPI
                     ' here keeps its loaded value.
                     If dialog.cmbMyAttorneys.SelectedItem IsNot Nothing And TypeOf dialog.cmbMyAttorneys.SelectedItem Is Attorney Then
                         Dim oa As Attorney = CType(dialog.cmbMyAttorneys.SelectedItem, Attorney)
-                        Dim fi As FirmInfo = TurboLawDB.FirmInfo.GetFirm()
+                        Dim fi As FirmInfo = BranoBexDB.FirmInfo.GetFirm()
 
                         currentAttorney.fullName = oa.fullName
                         currentAttorney.bboNum = oa.bboNum
@@ -404,7 +404,7 @@ Partial Class frmMAPI
                     Else
                         ' Choosing "my attorney" without a selection clears the party's attorney,
                         ' the same as choosing none.
-                        currentAttorney = New TurboLawDB.PersonalInjury.MA.Attorney
+                        currentAttorney = New BranoBexDB.PersonalInjury.MA.Attorney
                         m_currentParty.aReference = String.Empty
                     End If
 
@@ -468,7 +468,7 @@ Partial Class frmMAPI
                     m_currentParty.aReference = CStr(currentAttorney.id)
 
                 ElseIf dialog.optNone.Checked Then
-                    currentAttorney = New TurboLawDB.PersonalInjury.MA.Attorney
+                    currentAttorney = New BranoBexDB.PersonalInjury.MA.Attorney
                     m_currentParty.aReference = String.Empty
 
                 End If
@@ -543,9 +543,9 @@ Partial Class frmMAPI
                 ' already deleted stay deleted. The list is refreshed on both paths.
                 For Each li As ListViewItem In lstParties.SelectedItems
                     ' Items whose Tag is not a Person are skipped, not deleted.
-                    If TypeOf li.Tag Is TurboLawDB.PersonalInjury.MA.Person Then
+                    If TypeOf li.Tag Is BranoBexDB.PersonalInjury.MA.Person Then
                         Try
-                            CType(li.Tag, TurboLawDB.PersonalInjury.MA.Person).Delete()
+                            CType(li.Tag, BranoBexDB.PersonalInjury.MA.Person).Delete()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was an error deleting a party: " & vbNewLine & vbNewLine &
                                                        ex.Message,
@@ -581,11 +581,11 @@ Partial Class frmMAPI
         ElseIf e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph And e.Button.Image IsNot Nothing Then
             Using dialog As New dlgChooseParty
                 If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    If TypeOf dialog.Tag Is TurboLawDB.TLCommon.CommonParty Then
+                    If TypeOf dialog.Tag Is BranoBexDB.TLCommon.CommonParty Then
                         ' The picked party is converted to the current party's type and replaces
                         ' it without asking about unsaved changes. pType is then overwritten only
                         ' when a party type is selected.
-                        m_currentParty = CType(CType(dialog.Tag, TurboLawDB.TLCommon.CommonParty).ConvertTo(m_currentParty.GetType), TurboLawDB.PersonalInjury.MA.Person)
+                        m_currentParty = CType(CType(dialog.Tag, BranoBexDB.TLCommon.CommonParty).ConvertTo(m_currentParty.GetType), BranoBexDB.PersonalInjury.MA.Person)
                         If cmbPartyTypes.SelectedItem IsNot Nothing Then
                             m_currentParty.pType = cmbPartyTypes.SelectedItem.ToString
                         End If
@@ -644,7 +644,7 @@ Partial Class frmMAPI
         If lstParties.SelectedItems.Count > 0 Then
 
             'Load the fields with the new party's information.
-            m_currentParty = CType(lstParties.SelectedItems(0).Tag, TurboLawDB.PersonalInjury.MA.Person)
+            m_currentParty = CType(lstParties.SelectedItems(0).Tag, BranoBexDB.PersonalInjury.MA.Person)
 
             BindPartyFields()
             ShowParty(True)
@@ -656,7 +656,7 @@ Partial Class frmMAPI
     Private Sub btnClearFields_Click(sender As Object, e As EventArgs) Handles btnClearFields.Click
         Call Utilities.LogUXEvent(Reflection.MethodBase.GetCurrentMethod().Name, Me.Name)
         ' There is no change prompt here, so unsaved edits to the current party are dropped.
-        m_currentParty = New TurboLawDB.PersonalInjury.MA.Person
+        m_currentParty = New BranoBexDB.PersonalInjury.MA.Person
         BindPartyFields()
         ShowParty(True)
     End Sub
@@ -667,9 +667,9 @@ Partial Class frmMAPI
             ' Typed text arrives as a string and is ignored. Only a Person item replaces the
             ' current party, with no change prompt, and its pType is overwritten as in the chooser
             ' above.
-            If TypeOf cmbName.SelectedItem Is TurboLawDB.PersonalInjury.MA.Person Then
+            If TypeOf cmbName.SelectedItem Is BranoBexDB.PersonalInjury.MA.Person Then
                 Call Utilities.LogUXEvent(Reflection.MethodBase.GetCurrentMethod().Name, Me.Name)
-                m_currentParty = CType(cmbName.SelectedItem, TurboLawDB.PersonalInjury.MA.Person)
+                m_currentParty = CType(cmbName.SelectedItem, BranoBexDB.PersonalInjury.MA.Person)
                 If cmbPartyTypes.SelectedItem IsNot Nothing Then
                     m_currentParty.pType = cmbPartyTypes.SelectedItem.ToString
                 End If

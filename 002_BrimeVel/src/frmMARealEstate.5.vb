@@ -1,6 +1,6 @@
-Imports TurboLawDB
-Imports TurboLawDB.RealEstate
-Imports LawDB = TurboLawDB.RealEstate
+Imports BranoBexDB
+Imports BranoBexDB.RealEstate
+Imports LawDB = BranoBexDB.RealEstate
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 
@@ -78,7 +78,7 @@ Partial Public Class frmMARealEstate
             Using dlg As New dlgChooseParty
                 If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
 
-                If TypeOf dlg.Tag Is TurboLawDB.TLCommon.CommonParty Then
+                If TypeOf dlg.Tag Is BranoBexDB.TLCommon.CommonParty Then
                     ' The chosen common party is converted to the current party's concrete type,
                     ' so m_currentParty must not be Nothing here.
                     m_currentParty = CType(dlg.Tag, TLCommon.CommonParty).ConvertTo(m_currentParty.GetType)

@@ -3,9 +3,9 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraWizard
-Imports TurboLawDB
-Imports TurboLawDB.WorkersComp
-Imports TurboLawDB.WorkersComp.MA
+Imports BranoBexDB
+Imports BranoBexDB.WorkersComp
+Imports BranoBexDB.WorkersComp.MA
 
 Partial Public Class frmMAWorkersComp
     Inherits DevExpress.XtraEditors.XtraForm

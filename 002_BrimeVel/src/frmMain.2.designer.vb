@@ -12,8 +12,8 @@ Partial Class frmMain
     Friend WithEvents TLRibbonControl As DevExpress.XtraBars.Ribbon.RibbonControl
     Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
     Friend WithEvents TLApplicationMenu As DevExpress.XtraBars.Ribbon.ApplicationMenu
-    Friend WithEvents btnBackupTurboLaw As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents btnRestoreTurboLaw As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBackupBranoBex As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRestoreBranoBex As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnExit As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnConfigureForNetwork As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnWorkOffline As DevExpress.XtraBars.BarButtonItem

@@ -1,4 +1,4 @@
-Imports TurboLawDB
+Imports BranoBexDB
 Imports DevExpress.XtraEditors
 
 Partial Class frmMain
@@ -8,7 +8,7 @@ Partial Class frmMain
     ''' Backs up cases and the database into two dated zip files. The database must be closed during
     ''' the backup and is reopened on every path that gets past the folder checks.
     ''' </summary>
-    Private Sub BackupTurboLaw()
+    Private Sub BackupBranoBex()
         'Backups can't be made while working offline.
         If My.Settings.WorkOffline = True Then
             XtraMessageBox.Show(My.Application.Info.ProductName & " cannot perform a backup while working offline. Please reconnect to your network database before attempting to back up " & My.Application.Info.ProductName & ".", "Can't Backup While Offline", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -187,7 +187,7 @@ Partial Class frmMain
     ''' <summary>
     ''' Allows the user to select a previous backup set and restore that set to a folder.
     ''' </summary>
-    Private Sub RestoreTurboLaw()
+    Private Sub RestoreBranoBex()
         'Prompt the user for the backup folder and abort if none is selected.
         Dim sourceFolder As String
         Using f As New FolderBrowserDialog
@@ -297,7 +297,7 @@ Partial Class frmMain
         End Using
 
         'Warn the user if a TurboLaw installation already exists here.
-        If My.Computer.FileSystem.FileExists(System.IO.Path.Combine(restoreFolder, "turbolaw.mdb")) Or My.Computer.FileSystem.DirectoryExists(System.IO.Path.Combine(restoreFolder, "Cases")) Then
+        If My.Computer.FileSystem.FileExists(System.IO.Path.Combine(restoreFolder, "branobex.mdb")) Or My.Computer.FileSystem.DirectoryExists(System.IO.Path.Combine(restoreFolder, "Cases")) Then
             Select Case XtraMessageBox.Show("The folder you've selected to restore to already contains some " & My.Application.Info.ProductName & " data - do you want to overwrite this data and replace it with the files from your backup?", "Overwrite Existing Files?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case DialogResult.Cancel
                     Exit Sub
@@ -329,7 +329,7 @@ Partial Class frmMain
                 'restore completed successfully, so set some options
 
                 'This next part is important - changes the default database path to the new folder.
-                My.Settings.databaseFileName = System.IO.Path.Combine(restoreFolder, "turbolaw.mdb")
+                My.Settings.databaseFileName = System.IO.Path.Combine(restoreFolder, "branobex.mdb")
                 ' The new path is also written through Utilities.SaveOldSetting under the key
                 ' "databaseFileName", so both stores point at the restored file.
                 Utilities.SaveOldSetting("databaseFileName", My.Settings.databaseFileName)
@@ -507,7 +507,7 @@ Partial Class frmMain
             Me.btnWelcomeWizard.Enabled = True
 
             'Set BackupTurboLaw Menu
-            Me.btnBackupTurboLaw.Enabled = True
+            Me.btnBackupBranoBex.Enabled = True
             Me.btnRepairDatabase.Enabled = True
             Me.btnDeleteDuplicateDocs.Enabled = True
             Me.btnReinstallAllDocs.Enabled = True
@@ -524,7 +524,7 @@ Partial Class frmMain
             Me.btnWelcomeWizard.Enabled = False
 
             'Set BackupTurboLaw Menu
-            Me.btnBackupTurboLaw.Enabled = False
+            Me.btnBackupBranoBex.Enabled = False
             Me.btnRepairDatabase.Enabled = False
             Me.btnDeleteDuplicateDocs.Enabled = False
             Me.btnReinstallAllDocs.Enabled = False

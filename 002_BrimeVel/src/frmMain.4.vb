@@ -114,6 +114,7 @@ Partial Friend Class frmMain
         If My.Settings.DocumentsPath.Length = 0 Then
 
             My.Settings.DocumentsPath = GetOldSetting("DocumentsPath")
+            If My.Settings.DocumentsPath.Length = 0 Then My.Settings.DocumentsPath = Path.Combine(Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, My.Application.Info.Title), "Documents")
             My.Settings.DocumentsPath = My.Settings.DocumentsPath.TrimEnd("\"c) & "\"
             Call SaveOldSetting("DocumentsPath", My.Settings.DocumentsPath)
 
@@ -124,6 +125,7 @@ Partial Friend Class frmMain
 
         If My.Settings.CasesPath.Length = 0 Then
             My.Settings.CasesPath = GetOldSetting("CasesPath")
+            If My.Settings.CasesPath.Length = 0 Then My.Settings.CasesPath = Path.Combine(Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, My.Application.Info.Title), "Cases")
             My.Settings.CasesPath = My.Settings.CasesPath.TrimEnd("\"c) & "\"
             Call SaveOldSetting("CasesPath", My.Settings.CasesPath)
         End If
@@ -190,6 +192,12 @@ Partial Friend Class frmMain
         End If
         If My.Settings.databaseFileName.Length = 0 Then
             My.Settings.databaseFileName = GetOldSetting("databaseFileName")
+            If My.Settings.databaseFileName.Length = 0 Then
+                'Nothing installed yet: a new, empty database in the stand-alone data folder (as frmNetwork uses)
+                My.Settings.databaseFileName = Path.Combine(Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, My.Application.Info.Title), "branobex.mdb")
+                My.Computer.FileSystem.CreateDirectory(Path.GetDirectoryName(My.Settings.databaseFileName))
+                TL2Database.OpenDatabase(My.Settings.databaseFileName)
+            End If
         End If
 
     End Sub

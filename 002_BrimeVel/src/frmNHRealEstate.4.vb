@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
-Imports TurboLawDB
-Imports TurboLawDB.RealEstate
+Imports BranoBexDB
+Imports BranoBexDB.RealEstate
 
 Partial Public Class frmNHRealEstate
     Inherits DevExpress.XtraEditors.XtraForm
@@ -122,7 +122,7 @@ Partial Public Class frmNHRealEstate
 
                         ' The copy carries the same aReference, so an attorney outside the firm is
                         ' linked to the case and to the copy's id as well as to the original's.
-                        If Not TurboLawDB.Attorney.IsAttorneyInMyFirm(p.aReference) Then
+                        If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(p.aReference) Then
                             Dim a As Common.Attorney
                             a = Common.Attorney.GetAttorney(p.aReference)
                             a.case_id = m_case.index
@@ -142,7 +142,7 @@ Partial Public Class frmNHRealEstate
         End If
 
 
-        If Not TurboLawDB.Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) Then
+        If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) Then
             Dim a As Common.Attorney
             a = Common.Attorney.GetAttorney(m_currentParty.aReference)
             a.case_id = m_case.index
@@ -409,8 +409,8 @@ Partial Public Class frmNHRealEstate
     Private Sub SaveCase()
         ' The case stores the attorney by bboNum. With no attorney selected, the previous
         ' reference is kept.
-        If cmbCaseAttorney.SelectedItem IsNot Nothing And TypeOf (cmbCaseAttorney.SelectedItem) Is TurboLawDB.Attorney Then
-            m_case.aReference = DirectCast(cmbCaseAttorney.SelectedItem, TurboLawDB.Attorney).bboNum
+        If cmbCaseAttorney.SelectedItem IsNot Nothing And TypeOf (cmbCaseAttorney.SelectedItem) Is BranoBexDB.Attorney Then
+            m_case.aReference = DirectCast(cmbCaseAttorney.SelectedItem, BranoBexDB.Attorney).bboNum
         End If
         m_case.active = optCaseActive.Checked
 
@@ -434,7 +434,7 @@ Partial Public Class frmNHRealEstate
 
     Private Sub ShowCase()
         ' need to find the attorney in the combobox
-        For Each a As TurboLawDB.Attorney In cmbCaseAttorney.Properties.Items
+        For Each a As BranoBexDB.Attorney In cmbCaseAttorney.Properties.Items
             If a.bboNum = m_case.aReference Then
                 cmbCaseAttorney.SelectedItem = a
                 Exit For
@@ -504,7 +504,7 @@ Partial Public Class frmNHRealEstate
 
     Private Sub LoadMyAttorneys()
         Dim al As ArrayList
-        al = TurboLawDB.Attorney.GetAttorneys
+        al = BranoBexDB.Attorney.GetAttorneys
 
         cmbCaseAttorney.Properties.Items.Clear()
         cmbCaseAttorney.Properties.Items.AddRange(al)

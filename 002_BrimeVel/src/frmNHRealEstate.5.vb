@@ -3,7 +3,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraLayout.Utils
 Imports DevExpress.XtraWizard
-Imports TurboLawDB
+Imports BranoBexDB
 
 Partial Public Class frmNHRealEstate
     Inherits DevExpress.XtraEditors.XtraForm

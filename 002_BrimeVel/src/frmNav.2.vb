@@ -70,7 +70,7 @@ Partial Friend Class frmNav
 
         Dim rpt As DevExpress.XtraReports.UI.XtraReport = Nothing
         ' This instance is replaced by the first selected item's Tag, which must hold a TLCase.
-        Dim c As New TurboLawDB.TLCase
+        Dim c As New BranoBexDB.TLCase
         For Each Item As ListViewItem In Me.lstCases.SelectedItems
             c = Item.Tag
             ' The area-of-practice names must match these exact strings, and the same kind of case
@@ -86,11 +86,11 @@ Partial Friend Class frmNav
 
                 'Create a parties subreport, setting its data source
                 Dim subRpt As New DivorcePartiesReport
-                subRpt.DataSource = TurboLawDB.Divorce.Common.Party.GetParties(CType(c.index, Integer))
+                subRpt.DataSource = BranoBexDB.Divorce.Common.Party.GetParties(CType(c.index, Integer))
 
                 'Create a children subreport, setting its data source
                 Dim subRpt2 As New DivorceChildrenReport
-                subRpt2.DataSource = TurboLawDB.Divorce.Common.Child.GetChildren(CType(c.index, Integer))
+                subRpt2.DataSource = BranoBexDB.Divorce.Common.Child.GetChildren(CType(c.index, Integer))
 
                 'Create a main report, setting its data source and assigning the subreports
                 Dim rpt2 As New DivorceCaseReport
@@ -119,7 +119,7 @@ Partial Friend Class frmNav
 
                 'Create a parties subreport, setting its data source
                 Dim subRpt As New ProbatePartiesReport
-                subRpt.DataSource = TurboLawDB.Probate.Common.Person.GetPeople(CType(c.index, Integer))
+                subRpt.DataSource = BranoBexDB.Probate.Common.Person.GetPeople(CType(c.index, Integer))
 
                 'Create a main report, setting its data source and assigning the subreports
                 Dim rpt2 As New ProbateCaseReport
@@ -142,11 +142,11 @@ Partial Friend Class frmNav
                 Dim crpReport As New ArrayList
                 ' The corporation is loaded through cReference, but the corporate parties are
                 ' loaded through the case index.
-                crpReport.Add(TurboLawDB.Corporate.MA.Corporation.GetCorporation(CType(c.cReference, Integer)))
+                crpReport.Add(BranoBexDB.Corporate.MA.Corporation.GetCorporation(CType(c.cReference, Integer)))
                 rpt2.DataSource = crpReport
 
                 Dim subRpt As New CorporatePartyReport
-                subRpt.DataSource = TurboLawDB.Corporate.MA.Party.GetParties(CType(c.index, Integer))
+                subRpt.DataSource = BranoBexDB.Corporate.MA.Party.GetParties(CType(c.index, Integer))
 
                 Dim rpt3 As New CorporateCaseReport
                 Dim colRpt As New ArrayList
@@ -169,7 +169,7 @@ Partial Friend Class frmNav
 
             ElseIf (c.state = "MA" And c.aop = "General Litigation") Then
                 Dim subRpt As New GenLitPartyReport
-                subRpt.DataSource = TurboLawDB.GenLit.MA.Person.GetPeople(CType(c.index, Integer))
+                subRpt.DataSource = BranoBexDB.GenLit.MA.Person.GetPeople(CType(c.index, Integer))
 
                 Dim rpt2 As New GenLitCaseReport
                 Dim colRpt As New ArrayList
@@ -188,7 +188,7 @@ Partial Friend Class frmNav
                 End If
             ElseIf (c.state = "MA" And c.aop = "Personal Injury") Then
                 Dim subRpt As New PIPartyReport
-                subRpt.DataSource = TurboLawDB.PersonalInjury.MA.Person.GetPeople(CType(c.index, Integer))
+                subRpt.DataSource = BranoBexDB.PersonalInjury.MA.Person.GetPeople(CType(c.index, Integer))
 
                 Dim rpt2 As New PICaseReport
                 Dim colRpt As New ArrayList
@@ -211,19 +211,19 @@ Partial Friend Class frmNav
                 Dim deedRptCol As New ArrayList
                 ' The deed and property lookups take the case index as a string, while the money
                 ' and party lookups take it as it is.
-                deedRptCol.Add(TurboLawDB.RealEstate.Common.Deed.GetDeed(CStr(c.index)))
+                deedRptCol.Add(BranoBexDB.RealEstate.Common.Deed.GetDeed(CStr(c.index)))
                 deedRpt.DataSource = deedRptCol
 
                 Dim proRpt As New RealEstatePropertyReport
                 Dim proRptCol As New ArrayList
-                proRptCol.Add(TurboLawDB.RealEstate.Common.PropertyInfo.GetProperty(CStr(c.index)))
+                proRptCol.Add(BranoBexDB.RealEstate.Common.PropertyInfo.GetProperty(CStr(c.index)))
                 proRpt.DataSource = proRptCol
 
                 Dim morRpt As New RealEstateMortgageReport
-                morRpt.DataSource = TurboLawDB.RealEstate.Common.Money.GetAllMoney(c.index)
+                morRpt.DataSource = BranoBexDB.RealEstate.Common.Money.GetAllMoney(c.index)
 
                 Dim perRpt As New RealEstatePartyReport
-                perRpt.DataSource = TurboLawDB.RealEstate.Common.Person.GetPeople(c.index)
+                perRpt.DataSource = BranoBexDB.RealEstate.Common.Person.GetPeople(c.index)
 
                 Dim reRpt As New RealEstateCaseReport
                 Dim reRptCol As New ArrayList
@@ -246,12 +246,12 @@ Partial Friend Class frmNav
                 End If
             ElseIf (c.state = "MA" And c.aop = "Criminal Law") Then
                 'Obtain a listing of the case's parties
-                Dim partyList As ArrayList = TurboLawDB.Criminal.MA.Person.GetPeople(CType(c.index, Integer))
+                Dim partyList As ArrayList = BranoBexDB.Criminal.MA.Person.GetPeople(CType(c.index, Integer))
 
                 'Create a plaintiff detail report and array list
                 Dim plaintiffDetail As New CriminalPlaintiffReport
                 Dim plaintiffList As New ArrayList
-                For Each o As TurboLawDB.Criminal.MA.Person In partyList
+                For Each o As BranoBexDB.Criminal.MA.Person In partyList
                     If o.pType = "Plaintiff" Then plaintiffList.Add(o)
                 Next o
                 plaintiffDetail.DataSource = plaintiffList
@@ -259,7 +259,7 @@ Partial Friend Class frmNav
                 'Create a witness detail report and array list
                 Dim witnessDetail As New CriminalWitnessReport
                 Dim witnessList As New ArrayList
-                For Each o As TurboLawDB.Criminal.MA.Person In partyList
+                For Each o As BranoBexDB.Criminal.MA.Person In partyList
                     If o.pType = "Witness" Then witnessList.Add(o)
                 Next o
                 witnessDetail.DataSource = witnessList
@@ -269,14 +269,14 @@ Partial Friend Class frmNav
                 Dim defendantList As New ArrayList
                 ' Both Defendant and Co-Defendant go to the defendant report. A person whose pType
                 ' matches none of these four filters appears in no subreport.
-                For Each o As TurboLawDB.Criminal.MA.Person In partyList
+                For Each o As BranoBexDB.Criminal.MA.Person In partyList
                     If o.pType = "Defendant" Or o.pType = "Co-Defendant" Then defendantList.Add(o)
                 Next o
                 defendantDetail.DataSource = defendantList
 
                 'Create a child list
                 Dim childList As New ArrayList
-                For Each o As TurboLawDB.Criminal.MA.Person In partyList
+                For Each o As BranoBexDB.Criminal.MA.Person In partyList
                     If o.pType = "Child" Then childList.Add(o)
                 Next o
                 ' Children are shown inside the defendant report, not as their own subreport of
@@ -314,49 +314,49 @@ Partial Friend Class frmNav
                 ' Each workers compensation detail is a single record found through its own
                 ' reference field on the case, wrapped in a one-item list so the detail band can
                 ' bind to it.
-                diaList.Add(TurboLawDB.WorkersComp.MA.DIA.GetDIA(CType(c.dReference, Integer)))
+                diaList.Add(BranoBexDB.WorkersComp.MA.DIA.GetDIA(CType(c.dReference, Integer)))
                 compRpt.DIADetail.DataSource = diaList
 
                 'Do the Employee Report
                 Dim empList As New ArrayList
-                empList.Add(TurboLawDB.WorkersComp.MA.Employee.GetPerson(CType(c.eReference, Integer)))
+                empList.Add(BranoBexDB.WorkersComp.MA.Employee.GetPerson(CType(c.eReference, Integer)))
                 compRpt.EmployeeDetail.DataSource = empList
 
                 'Do the Employer Report
                 Dim emprList As New ArrayList
-                emprList.Add(TurboLawDB.WorkersComp.MA.Employer.GetPerson(CType(c.rReference, Integer)))
+                emprList.Add(BranoBexDB.WorkersComp.MA.Employer.GetPerson(CType(c.rReference, Integer)))
                 compRpt.EmployerDetail.DataSource = emprList
 
                 'Do the Injury Report
                 Dim injList As New ArrayList
-                injList.Add(TurboLawDB.WorkersComp.MA.Injury.GetInjury(CType(c.jReference, Integer)))
+                injList.Add(BranoBexDB.WorkersComp.MA.Injury.GetInjury(CType(c.jReference, Integer)))
                 compRpt.InjuryDetail.DataSource = injList
 
                 'Do the Insurer Report
                 Dim insList As New ArrayList
                 ' In this branch cReference points to the insurer, while in the corporate branch
                 ' it points to the corporation.
-                insList.Add(TurboLawDB.WorkersComp.MA.Insurer.GetInsurer(CType(c.cReference, Integer)))
+                insList.Add(BranoBexDB.WorkersComp.MA.Insurer.GetInsurer(CType(c.cReference, Integer)))
                 compRpt.InsurerDetail.DataSource = insList
 
                 'Do the Medical Treatment
                 Dim mtList As New ArrayList
-                mtList.Add(TurboLawDB.WorkersComp.MA.MedicalTreatment.GetMedicalTreatment(CType(c.mReference, Integer)))
+                mtList.Add(BranoBexDB.WorkersComp.MA.MedicalTreatment.GetMedicalTreatment(CType(c.mReference, Integer)))
                 compRpt.MTDetail.DataSource = mtList
 
                 'Do the Third Party
                 Dim tpList As New ArrayList
-                tpList.Add(TurboLawDB.WorkersComp.MA.ThirdParty.GetParty(CType(c.tReference, Integer)))
+                tpList.Add(BranoBexDB.WorkersComp.MA.ThirdParty.GetParty(CType(c.tReference, Integer)))
                 compRpt.ThirdPartyDetail.DataSource = tpList
 
                 'Do the Third Party Insurer
                 Dim tpiList As New ArrayList
-                tpiList.Add(TurboLawDB.WorkersComp.MA.ThirdPartyInsurer.GetInsurer(CType(c.iReference, Integer)))
+                tpiList.Add(BranoBexDB.WorkersComp.MA.ThirdPartyInsurer.GetInsurer(CType(c.iReference, Integer)))
                 compRpt.ThirdPartyInsurerDetail.DataSource = tpiList
 
                 'Do the Vocational Rehabilitation
                 Dim vrList As New ArrayList
-                vrList.Add(TurboLawDB.WorkersComp.MA.VocationalRehabilitation.GetVRInfo(CType(c.vReference, Integer)))
+                vrList.Add(BranoBexDB.WorkersComp.MA.VocationalRehabilitation.GetVRInfo(CType(c.vReference, Integer)))
                 compRpt.VRDetail.DataSource = vrList
 
                 'Add this report to the overall report
@@ -419,7 +419,7 @@ Partial Friend Class frmNav
         ' does not depend on the case selection.
         d.MdiParent = Me.MdiParent
         ' The selected state and area of practice reach the forms window only through its Tag.
-        d.Tag = New TurboLawDB.AOPInfo(CType(Me.cmbState.SelectedItem, String), CType(Me.cmbAOP.SelectedItem, String))
+        d.Tag = New BranoBexDB.AOPInfo(CType(Me.cmbState.SelectedItem, String), CType(Me.cmbAOP.SelectedItem, String))
         d.Show()
     End Sub
 
@@ -451,7 +451,7 @@ Partial Friend Class frmNav
         Using dlg As New dlgConfirmDeleteCase
             If dlg.ShowDialog = System.Windows.Forms.DialogResult.Yes Then
                 ' Only the first selected case is deleted, even when several are selected.
-                Dim c As TurboLawDB.TLCase = Me.lstCases.SelectedItems(0).Tag
+                Dim c As BranoBexDB.TLCase = Me.lstCases.SelectedItems(0).Tag
                 ' The record is deleted before the list item is removed. The name shown in the
                 ' message comes from the in-memory object after the delete.
                 c.Delete()

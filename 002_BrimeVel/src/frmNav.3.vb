@@ -1,6 +1,6 @@
 Imports System.IO
 Imports DevExpress.XtraEditors
-Imports TurboLawDB
+Imports BranoBexDB
 
 Partial Class frmNav
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm

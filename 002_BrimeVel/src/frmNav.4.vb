@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports System.IO
-Imports TurboLawDB
+Imports BranoBexDB
 Imports System.Windows.Forms.ListView
 
 Partial Friend Class frmNav
@@ -265,7 +265,7 @@ Partial Friend Class frmNav
         End Using
 
         Dim Parties As New ArrayList
-        Parties = TurboLawDB.TL2Database.GetAllParties()
+        Parties = BranoBexDB.TL2Database.GetAllParties()
 
         If Parties.Count = 0 Then
             XtraMessageBox.Show("There are no clients to export.", "No Clients",
@@ -347,7 +347,7 @@ Partial Friend Class frmNav
             exportStream.Write(""""c)
             exportStream.WriteLine()
 
-            For Each party As TurboLawDB.TLCommon.CommonParty In Parties
+            For Each party As BranoBexDB.TLCommon.CommonParty In Parties
                 exportStream.Write(""""c)
                 exportStream.Write(party.nameFML)
                 exportStream.Write(""""c)

@@ -1,5 +1,5 @@
-Imports TurboLawDB
-Imports TurboLawDB.RealEstate
+Imports BranoBexDB
+Imports BranoBexDB.RealEstate
 Imports DevExpress.XtraEditors.Controls
 
 Partial Public Class frmRIRealEstate
@@ -348,8 +348,8 @@ Partial Public Class frmRIRealEstate
 
         ' TypeOf is False for Nothing, so only a selected Attorney changes aReference. Otherwise
         ' the previous value is kept. The case stores the bboNum.
-        If cmbCaseAttorney.SelectedItem IsNot Nothing And TypeOf cmbCaseAttorney.SelectedItem Is TurboLawDB.Attorney Then
-            m_case.aReference = DirectCast(cmbCaseAttorney.SelectedItem, TurboLawDB.Attorney).bboNum
+        If cmbCaseAttorney.SelectedItem IsNot Nothing And TypeOf cmbCaseAttorney.SelectedItem Is BranoBexDB.Attorney Then
+            m_case.aReference = DirectCast(cmbCaseAttorney.SelectedItem, BranoBexDB.Attorney).bboNum
         End If
 
         m_case.active = optCaseActive.Checked
@@ -372,7 +372,7 @@ Partial Public Class frmRIRealEstate
     Private Sub ShowCase()
 
         'Show the attorney
-        For Each thisAttorney As TurboLawDB.Attorney In cmbCaseAttorney.Properties.Items
+        For Each thisAttorney As BranoBexDB.Attorney In cmbCaseAttorney.Properties.Items
             ' Attorneys are matched by bboNum. With no match, the selection stays as it was, for
             ' example the single attorney chosen by LoadMyAttorneys.
             If thisAttorney.bboNum = m_case.aReference Then
@@ -443,7 +443,7 @@ Partial Public Class frmRIRealEstate
     End Sub
     Private Sub LoadMyAttorneys()
 
-        Dim aryAttorneys As ArrayList = TurboLawDB.Attorney.GetAttorneys
+        Dim aryAttorneys As ArrayList = BranoBexDB.Attorney.GetAttorneys
 
         cmbCaseAttorney.Properties.Items.Clear()
 

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Reflection
 Imports DevExpress.XtraEditors
-Imports TurboLawDB
+Imports BranoBexDB
 Imports BrimeVel.DevX_Extensions
 Partial Public Class frmSCDivorce
     Inherits DevExpress.XtraEditors.XtraForm
@@ -205,7 +205,7 @@ Partial Public Class frmSCDivorce
 		End If
 		RefreshPartiesList()
 
-		m_currentParty = New TurboLawDB.Divorce.Common.Party
+		m_currentParty = New BranoBexDB.Divorce.Common.Party
 		BindPartyFields()
 		ShowParty()
 		' The flag is cleared after the blank party is bound and shown, so the empty form starts

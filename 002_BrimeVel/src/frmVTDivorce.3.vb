@@ -6,7 +6,7 @@ Partial Public Class frmVTDivorce
 
     Private Sub DoConflictCheck(theSSN As String, theName As String, thisCaseID As Integer)
         Dim tList As New ArrayList
-        tList = TurboLawDB.TL2Database.CheckForConflictsOfInterest(theSSN, theName, thisCaseID)
+        tList = BranoBexDB.TL2Database.CheckForConflictsOfInterest(theSSN, theName, thisCaseID)
 
         ' The dialog appears only when at least one match is found. Otherwise the check is silent.
         If tList.Count > 0 Then
@@ -128,8 +128,8 @@ Partial Public Class frmVTDivorce
             m_case.stateFull = "Vermont"
             m_case.aop = "Family Law"
         Else
-            If TypeOf Me.Tag Is TurboLawDB.TLCase Then
-                m_case = DirectCast(Me.Tag, TurboLawDB.TLCase)
+            If TypeOf Me.Tag Is BranoBexDB.TLCase Then
+                m_case = DirectCast(Me.Tag, BranoBexDB.TLCase)
                 ' "&&" shows a literal ampersand and "&N" makes Alt+N the shortcut, so the button
                 ' reads "Save & Next >".
                 Me.CaseWizard.NextText = "Save && &Next >"
@@ -196,8 +196,8 @@ Partial Public Class frmVTDivorce
 
         ' Runs after the party save, so it reads the party id as it stands after Save. An
         ' opposing-counsel failure only shows a message and leaves the party saved.
-        If Not TurboLawDB.Attorney.IsAttorneyInMyFirm(m_currentParty.custom5) Then
-            Dim tOC As TurboLawDB.Divorce.Common.OpposingCounsel = TurboLawDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_currentParty.custom5)
+        If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.custom5) Then
+            Dim tOC As BranoBexDB.Divorce.Common.OpposingCounsel = BranoBexDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_currentParty.custom5)
             tOC.case_id = CInt(m_case.index)
             tOC.client_id = CInt(m_currentParty.id)
             Try
@@ -217,7 +217,7 @@ Partial Public Class frmVTDivorce
 
 
         RefreshPartiesList()
-        m_currentParty = New TurboLawDB.Divorce.Common.Party
+        m_currentParty = New BranoBexDB.Divorce.Common.Party
         BindPartyFields()
         ShowParty()
         ' Cleared last, so the blank party starts as unchanged whatever binding and showing did.
@@ -251,7 +251,7 @@ Partial Public Class frmVTDivorce
             m_currentChild.stateOfBirthFull = String.Empty
         Else
             m_currentChild.stateOfBirth = CStr(Me.cmbChildBirthState.SelectedItem)
-            m_currentChild.stateOfBirthFull = TurboLawDB.TL2Database.GetFullStateName(m_currentChild.stateOfBirth)
+            m_currentChild.stateOfBirthFull = BranoBexDB.TL2Database.GetFullStateName(m_currentChild.stateOfBirth)
             ' When the lookup finds no full name, the abbreviation is kept as the full name, so
             ' the field is never left empty for a chosen state.
             If m_currentChild.stateOfBirthFull.Length = 0 Then
@@ -262,14 +262,14 @@ Partial Public Class frmVTDivorce
         m_currentChild.CommonBirth = Me.chkCommonChild.Checked
 
         ' Only a Party item counts as a parent. Anything else, including no selection, stores 0.
-        If TypeOf Me.cmbBirthFather.SelectedItem Is TurboLawDB.Divorce.Common.Party Then
-            m_currentChild.bfRef = DirectCast(Me.cmbBirthFather.SelectedItem, TurboLawDB.Divorce.Common.Party).id
+        If TypeOf Me.cmbBirthFather.SelectedItem Is BranoBexDB.Divorce.Common.Party Then
+            m_currentChild.bfRef = DirectCast(Me.cmbBirthFather.SelectedItem, BranoBexDB.Divorce.Common.Party).id
         Else
             m_currentChild.bfRef = 0
         End If
 
-        If TypeOf Me.cmbBirthMother.SelectedItem Is TurboLawDB.Divorce.Common.Party Then
-            m_currentChild.mRef = DirectCast(Me.cmbBirthMother.SelectedItem, TurboLawDB.Divorce.Common.Party).id
+        If TypeOf Me.cmbBirthMother.SelectedItem Is BranoBexDB.Divorce.Common.Party Then
+            m_currentChild.mRef = DirectCast(Me.cmbBirthMother.SelectedItem, BranoBexDB.Divorce.Common.Party).id
         Else
             m_currentChild.mRef = 0
         End If
@@ -289,7 +289,7 @@ Partial Public Class frmVTDivorce
 
         Me.DoConflictCheck(m_currentChild.ssn, m_currentChild.fullName, CInt(m_case.index))
 
-        m_currentChild = New TurboLawDB.Divorce.Common.Child
+        m_currentChild = New BranoBexDB.Divorce.Common.Child
         ' Cleared before binding, so the next child does not start with the previous child's
         ' parents.
         Me.cmbBirthFather.SelectedItem = Nothing

@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 Imports BrimeVel.LeapFormatHandlers.Extensions
-Imports TurboLawDB
+Imports BranoBexDB
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmVTDivorce

@@ -1,5 +1,5 @@
-Imports TurboLawDB
-Imports TurboLawDB.RealEstate.Common
+Imports BranoBexDB
+Imports BranoBexDB.RealEstate.Common
 Imports DevExpress.XtraEditors.DXErrorProvider
 
 Partial Public Class frmVTRealEstate

@@ -1,4 +1,4 @@
-Namespace MoveBranoBex
+Namespace MoveTurboLaw
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmAbout
     Inherits DevExpress.XtraEditors.XtraForm

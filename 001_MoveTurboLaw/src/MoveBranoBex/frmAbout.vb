@@ -1,4 +1,4 @@
-Namespace MoveBranoBex
+Namespace MoveTurboLaw
 Public Class frmAbout
     Private Sub lnkIconCredit_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkIconCredit.LinkClicked
         Help.ShowHelp(Me, "http://www.iconcredit.example/crystal/")

@@ -1,4 +1,4 @@
-Imports TurboLawDB
+Imports BranoBexDB
 Imports System.Runtime.InteropServices
 
 Namespace MoveTurboLaw

@@ -1,10 +1,10 @@
 Imports System.ComponentModel
-Imports System.Data.OleDb
+Imports Mono.Data.Sqlite
 Imports System.IO
 Imports System.Security
 Imports DevExpress.XtraEditors
 Imports Ionic.Zip
-Imports TurboLawDB
+Imports BranoBexDB
 
 Namespace MoveTurboLaw
 Public Class frmMain
@@ -283,7 +283,7 @@ Public Class frmMain
     End Sub
 
     Private Sub CreateMigrationWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles CreateMigrationWorker.DoWork
-        Dim conn As New OleDbConnection
+        Dim conn As New SqliteConnection
         Dim tlDatabaseFile As String
         Dim tlSavedCasesFolder As String
         Dim tlSavedDocsFolder As String
@@ -353,7 +353,7 @@ Public Class frmMain
                                     "Could not open database", MessageBoxButtons.OK, MessageBoxIcon.Error)
             e.Result = ex
             Exit Sub
-        Catch ex As OleDbException
+        Catch ex As SqliteException
             XtraMessageBox.Show("The TurboLaw database could not be opened because of a connection problem." & vbCrLf &
                                 "The specific problem was: " & ex.Message,
                                     "Could not open database", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -780,7 +780,7 @@ Public Class frmMain
         End Try
 
         'Open migrated database to fix Custom1 paths
-        Dim tlDBConnection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Computer.FileSystem.CombinePath(tlFolder, "turbolaw.mdb") & ";User Id=admin;Password=;")
+        Dim tlDBConnection As New SqliteConnection("Data Source=" & My.Computer.FileSystem.CombinePath(tlFolder, "turbolaw.mdb"))
 
         ' This opens the turbolaw.mdb just extracted into the database folder, not the file named
         ' in the settings.
@@ -796,7 +796,7 @@ Public Class frmMain
         End Try
 
         'Set all Custom1 values to 0 for all cases
-        Using TLCom As New OleDbCommand("UPDATE CaseInfo SET custom1='0'", tlDBConnection)
+        Using TLCom As New SqliteCommand("UPDATE CaseInfo SET custom1='0'", tlDBConnection)
             ' Every case's custom1 is set to '0', the value the creating side treats as "no
             ' alternate folder". Those folders' files were already copied into the cases folder,
             ' and the old absolute paths do not apply on this computer. A failure here only warns;

@@ -1,7 +1,7 @@
 Imports System.Net
 Imports System.Collections.Specialized
 Imports Microsoft.VisualBasic.ApplicationServices
-Imports MoveBranoBex
+Imports MoveTurboLaw
 
 Namespace My
 Partial Friend Class MyApplication
@@ -41,7 +41,7 @@ Partial Friend Class MyApplication
                 ' Upload errors are ignored so a failed report cannot stop the Abort exit below.
                 Try
                     client.UploadValues( _
-                        "http://www.vendor.example/error-reporting/submit.php", "POST", fields)
+                        My.Settings.ErrorReportURL, "POST", fields)
                 Catch ex As Exception
                 End Try
             End Using

@@ -52,6 +52,15 @@ Namespace My
                 Return CType(Me("ErrorEmail"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/error-reporting/submit.php")>  _
+        Public ReadOnly Property ErrorReportURL() As String
+            Get
+                Return CType(Me("ErrorReportURL"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1594,7 +1594,7 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property turbolaw_16() As System.Drawing.Bitmap
+        Friend ReadOnly Property branobex_16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("turbolaw_16", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -1604,7 +1604,7 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property turbolaw_32() As System.Drawing.Bitmap
+        Friend ReadOnly Property branobex_32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("turbolaw_32", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -1614,7 +1614,7 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property TurboLaw_logo_2017_01() As System.Drawing.Bitmap
+        Friend ReadOnly Property BranoBex_logo_2017_01() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("TurboLaw_logo_2017_01", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)

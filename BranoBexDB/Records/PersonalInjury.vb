@@ -1,0 +1,164 @@
+' Personal injury records (MA): the parties (cReference = case index) and their attorneys
+' (a person's aReference = attorney id).
+
+Namespace BranoBexDB.PersonalInjury.MA
+
+    ''' <summary>The attorney of a personal injury party.</summary>
+    <Table()>
+    Public Class Attorney
+
+        Public Property id As Integer
+        Public Property address1 As String = String.Empty
+        Public Property address2 As String = String.Empty
+        Public Property bboNum As String = String.Empty
+        Public Property case_id As Integer
+        Public Property city As String = String.Empty
+        Public Property client_id As Integer
+        Public Property email As String = String.Empty
+        Public Property fax As String = String.Empty
+        Public Property firmName As String = String.Empty
+        Public Property firstName As String = String.Empty
+        Public Property fullName As String = String.Empty
+        Public Property lastName As String = String.Empty
+        Public Property phone As String = String.Empty
+        Public Property state As String = String.Empty
+        Public Property stateFull As String = String.Empty
+        Public Property zip As String = String.Empty
+
+        Public ReadOnly Property AddressString As String
+            Get
+                Return RecordFormat.AddressString(address1, address2, city, state, zip)
+            End Get
+        End Property
+
+        Public ReadOnly Property StreetAddress As String
+            Get
+                Return RecordFormat.StreetAddress(address1, address2)
+            End Get
+        End Property
+
+        Public ReadOnly Property AddressBlock As String
+            Get
+                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
+            End Get
+        End Property
+
+        ''' <summary>The lines under the attorney's name in a signature block: firm, then address.</summary>
+        Public ReadOnly Property AttorneyAddressBlock As String
+            Get
+                Return RecordFormat.Lines(firmName, AddressBlock)
+            End Get
+        End Property
+
+        Public ReadOnly Property CityStateZip As String
+            Get
+                Return RecordFormat.CityStateZip(city, state, zip)
+            End Get
+        End Property
+
+        ''' <summary>The record with this id; a new, empty record (id 0) when there is none.</summary>
+        Public Shared Function GetAttorney(ByVal attorneyRef As String) As Attorney
+            Return LoadOrNew(Of Attorney)("id=@p0", RecordId(attorneyRef))
+        End Function
+
+        Public Shared Function GetAttorneys() As ArrayList
+            Return LoadRecords(Of Attorney)()
+        End Function
+
+        Public Sub Save()
+            SaveRecord(Me)
+        End Sub
+
+        Public Sub Delete()
+            DeleteRecord(Me)
+        End Sub
+
+    End Class
+
+    ''' <summary>A party of a personal injury case (pType).</summary>
+    <Table()>
+    Public Class Person
+
+        Public Property id As Integer
+        Public Property address1 As String = String.Empty
+        Public Property address2 As String = String.Empty
+        Public Property aReference As String = String.Empty
+        Public Property city As String = String.Empty
+        Public Property cReference As Integer
+        Public Property custom1 As String = String.Empty
+        Public Property ddb As String = String.Empty
+        Public Property doa As String = String.Empty
+        Public Property dob As String = String.Empty
+        Public Property dod As String = String.Empty
+        Public Property doe As String = String.Empty
+        Public Property doh As String = String.Empty
+        Public Property email As String = String.Empty
+        Public Property fax As String = String.Empty
+        Public Property firstName As String = String.Empty
+        Public Property gender As String = String.Empty
+        Public Property lastName As String = String.Empty
+        Public Property middleName As String = String.Empty
+        Public Property phone As String = String.Empty
+        Public Property pType As String = String.Empty
+        Public Property ssn As String = String.Empty
+        Public Property state As String = String.Empty
+        Public Property stateFull As String = String.Empty
+        Public Property zip As String = String.Empty
+        <NotStored()> Public Property pSelected As Boolean
+        <NotStored()> Public Property hasChanged As Boolean
+
+        Public ReadOnly Property lfm As String
+            Get
+                Return RecordFormat.NameLFM(firstName, middleName, lastName)
+            End Get
+        End Property
+
+        Public ReadOnly Property fml As String
+            Get
+                Return RecordFormat.NameFML(firstName, middleName, lastName)
+            End Get
+        End Property
+
+        Public ReadOnly Property AddressString As String
+            Get
+                Return RecordFormat.AddressString(address1, address2, city, state, zip)
+            End Get
+        End Property
+
+        Public ReadOnly Property StreetAddress As String
+            Get
+                Return RecordFormat.StreetAddress(address1, address2)
+            End Get
+        End Property
+
+        Public ReadOnly Property AddressBlock As String
+            Get
+                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
+            End Get
+        End Property
+
+        Public ReadOnly Property CityStateZip As String
+            Get
+                Return RecordFormat.CityStateZip(city, state, zip)
+            End Get
+        End Property
+
+        Public Shared Function GetPeople(ByVal caseIndex As Integer) As ArrayList
+            Return LoadRecords(Of Person)("cReference=@p0", caseIndex)
+        End Function
+
+        Public Sub Save()
+            SaveRecord(Me)
+        End Sub
+
+        Public Sub Delete()
+            DeleteRecord(Me)
+        End Sub
+
+        Public Overrides Function ToString() As String
+            Return fml
+        End Function
+
+    End Class
+
+End Namespace
