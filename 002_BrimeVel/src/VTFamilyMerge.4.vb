@@ -181,7 +181,7 @@ Partial Module VTFamilyMerge
                         ' A form field given this code must be a checkbox, since the cast to
                         ' FormCheckBoxData throws InvalidCastException for any other form-field
                         ' kind. Non-form fields get an "X" written by name instead.
-                        If thisField.FieldType = FieldType.Form Then
+                        If thisField.FieldType = GemBox.Document.FieldType.FormCheckBox Then
                             CType(thisField.FormData, FormCheckBoxData).Value = True
                         Else
                             MergeUtils.FillField(thisField.FormData.Name, "X")
@@ -191,7 +191,7 @@ Partial Module VTFamilyMerge
                     ' Mirrors CMCK but matches gender "0". A value that is neither "0" nor "1"
                     ' checks neither box.
                     If .gender = "0" Then
-                        If thisField.FieldType = FieldType.Form Then
+                        If thisField.FieldType = GemBox.Document.FieldType.FormCheckBox Then
                             CType(thisField.FormData, FormCheckBoxData).Value = True
                         Else
                             MergeUtils.FillField(thisField.FormData.Name, "X")
@@ -209,7 +209,7 @@ Partial Module VTFamilyMerge
                     ' Checked only when CommonBirth is true. When it is false the box keeps
                     ' whatever state the template has.
                     If .CommonBirth Then
-                        If thisField.FieldType = FieldType.Form Then
+                        If thisField.FieldType = GemBox.Document.FieldType.FormCheckBox Then
                             CType(thisField.FormData, FormCheckBoxData).Value = True
                         Else
                             MergeUtils.FillField(thisField.FormData.Name, "X")

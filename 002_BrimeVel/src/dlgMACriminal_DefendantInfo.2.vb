@@ -204,7 +204,7 @@ Partial Public Class dlgMACriminal_DefendantInfo
         m_currentParty.mRef = CStr(m_mother.id)
     End Sub
 
-    Private Sub DeleteMother()
+    Private Sub DeleteMother() Handles SimpleButton1.Click
         'Confirm
         Using dlg As New dlgConfirmDelete
             If dlg.ShowDialog = Windows.Forms.DialogResult.Yes Then
@@ -271,7 +271,7 @@ Partial Public Class dlgMACriminal_DefendantInfo
         m_currentParty.fRef = CStr(m_father.id)
     End Sub
 
-    Private Sub DeleteFather()
+    Private Sub DeleteFather() Handles SimpleButton2.Click
         'Confirm
         Using dlg As New dlgConfirmDelete
             If dlg.ShowDialog = Windows.Forms.DialogResult.Yes Then

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports BranoBexDB
 Imports System.Net
+Imports DevExpress.XtraEditors
 
 Partial Friend Class frmMain
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm

@@ -56,14 +56,12 @@ Namespace DevExpress.Utils
         Public Property UseFont As Boolean
         Public Property UseImage As Boolean
         Public Property UseBackColor As Boolean
-        Public Property UseForeColor As Boolean
         Public Property UseTextOptions As Boolean
     End Class
 
     Public Class TextOptions
         Public Property WordWrap As WordWrap = WordWrap.Default
         Public Property VAlignment As VertAlignment = VertAlignment.Default
-        Public Property HAlignment As HorzAlignment = HorzAlignment.Default
     End Class
 
     ''' <summary>Look of a control or part of one. Values are stored; owners may apply them and listen to Changed.</summary>
@@ -131,18 +129,13 @@ Namespace DevExpress.Utils
         Public Property FormatType As FormatType = FormatType.None
     End Class
 
+    ''' <summary>A key combination for an editor button; stored only.</summary>
     Public Class KeyShortcut
         Private ReadOnly _key As Keys
 
         Public Sub New(key As Keys)
             _key = key
         End Sub
-
-        Public ReadOnly Property Key As Keys
-            Get
-                Return _key
-            End Get
-        End Property
     End Class
 
     Public Structure PointFloat

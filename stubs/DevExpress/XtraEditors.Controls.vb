@@ -344,9 +344,6 @@ Namespace DevExpress.XtraEditors.Controls
 
         Friend Event CheckStateChanged As EventHandler
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(value As Object)
             _value = value
         End Sub
@@ -458,32 +455,9 @@ Namespace DevExpress.XtraEditors.Controls
         Public Sub AddRange(items As Object())
             _list.AddRange(items)
         End Sub
-
-        Public Sub Add(item As Object)
-            _list.Add(item)
-        End Sub
-
-        Public Sub Clear()
-            _list.Clear()
-        End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _list.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As Object
-            Get
-                Return _list(index)
-            End Get
-        End Property
     End Class
 
     Public Class RadioGroupItem
-        Public Sub New()
-        End Sub
-
         Public Sub New(value As Object, description As String)
             Me.Value = value
             Me.Description = description

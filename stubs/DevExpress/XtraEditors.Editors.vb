@@ -146,6 +146,12 @@ Namespace DevExpress.XtraEditors
             RefreshButtons()
         End Sub
 
+        ' Focus given to the editor goes to the control that shows the value.
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            If _inner IsNot Nothing AndAlso _inner.CanFocus Then _inner.Focus()
+        End Sub
+
         Private Sub ApplyAppearance()
             If _properties.Appearance.Font IsNot Nothing Then Font = _properties.Appearance.Font
         End Sub
@@ -823,8 +829,6 @@ Namespace DevExpress.XtraEditors
         Private ReadOnly _radios As New List(Of RadioButton)
         Private _selectedIndex As Integer = -1
 
-        Public Event SelectedIndexChanged As EventHandler
-
         Public Sub New()
             AddHandler _properties.PropertiesChanged, Sub(s, e) RebuildButtons()
             AddHandler _properties.Appearance.Changed, Sub(s, e) ApplyAppearance()
@@ -847,7 +851,6 @@ Namespace DevExpress.XtraEditors
                 For i = 0 To _radios.Count - 1
                     _radios(i).Checked = (i = value)
                 Next
-                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End Set
         End Property
 

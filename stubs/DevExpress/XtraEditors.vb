@@ -158,10 +158,6 @@ Namespace DevExpress.XtraEditors
             Return _dialog.ShowDialog()
         End Function
 
-        Public Function ShowDialog(owner As IWin32Window) As DialogResult
-            Return _dialog.ShowDialog(owner)
-        End Function
-
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing Then _dialog.Dispose()
             MyBase.Dispose(disposing)
@@ -239,10 +235,6 @@ Namespace DevExpress.XtraEditors
 
         Public Function ShowDialog() As DialogResult
             Return _dialog.ShowDialog()
-        End Function
-
-        Public Function ShowDialog(owner As IWin32Window) As DialogResult
-            Return _dialog.ShowDialog(owner)
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)

@@ -161,7 +161,12 @@ Namespace DevExpress.XtraTabbedMdi
             UpdateStrip()
         End Sub
 
+        ' The active child fills the MDI area.
         Private Sub Parent_MdiChildActivate(sender As Object, e As EventArgs)
+            Dim active = _mdiParent.ActiveMdiChild
+            If active IsNot Nothing AndAlso active.WindowState <> FormWindowState.Maximized Then
+                active.WindowState = FormWindowState.Maximized
+            End If
             UpdateStrip()
         End Sub
 

@@ -205,6 +205,7 @@ Namespace DevExpress.XtraWizard
 
         Private Const HeaderHeight As Integer = 64
         Private Const FooterHeight As Integer = 48
+        Private Const PageMargin As Integer = 12
 
         Private ReadOnly _pages As WizardPageCollection
         Private ReadOnly _appearance As New WizardAppearanceCollection()
@@ -431,7 +432,7 @@ Namespace DevExpress.XtraWizard
             _footer.SetBounds(0, Math.Max(HeaderHeight, h - FooterHeight), w, FooterHeight)
             For Each c As Control In Controls
                 If TypeOf c Is BaseWizardPage Then
-                    c.SetBounds(0, HeaderHeight, w, Math.Max(0, h - HeaderHeight - FooterHeight))
+                    c.SetBounds(PageMargin, HeaderHeight + PageMargin \ 2, Math.Max(0, w - 2 * PageMargin), Math.Max(0, h - HeaderHeight - FooterHeight - PageMargin))
                 End If
             Next
         End Sub
@@ -474,6 +475,8 @@ Namespace DevExpress.XtraWizard
             Dim form = FindForm()
             If UseCancelButton AndAlso form IsNot Nothing AndAlso form.CancelButton Is Nothing Then
                 form.CancelButton = _btnCancel
+                ' Mono gives a form's CancelButton DialogResult Cancel, which would close the form before CancelClick.
+                _btnCancel.DialogResult = DialogResult.None
             End If
         End Sub
 

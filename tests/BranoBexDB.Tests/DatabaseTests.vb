@@ -167,6 +167,31 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub InstalledModule_ReplacesTheAreasDocuments_AndKeepsItsFavorite()
+        Dim moduleFile As String = IO.Path.Combine(m_folder, "MA Divorce.mdb")
+        Using conn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & moduleFile),
+              cmd As New Mono.Data.Sqlite.SqliteCommand("CREATE TABLE DocumentInfo (state TEXT, aop TEXT, formType TEXT, documentFileName TEXT, fileType TEXT, pc INTEGER, message TEXT, showMessage INTEGER);" &
+                  "INSERT INTO DocumentInfo VALUES ('MA','Divorce','Pleadings','Complaint','docx',1,'Sign it',1), ('MA','Divorce','Letters','Retainer','docx',0,'',0)", conn)
+            conn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim old As New Document With {.state = "MA", .aop = "Divorce", .formType = "Pleadings", .documentFileName = "Complaint", .fileType = "docx"}
+        old.SaveAsNew()
+        Call New Document With {.state = "MA", .aop = "Divorce", .formType = "Letters", .documentFileName = "Obsolete", .fileType = "docx"}.SaveAsNew()
+        FavoriteDocs.SaveToFavorites(old)
+
+        ' dlgInstallModules: Utilities.InstallModule (a Friend module of the program)
+        Type.GetType("BrimeVel.Utilities, BrimeVel", True).GetMethod("InstallModule", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(Nothing, {moduleFile, Nothing})
+
+        Dim names As New List(Of String)
+        For Each d As Document In Document.GetDocuments("MA", "Divorce", "")
+            names.Add(d.documentFileName)
+        Next
+        Assert.Equal({"Complaint", "Retainer"}, names)
+        Assert.Equal("Sign it", DirectCast(Assert.Single(FavoriteDocs.GetFavorites("MA", "Divorce")), Document).message)
+    End Sub
+
+    <Fact>
     Public Sub FavoritesAndUserTemplates_LiveOutsideTheDatabase()
         Dim doc As New Document With {.state = "MA", .aop = "Divorce", .formType = "Letters", .documentFileName = "Retainer", .fileType = "docx"}
         FavoriteDocs.SaveToFavorites(doc)

@@ -77,6 +77,9 @@ Namespace GemBox.Document
                 copy.Position = 0
                 Using saved As WordprocessingDocument = WordprocessingDocument.Open(copy, True)
                     If saved.DocumentType <> kind Then saved.ChangeDocumentType(kind)
+                    ' A .docx or .dotx holding macros is refused by Word.
+                    Dim vba As VbaProjectPart = saved.MainDocumentPart.VbaProjectPart
+                    If vba IsNot Nothing AndAlso (kind = WordprocessingDocumentType.Document OrElse kind = WordprocessingDocumentType.Template) Then saved.MainDocumentPart.DeletePart(vba)
                 End Using
                 File.WriteAllBytes(path, copy.ToArray())
             End Using
@@ -160,46 +163,43 @@ Namespace GemBox.Document
         ''' The whole fields under roots in document order (a field before the fields nested in it),
         ''' with their parts and instruction read afresh. Kept fields keep their identity.
         ''' </summary>
-        Friend Function ScanFields(roots As IEnumerable(Of OpenXmlElement), Optional keep As Boolean = True) As List(Of Field)
+        Friend Function ScanFields(roots As IEnumerable(Of OpenXmlElement)) As List(Of Field)
+            Return roots.SelectMany(Function(root) ScanRuns(RunsOf(root), True)).ToList()
+        End Function
+
+        ''' <summary>The whole fields made of these runs, in document order; new wrappers unless kept.</summary>
+        Friend Function ScanRuns(runs As IEnumerable(Of OpenXmlElement), keep As Boolean) As List(Of Field)
             Dim result As New List(Of Field)
-            For Each root As OpenXmlElement In roots
-                Dim open As New Stack(Of Field)
-                For Each r As OpenXmlElement In RunsOf(root)
-                    For Each c As OpenXmlElement In r.ChildElements
-                        If IsW(c, "fldChar") Then
-                            Select Case AttrVal(c, "fldCharType")
-                                Case "begin"
-                                    Dim f As Field = If(keep, GetField(r), New Field(Me, r))
-                                    f.SepRun = Nothing
-                                    f.EndRun = Nothing
-                                    f.Instruction = ""
-                                    f.Nested = open.Count > 0
-                                    open.Push(f)
-                                    result.Add(f)
-                                Case "separate"
-                                    If open.Count > 0 AndAlso open.Peek().SepRun Is Nothing Then open.Peek().SepRun = r
-                                Case "end"
-                                    If open.Count > 0 Then open.Pop().EndRun = r
-                            End Select
-                        ElseIf IsW(c, "instrText") Then
-                            If open.Count > 0 AndAlso open.Peek().SepRun Is Nothing Then open.Peek().Instruction &= c.InnerText
-                        End If
-                    Next
+            Dim open As New Stack(Of Field)
+            For Each r As OpenXmlElement In runs
+                For Each c As OpenXmlElement In r.ChildElements
+                    If IsW(c, "fldChar") Then
+                        Select Case AttrVal(c, "fldCharType")
+                            Case "begin"
+                                Dim f As Field = If(keep, GetField(r), New Field(Me, r))
+                                f.SepRun = Nothing
+                                f.EndRun = Nothing
+                                f.Instruction = ""
+                                f.Nested = open.Count > 0
+                                open.Push(f)
+                                result.Add(f)
+                            Case "separate"
+                                If open.Count > 0 AndAlso open.Peek().SepRun Is Nothing Then open.Peek().SepRun = r
+                            Case "end"
+                                If open.Count > 0 Then open.Pop().EndRun = r
+                        End Select
+                    ElseIf IsW(c, "instrText") Then
+                        If open.Count > 0 AndAlso open.Peek().SepRun Is Nothing Then open.Peek().Instruction &= c.InnerText
+                    End If
                 Next
             Next
             Return result.Where(Function(f) f.EndRun IsNot Nothing).ToList()
         End Function
 
-        ''' <summary>Fields (in document order) or paragraphs of the body, headers, footers and notes.</summary>
+        ''' <summary>The fields of the body, headers, footers and notes, in document order (a list taken now).</summary>
         Public Function GetChildElements(recursive As Boolean, elementType As ElementType) As IEnumerable(Of Element)
-            Select Case elementType
-                Case ElementType.Field
-                    Return ScanFields(StoryRoots()).Cast(Of Element)().ToList()
-                Case ElementType.Paragraph
-                    Return StoryRoots().SelectMany(Function(root) root.Descendants().Where(Function(e) IsW(e, "p"))) _
-                        .Select(Function(p) CType(New Paragraph(Me, p), Element)).ToList()
-            End Select
-            Throw New NotSupportedException("Elements of type " & elementType.ToString() & " are not listed.")
+            If elementType <> ElementType.Field Then Throw New NotSupportedException("Only fields are listed.")
+            Return ScanFields(StoryRoots()).Cast(Of Element)().ToList()
         End Function
 
         Public ReadOnly Property MailMerge As MailMerging.MailMerge

@@ -222,35 +222,24 @@ Namespace GemBox.Document
             Dim list As List(Of KeyValuePair(Of Element, OpenXmlElement)) = Items()
             For i As Integer = 0 To list.Count - 1
                 If list(i).Key Is element Then Return i
-                If TypeOf element Is Run AndAlso list(i).Value Is DirectCast(element, Run).m_element Then Return i
             Next
             Return -1
         End Function
 
-        ''' <summary>Puts a new field (or run) before the inline at index, or last when index is the count.</summary>
+        ''' <summary>Puts a new field before the inline at index, or last when index is the count.</summary>
         Public Sub Insert(index As Integer, element As Element)
             Dim list As List(Of KeyValuePair(Of Element, OpenXmlElement)) = Items()
             If index < 0 OrElse index > list.Count Then Throw New ArgumentOutOfRangeException(NameOf(index))
-            Dim nodes As List(Of OpenXmlElement)
-            If TypeOf element Is Field Then
-                nodes = DirectCast(element, Field).TakeNodes()
-            ElseIf TypeOf element Is Run AndAlso DirectCast(element, Run).m_element IsNot Nothing AndAlso DirectCast(element, Run).m_element.Parent Is Nothing Then
-                nodes = New List(Of OpenXmlElement) From {DirectCast(element, Run).m_element}
-            Else
-                Throw New NotSupportedException("Only new fields and runs can be inserted.")
-            End If
-            For Each n As OpenXmlElement In nodes
+            If Not TypeOf element Is Field Then Throw New NotSupportedException("Only new fields can be inserted.")
+            For Each n As OpenXmlElement In DirectCast(element, Field).TakeNodes()
                 If index < list.Count Then list(index).Value.InsertBeforeSelf(n) Else m_container.AppendChild(n)
             Next
         End Sub
 
+        ''' <summary>Removes a field of this collection.</summary>
         Public Function Remove(element As Element) As Boolean
-            If IndexOf(element) < 0 Then Return False
-            If TypeOf element Is Field Then
-                DirectCast(element, Field).RemoveFromTree()
-            Else
-                DirectCast(element, Run).m_element.Remove()
-            End If
+            If Not TypeOf element Is Field OrElse IndexOf(element) < 0 Then Return False
+            DirectCast(element, Field).RemoveFromTree()
             Return True
         End Function
     End Class
@@ -279,21 +268,14 @@ Namespace GemBox.Document
             m_document = document
         End Sub
 
-        ''' <summary>Replaces the content with text (Chr(11) and CR LF become line breaks).</summary>
+        ''' <summary>Replaces a field's result or a bookmark's content with text (Chr(11) and CR LF become line breaks).</summary>
         Public Function LoadText(text As String) As ContentRange
             If m_field IsNot Nothing Then
                 m_field.SetResultText(text)
             ElseIf m_bookmarkStart IsNot Nothing Then
                 LoadBookmarkText(text)
-            ElseIf IsW(m_block, "p") Then
-                For Each c As OpenXmlElement In m_block.ChildElements.ToList()
-                    If Not IsW(c, "pPr") Then c.Remove()
-                Next
-                For Each r As OpenXmlElement In TextRuns(text, Nothing)
-                    m_block.AppendChild(r)
-                Next
             Else
-                Throw New NotSupportedException("Text can be loaded into a field, a bookmark or a paragraph.")
+                Throw New NotSupportedException("Text can be loaded into a field or a bookmark.")
             End If
             Return Me
         End Function

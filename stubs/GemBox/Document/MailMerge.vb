@@ -30,23 +30,27 @@ Namespace GemBox.Document.MailMerging
                 Next
             End If
             For Each root As OpenXmlElement In m_document.StoryRoots()
-                Do
+                ' Each pass merges the first range left, so there are at most as many passes as start markers.
+                Dim passes As Integer = m_document.ScanFields({root}).Where(Function(f) IsMarker(f, "RangeStart:" & rangeName)).Count()
+                For pass As Integer = 1 To passes
                     Dim rangeStart As Field = Nothing, rangeEnd As Field = Nothing
                     For Each f As Field In m_document.ScanFields({root})
-                        If f.FieldType <> FieldType.MergeField Then Continue For
-                        Dim name As String = MergeFieldName(f)
                         If rangeStart Is Nothing Then
-                            If String.Equals(name, "RangeStart:" & rangeName, StringComparison.OrdinalIgnoreCase) Then rangeStart = f
-                        ElseIf String.Equals(name, "RangeEnd:" & rangeName, StringComparison.OrdinalIgnoreCase) Then
+                            If IsMarker(f, "RangeStart:" & rangeName) Then rangeStart = f
+                        ElseIf IsMarker(f, "RangeEnd:" & rangeName) Then
                             rangeEnd = f
                             Exit For
                         End If
                     Next
-                    If rangeStart Is Nothing OrElse rangeEnd Is Nothing Then Exit Do
+                    If rangeStart Is Nothing OrElse rangeEnd Is Nothing Then Exit For
                     Repeat(rangeStart, rangeEnd, items, rangeName)
-                Loop
+                Next
             Next
         End Sub
+
+        Private Shared Function IsMarker(f As Field, name As String) As Boolean
+            Return f.FieldType = FieldType.MergeField AndAlso String.Equals(MergeFieldName(f), name, StringComparison.OrdinalIgnoreCase)
+        End Function
 
         Private Shared Function MergeFieldName(f As Field) As String
             Dim words As List(Of String) = Tokenize(f.Instruction)
@@ -74,7 +78,9 @@ Namespace GemBox.Document.MailMerging
                 rangeStart.RemoveFromTree()
                 Return
             End If
+            ' All copies are placed first: filling one removes its markers, which may be its last node.
             Dim anchor As OpenXmlElement = unit.Last()
+            Dim copiesPerItem As New List(Of List(Of OpenXmlElement))
             For Each item As Object In items
                 Dim copies As New List(Of OpenXmlElement)
                 For Each node As OpenXmlElement In unit
@@ -83,7 +89,10 @@ Namespace GemBox.Document.MailMerging
                     anchor = copy
                     copies.Add(copy)
                 Next
-                Fill(copies, item, rangeName)
+                copiesPerItem.Add(copies)
+            Next
+            For i As Integer = 0 To items.Count - 1
+                Fill(copiesPerItem(i), items(i), rangeName)
             Next
             For Each node As OpenXmlElement In unit
                 node.Remove()
@@ -97,7 +106,7 @@ Namespace GemBox.Document.MailMerging
                     mark.Remove()
                 Next
             Next
-            Dim fields As List(Of Field) = m_document.ScanFields(copies.Where(Function(c) c.Parent IsNot Nothing), False)
+            Dim fields As List(Of Field) = m_document.ScanRuns(copies.SelectMany(Function(c) RunsOf(c)).ToList(), False)
             For i As Integer = fields.Count - 1 To 0 Step -1
                 Dim f As Field = fields(i)
                 If f.FieldType <> FieldType.MergeField Then Continue For

@@ -79,6 +79,9 @@ Namespace GemBox.Spreadsheet
                 copy.Position = 0
                 Using saved As SpreadsheetDocument = SpreadsheetDocument.Open(copy, True)
                     If saved.DocumentType <> kind Then saved.ChangeDocumentType(kind)
+                    ' An .xlsx or .xltx holding macros is refused by Excel.
+                    Dim vba As VbaProjectPart = saved.WorkbookPart.VbaProjectPart
+                    If vba IsNot Nothing AndAlso (kind = SpreadsheetDocumentType.Workbook OrElse kind = SpreadsheetDocumentType.Template) Then saved.WorkbookPart.DeletePart(vba)
                 End Using
                 File.WriteAllBytes(path, copy.ToArray())
             End Using
