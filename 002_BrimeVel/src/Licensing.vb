@@ -51,56 +51,58 @@ Module Licensing
     End Function
 
     ''' <summary>
-    ''' Activates the license number given as the argument (String or Integer).
+    ''' Asks the server to activate the license number given as the argument (String or Integer);
+    ''' the result is the number if it was activated, 0 if not.
     ''' </summary>
     Private Sub activationWorker_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles activationWorker.DoWork
-        Try
-            Dim licenseNumber As Integer = CInt(e.Argument)
-            If AskLicenseServer("activate.php", licenseNumber) Then
-                File.WriteAllText(Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "sz.dat"), CStr(licenseNumber) & vbCrLf)
-                My.Settings.LicenseNumber = licenseNumber
-                My.Settings.Activated = True
-                My.Settings.Save()
-                validproduct = True
-                e.Result = ActivationResult.Success
-            Else
-                My.Application.Log.WriteEntry("License server denied activation of license " & CStr(licenseNumber))
-                e.Result = ActivationResult.Denied
-            End If
-        Catch ex As Exception
-            My.Application.Log.WriteEntry("Error activating license")
-            My.Application.Log.WriteException(ex)
-            e.Result = ActivationResult.Failure
-        End Try
-    End Sub
-
-    Private Sub activationWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles activationWorker.RunWorkerCompleted
-        RaiseEvent ActivationComplete(CType(e.Result, ActivationResult))
+        Dim licenseNumber As Integer = CInt(e.Argument)
+        e.Result = If(AskLicenseServer("activate.php", licenseNumber), licenseNumber, 0)
     End Sub
 
     ''' <summary>
-    ''' Checks the saved license number again and sets validproduct from the answer.
+    ''' Records an activated license where CheckLicenseStatus reads it, and reports the result.
     ''' </summary>
-    Private Sub validationWorker_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles validationWorker.DoWork
-        Dim wasValid As Boolean = validproduct
-        Try
-            validproduct = AskLicenseServer("validate.php", My.Settings.LicenseNumber)
-        Catch ex As Exception
-            My.Application.Log.WriteEntry("Error validating license")
-            My.Application.Log.WriteException(ex)
-            validproduct = False
-        End Try
-        If Not validproduct Then
-            e.Result = ValidationResult.Invalid
-        ElseIf wasValid Then
-            e.Result = ValidationResult.Valid
+    Private Sub activationWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles activationWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            My.Application.Log.WriteEntry("Error activating license")
+            My.Application.Log.WriteException(e.Error)
+            RaiseEvent ActivationComplete(ActivationResult.Failure)
+        ElseIf CInt(e.Result) = 0 Then
+            RaiseEvent ActivationComplete(ActivationResult.Denied)
         Else
-            e.Result = ValidationResult.Revalidated
+            File.WriteAllText(Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "sz.dat"), CStr(e.Result) & vbCrLf)
+            My.Settings.LicenseNumber = CInt(e.Result)
+            My.Settings.Activated = True
+            My.Settings.Save()
+            validproduct = True
+            RaiseEvent ActivationComplete(ActivationResult.Success)
         End If
     End Sub
 
+    ''' <summary>
+    ''' Asks the server whether the saved license number is still valid.
+    ''' </summary>
+    Private Sub validationWorker_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles validationWorker.DoWork
+        e.Result = AskLicenseServer("validate.php", My.Settings.LicenseNumber)
+    End Sub
+
+    ''' <summary>
+    ''' Sets validproduct from the answer (no answer counts as invalid) and reports the result.
+    ''' </summary>
     Private Sub validationWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles validationWorker.RunWorkerCompleted
-        RaiseEvent ValidationComplete(CType(e.Result, ValidationResult))
+        Dim wasValid As Boolean = validproduct
+        If e.Error IsNot Nothing Then
+            My.Application.Log.WriteEntry("Error validating license")
+            My.Application.Log.WriteException(e.Error)
+        End If
+        validproduct = e.Error Is Nothing AndAlso CBool(e.Result)
+        If Not validproduct Then
+            RaiseEvent ValidationComplete(ValidationResult.Invalid)
+        ElseIf wasValid Then
+            RaiseEvent ValidationComplete(ValidationResult.Valid)
+        Else
+            RaiseEvent ValidationComplete(ValidationResult.Revalidated)
+        End If
     End Sub
 
 End Module

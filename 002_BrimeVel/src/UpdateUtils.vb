@@ -27,7 +27,7 @@ Module UpdateUtils
                 If e.Cancel Then Return myLocalFiles
 
                 If foundFile.Length > 0 Then
-                    Dim myFileName As String = foundFile.FullName.Replace(My.Settings.DocumentsPath, String.Empty)
+                    Dim myFileName As String = foundFile.FullName.Replace(IO.Path.GetFullPath(My.Settings.DocumentsPath), String.Empty).Replace(IO.Path.DirectorySeparatorChar, "\"c)
                     myLocalFiles.Add(myFileName, foundFile.LastWriteTime)
                 End If
             Next

@@ -244,6 +244,7 @@ Partial Public Class frmMACorporate
                     ' if we are using the default folder for the case, and the case index is valid, create the directory
                     CreateDefaultCaseFolder()
                 End If
+                m_cancelClicked = True
 
             Else
                 ' else cancel

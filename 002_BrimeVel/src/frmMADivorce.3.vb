@@ -301,6 +301,7 @@ Partial Public Class frmMADivorce
                 End Try
                 ' Index 0 means the case row was never saved, so no folder is created for it.
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
+                m_cancelClicked = True
             Else
                 e.Cancel = True
             End If

@@ -484,6 +484,7 @@ Public Class frmMAGenLit
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
                 End If
+                m_cancelClicked = True
             Else
                 e.Cancel = True
             End If

@@ -399,6 +399,7 @@ Partial Public Class frmMAPI
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
                 End If
+                m_cancelClicked = True
             Else
                 ' Any answer other than Yes or No keeps the wizard open.
                 e.Cancel = True

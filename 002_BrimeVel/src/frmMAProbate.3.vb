@@ -173,6 +173,7 @@ Partial Public Class frmMAProbate
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
                 End If
+                m_cancelClicked = True
             Else
                 e.Cancel = True
             End If

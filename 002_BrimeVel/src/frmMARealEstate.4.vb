@@ -53,6 +53,7 @@ Partial Public Class frmMARealEstate
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
                 End If
+                m_cancelClicked = True
 
             Else
                 ' Any result other than Yes or No keeps the wizard open.

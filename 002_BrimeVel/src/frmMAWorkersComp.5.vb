@@ -218,6 +218,7 @@ Partial Public Class frmMAWorkersComp
 
                 ' Create a default case folder, if requested and possible.
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
+                m_cancelClicked = True
 
             Else ' User hit cancel.
 

@@ -365,6 +365,7 @@ Partial Public Class frmMEDivorce
                     ' An index of 0 means the case has no saved number. The default folder is
                     ' named after the index, so it is skipped.
                     If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
+                    m_cancelClicked = True
                 Case Else
                     e.Cancel = True
                     Exit Sub

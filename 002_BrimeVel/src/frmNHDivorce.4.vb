@@ -292,6 +292,7 @@ Partial Public Class frmNHDivorce
 
                 'create the default case folder if selected and granted an index
                 If Me.optDefaultCaseFolder.Checked And m_case.index <> 0 Then Me.CreateDefaultCaseFolder()
+                m_cancelClicked = True
 
             Else
 

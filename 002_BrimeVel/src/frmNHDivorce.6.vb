@@ -330,9 +330,9 @@ Partial Public Class frmNHDivorce
 #Region "Swap Parties"
 
     ''' <summary>
-    ''' Both swap buttons do the same thing. The swap saves the parties and the case at once.
+    ''' All three swap buttons do the same thing. The swap saves the parties and the case at once.
     ''' </summary>
-    Private Sub btnSwapParties_Click(sender As Object, e As EventArgs) Handles btnSwapRespondent.Click, btnSwapPetitioner.Click
+    Private Sub btnSwapParties_Click(sender As Object, e As EventArgs) Handles btnSwapRespondent.Click, btnSwapPetitioner.Click, SimpleButton1.Click
         Utilities.LogUXEvent(MethodInfo.GetCurrentMethod.Name, Me.Name)
         SwapParties()
     End Sub

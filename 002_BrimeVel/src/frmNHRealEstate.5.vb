@@ -43,6 +43,7 @@ Partial Public Class frmNHRealEstate
                 ' folder option is unchecked. The index is part of the folder path, so a zero
                 ' index creates no folder.
                 If (optDefaultCaseFolder.Checked And (m_case.index <> 0)) Then Me.CreateDefaultCaseFolder()
+                m_cancelClicked = True
             Else
                 ' Any other result keeps the wizard open.
                 e.Cancel = True

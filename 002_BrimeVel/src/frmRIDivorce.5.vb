@@ -101,8 +101,8 @@ Partial Public Class frmRIDivorce
                     My.Application.Log.WriteException(ex)
                     XtraMessageBox.Show("There was a problem deleting the temporarily saved information for this case:" & vbNewLine & vbNewLine & ex.Message, "Error Deleting Temporary Objects", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
-                ' The flag is set on discard, on a confirmed exit and on Finish. It is not set
-                ' after a Yes save, a refusal or a cancelled prompt.
+                ' The flag is set on discard, on a Yes save, on a confirmed exit and on Finish.
+                ' It is not set after a refusal or a cancelled prompt.
                 m_cancelClicked = True
             ElseIf result = Windows.Forms.DialogResult.Yes Then
                 Try
@@ -113,6 +113,7 @@ Partial Public Class frmRIDivorce
                 ' A zero index is never used as a folder name, so no default folder is made for
                 ' it. And evaluates both sides, unlike AndAlso.
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
+                m_cancelClicked = True
             Else
                 ' Any result other than Yes or No keeps the wizard open.
                 e.Cancel = True

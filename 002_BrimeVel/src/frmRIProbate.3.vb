@@ -258,6 +258,7 @@ Partial Public Class frmRIProbate
                 'create a default folder for the case
                 CreateDefaultCaseFolder()
             End If
+            m_cancelClicked = True
         Else
             ' Closing the confirmation dialog any other way keeps the wizard open.
             e.Cancel = True

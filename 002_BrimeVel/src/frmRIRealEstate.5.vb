@@ -48,6 +48,7 @@ Partial Public Class frmRIRealEstate
                 ' The index is the last segment of the default folder path, so no folder is made
                 ' while it is 0. This check runs even if SaveCase threw.
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
+                m_cancelClicked = True
             Else
                 e.Cancel = True
             End If

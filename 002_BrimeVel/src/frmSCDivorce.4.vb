@@ -502,6 +502,7 @@ Partial Public Class frmSCDivorce
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
                 End If
+                m_cancelClicked = True
             Else
                 ' Any other answer from the dialog keeps the wizard open.
                 e.Cancel = True

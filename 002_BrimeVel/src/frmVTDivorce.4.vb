@@ -405,6 +405,7 @@ Partial Public Class frmVTDivorce
                 If Me.optDefaultCaseFolder.Checked And Me.m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
                 End If
+                m_cancelClicked = True
             Else
                 ' Any other dialog result keeps the wizard open.
                 e.Cancel = True

@@ -49,6 +49,7 @@ Partial Public Class frmVTRealEstate
 					' and not rethrown.
 					CreateDefaultCaseFolder()
 				End If
+				m_cancelClicked = True
 
 			Else
 				' Any other answer, such as closing the confirm dialog, keeps the wizard open.

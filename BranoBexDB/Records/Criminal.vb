@@ -146,7 +146,7 @@ Namespace BranoBexDB.Criminal.MA
         Public Property workPhone As String = String.Empty
         Public Property zip As String = String.Empty
         <NotStored()> Public Property hasChanged As Boolean
-        <NotStored()> Public Property pSelected As Boolean
+        Public Property pSelected As Boolean
 
         Public ReadOnly Property nameFML As String
             Get

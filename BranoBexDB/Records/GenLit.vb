@@ -96,7 +96,7 @@ Namespace BranoBexDB.GenLit.MA
         Public Property stateFull As String = String.Empty
         Public Property taxID As String = String.Empty
         Public Property zip As String = String.Empty
-        <NotStored()> Public Property glSelected As Boolean
+        Public Property glSelected As Boolean
         <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property lfm As String

@@ -104,7 +104,7 @@ Namespace BranoBexDB.PersonalInjury.MA
         Public Property state As String = String.Empty
         Public Property stateFull As String = String.Empty
         Public Property zip As String = String.Empty
-        <NotStored()> Public Property pSelected As Boolean
+        Public Property pSelected As Boolean
         <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property lfm As String

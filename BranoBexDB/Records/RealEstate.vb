@@ -192,7 +192,7 @@ Namespace BranoBexDB.RealEstate.Common
         Public Property stateFull As String = String.Empty
         Public Property taxID As String = String.Empty
         Public Property zip As String = String.Empty
-        <NotStored()> Public Property reSelected As Boolean
+        Public Property reSelected As Boolean
         <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property fml As String

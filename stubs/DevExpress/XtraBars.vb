@@ -72,23 +72,14 @@ Namespace DevExpress.XtraBars
         Inherits EventArgs
 
         Private ReadOnly _item As BarItem
-        Private ReadOnly _link As BarItemLink
 
-        Public Sub New(item As BarItem, link As BarItemLink)
+        Public Sub New(item As BarItem)
             _item = item
-            _link = link
         End Sub
 
         Public ReadOnly Property Item As BarItem
             Get
                 Return _item
-            End Get
-        End Property
-
-        ''' <summary>The link that was clicked; Nothing when the click came from code.</summary>
-        Public ReadOnly Property Link As BarItemLink
-            Get
-                Return _link
             End Get
         End Property
     End Class
@@ -245,15 +236,15 @@ Namespace DevExpress.XtraBars
 
         ''' <summary>Clicks the item as a user would (a check button changes Down first).</summary>
         Public Sub PerformClick()
-            OnClick(Nothing)
+            OnClick()
         End Sub
 
-        Friend Overridable Sub OnClick(link As BarItemLink)
-            RaiseItemClick(link)
+        Friend Overridable Sub OnClick()
+            RaiseItemClick()
         End Sub
 
-        Protected Sub RaiseItemClick(link As BarItemLink)
-            RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me, link))
+        Protected Sub RaiseItemClick()
+            RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me))
         End Sub
 
         Friend Overridable Function CreateLink() As BarItemLink
@@ -287,7 +278,7 @@ Namespace DevExpress.XtraBars
             Else
                 v = New ToolStripButton()
             End If
-            AddHandler v.Click, Sub(s, e) OnClick(link)
+            AddHandler v.Click, Sub(s, e) OnClick()
             Return v
         End Function
 
@@ -389,22 +380,22 @@ Namespace DevExpress.XtraBars
                 Return _down
             End Get
             Set(value As Boolean)
-                SetDown(value, Nothing)
+                SetDown(value)
             End Set
         End Property
 
-        Private Sub SetDown(value As Boolean, link As BarItemLink)
+        Private Sub SetDown(value As Boolean)
             If value = _down Then Return
             _down = value
             RefreshVisuals()
-            RaiseEvent DownChanged(Me, New ItemClickEventArgs(Me, link))
+            RaiseEvent DownChanged(Me, New ItemClickEventArgs(Me))
         End Sub
 
-        Friend Overrides Sub OnClick(link As BarItemLink)
+        Friend Overrides Sub OnClick()
             If _buttonStyle = BarButtonStyle.Check Then
-                SetDown(Not _down, link)
+                SetDown(Not _down)
             End If
-            RaiseItemClick(link)
+            RaiseItemClick()
         End Sub
 
         Friend Overrides Function CreateLink() As BarItemLink
@@ -420,7 +411,7 @@ Namespace DevExpress.XtraBars
                     d = New ToolStripDropDownButton()
                 Else
                     Dim split As New ToolStripSplitButton()
-                    AddHandler split.ButtonClick, Sub(s, e) OnClick(link)
+                    AddHandler split.ButtonClick, Sub(s, e) OnClick()
                     d = split
                 End If
                 BindDropDown(d, _dropDownControl.ItemLinks)
@@ -490,7 +481,7 @@ Namespace DevExpress.XtraBars
         Friend Overrides Function CreateVisualCore(link As BarItemLink, kind As LinkHostKind) As ToolStripItem
             If kind = LinkHostKind.Menu Then Return MyBase.CreateVisualCore(link, kind)
             Dim label As New ToolStripLabel()
-            AddHandler label.Click, Sub(s, e) OnClick(link)
+            AddHandler label.Click, Sub(s, e) OnClick()
             Return label
         End Function
     End Class
@@ -547,11 +538,14 @@ Namespace DevExpress.XtraBars
         End Function
 
         Friend Overrides Sub UpdateVisual(v As ToolStripItem)
+            Dim panel = DirectCast(DirectCast(v, ToolStripControlHost).Control, BarEditHost)
             v.Enabled = Enabled
             v.Available = IsShown
+            ' Mono leaves a hosted control on screen when its host is made unavailable.
+            panel.Visible = IsShown
             v.Alignment = If(Alignment = BarItemLinkAlignment.Right, ToolStripItemAlignment.Right, ToolStripItemAlignment.Left)
             v.ToolTipText = If(SuperTip Is Nothing, "", SuperTip.ToString())
-            DirectCast(DirectCast(v, ToolStripControlHost).Control, BarEditHost).Sync()
+            panel.Sync()
         End Sub
     End Class
 
@@ -598,15 +592,27 @@ Namespace DevExpress.XtraBars
             Finally
                 _syncing = False
             End Try
+            ArrangeParts()
+        End Sub
+
+        ''' <summary>Caption, then the editor EditWidth wide; done again when the font (from the bar) changes.</summary>
+        Private Sub ArrangeParts()
+            If _editor Is Nothing Then Return
             Dim h = Math.Max(22, _editor.Height)
             Dim x = 2
-            If _label.Visible Then
-                _label.SetBounds(x, (h - _label.PreferredHeight) \ 2, _label.PreferredWidth, _label.PreferredHeight)
-                x += _label.PreferredWidth + 4
+            If _item.Caption.Length > 0 Then
+                Dim labelSize = _label.GetPreferredSize(Size.Empty)
+                _label.SetBounds(x, (h - labelSize.Height) \ 2, labelSize.Width, labelSize.Height)
+                x += labelSize.Width + 4
             End If
             _editor.SetBounds(x, (h - _editor.Height) \ 2, Math.Max(20, _item.EditWidth), _editor.Height)
             Size = New Size(x + _editor.Width + 2, h)
             If Host IsNot Nothing Then Host.Size = Size
+        End Sub
+
+        Protected Overrides Sub OnFontChanged(e As EventArgs)
+            MyBase.OnFontChanged(e)
+            ArrangeParts()
         End Sub
 
         Private Sub SetEditorValue(value As Object)
@@ -733,12 +739,6 @@ Namespace DevExpress.XtraBars
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(index As Integer) As BarItemLink
-            Get
-                Return _links(index)
-            End Get
-        End Property
-
         Public Function GetEnumerator() As IEnumerator(Of BarItemLink) Implements IEnumerable(Of BarItemLink).GetEnumerator
             Return _links.GetEnumerator()
         End Function
@@ -778,11 +778,36 @@ Namespace DevExpress.XtraBars
 
         ''' <summary>Empties a ToolStrip item collection, letting the items forget the visuals in it.</summary>
         Friend Shared Sub Release(target As ToolStripItemCollection)
-            For Each v In target.Cast(Of ToolStripItem)().ToArray()
+            Dim released = target.Cast(Of ToolStripItem)().ToArray()
+            For Each v In released
                 Dim link = TryCast(v.Tag, BarItemLink)
                 If link IsNot Nothing Then link.Item.ReleaseVisual(v)
             Next
             target.Clear()
+            DisposeWhenIdle(released)
+        End Sub
+
+        Private Shared ReadOnly _toDispose As New List(Of ToolStripItem)()
+        Private Shared _idleHooked As Boolean
+
+        ' Removed ToolStrip items (and the editors they host) are disposed on the UI thread once the current
+        ' message is done: the click that removed them may still be running, and Mono's finalizers must not
+        ' dispose hosted controls on their own thread.
+        Private Shared Sub DisposeWhenIdle(items As IEnumerable(Of ToolStripItem))
+            _toDispose.AddRange(items)
+            If Not _idleHooked Then
+                _idleHooked = True
+                AddHandler Application.Idle, AddressOf DisposeReleased
+            End If
+        End Sub
+
+        Private Shared Sub DisposeReleased(sender As Object, e As EventArgs)
+            If _toDispose.Count = 0 Then Return
+            Dim items = _toDispose.ToArray()
+            _toDispose.Clear()
+            For Each v In items
+                If v.Owner Is Nothing Then v.Dispose()
+            Next
         End Sub
     End Class
 
@@ -802,15 +827,11 @@ Namespace DevExpress.XtraBars
 
         Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, paintStyle As BarItemPaintStyle)
             Me.New(item, False)
-            Me.UserDefine = userDefine
-            Me.PaintStyle = paintStyle
         End Sub
 
         Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, caption As String, visible As Boolean, beginGroup As Boolean,
                        mostRecentlyUsed As Boolean, width As Integer, extra As Object, paintStyle As BarItemPaintStyle)
             Me.New(item, beginGroup)
-            Me.UserDefine = userDefine
-            Me.PaintStyle = paintStyle
         End Sub
 
         Public ReadOnly Property Item As BarItem
@@ -824,9 +845,6 @@ Namespace DevExpress.XtraBars
                 Return _beginGroup
             End Get
         End Property
-
-        Public Property UserDefine As BarLinkUserDefines
-        Public Property PaintStyle As BarItemPaintStyle
     End Class
 
     ''' <summary>The designer's list of links; each one added becomes a link of the owner.</summary>

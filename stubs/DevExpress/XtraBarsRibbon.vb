@@ -28,17 +28,6 @@ Namespace DevExpress.XtraBars.Ribbon
     Public Class RibbonPageGroupEventArgs
         Inherits EventArgs
 
-        Private ReadOnly _pageGroup As RibbonPageGroup
-
-        Public Sub New(pageGroup As RibbonPageGroup)
-            _pageGroup = pageGroup
-        End Sub
-
-        Public ReadOnly Property PageGroup As RibbonPageGroup
-            Get
-                Return _pageGroup
-            End Get
-        End Property
     End Class
 
     Public Delegate Sub RibbonPageGroupEventHandler(sender As Object, e As RibbonPageGroupEventArgs)
@@ -104,12 +93,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property Groups As RibbonPageGroupCollection
             Get
                 Return _groups
-            End Get
-        End Property
-
-        Public ReadOnly Property Ribbon As RibbonControl
-            Get
-                Return RibbonCore
             End Get
         End Property
 
@@ -182,7 +165,7 @@ Namespace DevExpress.XtraBars.Ribbon
         End Property
 
         Friend Sub OnCaptionButtonClick()
-            RaiseEvent CaptionButtonClick(Me, New RibbonPageGroupEventArgs(Me))
+            RaiseEvent CaptionButtonClick(Me, New RibbonPageGroupEventArgs())
         End Sub
 
         Private Sub Changed()
@@ -273,7 +256,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Inherits Control
         Implements ISupportInitialize
 
-        Private Const BodyHeight As Integer = 78
+        Private Const MinBodyHeight As Integer = 78
 
         Private ReadOnly _header As New ToolStrip()
         Private ReadOnly _body As New ToolStrip()
@@ -288,15 +271,18 @@ Namespace DevExpress.XtraBars.Ribbon
         Private _applicationButtonText As String = "File"
         Private _applicationButton As ToolStripDropDownButton
         Private _initCount As Integer
+        Private _groupFont As Font
 
         Public Sub New()
             _pages = New RibbonPageCollection(Me)
+            _groupFont = New Font(_body.Font.FontFamily, 7.0!)
             _header.GripStyle = ToolStripGripStyle.Hidden
             _header.Dock = DockStyle.Top
             _body.GripStyle = ToolStripGripStyle.Hidden
             _body.Dock = DockStyle.Fill
             _body.ImageScalingSize = New Size(32, 32)
             _body.AutoSize = False
+            _body.LayoutStyle = ToolStripLayoutStyle.Flow
             Controls.Add(_body)
             Controls.Add(_header)
             Dock = DockStyle.Top
@@ -434,7 +420,7 @@ Namespace DevExpress.XtraBars.Ribbon
                 For Each group In _selectedPage.Groups
                     If Not first Then _body.Items.Add(New ToolStripSeparator())
                     first = False
-                    _body.Items.Add(New ToolStripLabel(group.Text) With {.ForeColor = SystemColors.GrayText})
+                    _body.Items.Add(New ToolStripLabel(group.Text) With {.ForeColor = SystemColors.GrayText, .Font = _groupFont})
                     group.ItemLinks.AppendTo(_body.Items, LinkHostKind.Ribbon)
                     If group.CaptionButtonShown Then
                         Dim captionButton As New ToolStripButton(ChrW(&H2198)) With {.ToolTipText = group.Text, .AutoToolTip = False}
@@ -447,12 +433,18 @@ Namespace DevExpress.XtraBars.Ribbon
 
             _body.ResumeLayout()
             _header.ResumeLayout()
-            Height = _header.PreferredSize.Height + BodyHeight
+            Height = RowsHeight(Width)
         End Sub
+
+        ''' <summary>The height both rows need at a width: the groups' buttons wrap onto more lines when narrow.</summary>
+        Private Function RowsHeight(width As Integer) As Integer
+            Dim body = _body.GetPreferredSize(New Size(Math.Max(1, width), 0)).Height
+            Return _header.PreferredSize.Height + Math.Max(MinBodyHeight, body)
+        End Function
 
         ' The ribbon's height follows its rows, whatever size the designer gave it.
         Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
-            If _header IsNot Nothing Then height = _header.PreferredSize.Height + BodyHeight
+            If _header IsNot Nothing Then height = RowsHeight(width)
             MyBase.SetBoundsCore(x, y, width, height, specified)
         End Sub
 

@@ -35,12 +35,6 @@ Namespace DevExpress.XtraTabbedMdi
                 Button.Image = value
             End Set
         End Property
-
-        Public ReadOnly Property Text As String
-            Get
-                Return _mdiChild.Text
-            End Get
-        End Property
     End Class
 
     Public Class MdiTabPageEventArgs
@@ -147,6 +141,7 @@ Namespace DevExpress.XtraTabbedMdi
             If page Is Nothing Then Return
             _pages.Remove(page)
             UpdateStrip()
+            page.Button.Dispose()
         End Sub
 
         Private Sub ChildAdded(child As Form)

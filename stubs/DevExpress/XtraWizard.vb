@@ -105,7 +105,6 @@ Namespace DevExpress.XtraWizard
         Private _allowNext As Boolean = True
         Private _allowBack As Boolean = True
         Private _allowFinish As Boolean = True
-        Private _allowCancel As Boolean = True
 
         Friend Owner As WizardControl
 
@@ -135,16 +134,6 @@ Namespace DevExpress.XtraWizard
             End Get
             Set(value As Boolean)
                 _allowFinish = value
-                NotifyOwner()
-            End Set
-        End Property
-
-        Public Property AllowCancel As Boolean
-            Get
-                Return _allowCancel
-            End Get
-            Set(value As Boolean)
-                _allowCancel = value
                 NotifyOwner()
             End Set
         End Property
@@ -390,7 +379,6 @@ Namespace DevExpress.XtraWizard
                 _btnNext.Text = _nextText
                 _btnNext.Enabled = False
                 _btnCancel.Text = _cancelText
-                _btnCancel.Enabled = True
             Else
                 _title.Text = _selected.Text
                 _btnBack.Enabled = SelectedPageIndex > 0 AndAlso _selected.AllowBack
@@ -402,7 +390,6 @@ Namespace DevExpress.XtraWizard
                     _btnNext.Enabled = _selected.AllowNext
                 End If
                 _btnCancel.Text = _cancelText
-                _btnCancel.Enabled = _selected.AllowCancel
             End If
             LayoutButtons()
         End Sub

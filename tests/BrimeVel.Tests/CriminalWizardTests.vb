@@ -105,8 +105,9 @@ Public Class CriminalWizardTests
                     Named(CType(Priv(dlg, "m_mother"), Person), "Mary", "Doe", dlg.txtMotherName)
                     Named(CType(Priv(dlg, "m_father"), Person), "Tom", "Doe", dlg.txtFatherName)
                     Named(CType(Priv(dlg, "m_currentChild"), Person), "Tim", "Doe", dlg.txtChildName)
+                    dlg.TabControlDefendantInfo.SelectedTabPage = dlg.TabChildren
                     dlg.btnSaveParty.PerformClick()
-                    dlg.txtHeight.Text = "6 ft"
+                    dlg.txtPlaceOfBirth.Text = "Boston"
                     dlg.btnSave.PerformClick()
                 End Sub)
             w.btnDefendantInfo.PerformClick()
@@ -125,7 +126,7 @@ Public Class CriminalWizardTests
 
         Dim people As ArrayList = Person.GetPeople(index)
         Dim john As Person = people.Cast(Of Person).Single(Function(p) p.pType = "Defendant")
-        Assert.Equal("6 ft", john.height)
+        Assert.Equal("Boston", john.pob)
         Assert.Equal("Mary Doe", Person.GetPerson(john.mRef).nameFML)
         Assert.Equal("Tom Doe", Person.GetPerson(john.fRef).nameFML)
         Assert.Equal("Tim Doe", people.Cast(Of Person).Single(Function(p) p.pType = "Child" And p.pRef = CStr(john.id)).nameFML)
@@ -138,6 +139,7 @@ Public Class CriminalWizardTests
             Assert.True(w.optCaseDistrict.Checked)
             Assert.Equal("Lowell", w.txtCaseDivision.Text)
             Assert.Equal("Ann Lee", w.cmbCaseAttorney.Text)
+            w.CaseWizard.SetNextPage()
             w.lstDefendants.Items(0).Selected = True
             Assert.Equal("John Doe", w.txtDefName.Text)
             Assert.Equal("123-45-6789", w.txtDefSSN.Text)

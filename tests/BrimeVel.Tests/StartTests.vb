@@ -5,33 +5,40 @@ Imports BranoBexDB
 Imports BrimeVel
 Imports Xunit
 
-''' <summary>Gives the run a clean home folder (test.runsettings sets HOME to it).</summary>
-Public Class CleanHome
-    Public Sub New()
-        Dim home As String = Environment.GetEnvironmentVariable("HOME")
-        If Directory.Exists(home) Then Directory.Delete(home, True)
-        Directory.CreateDirectory(home)
-    End Sub
-End Class
-
 ''' <summary>
-''' The start of the main program and its licence trial, through the program's own code. One class,
-''' so the tests run one after another on the program's shared settings and database.
+''' The start of the main program and its licence trial, through the program's own code. The run's
+''' home folder is its own (test.runsettings sets HOME); each test first puts back the state of a
+''' machine where the program has not run yet, as far as the test needs it.
 ''' </summary>
 Public Class StartTests
-    Implements IClassFixture(Of CleanHome)
 
-    Private Shared Sub RaiseLoad(ByVal form As Form)
-        GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {EventArgs.Empty})
+    Public Sub New()
+        Directory.CreateDirectory(Environment.GetEnvironmentVariable("HOME"))
+    End Sub
+
+    ''' <summary>A computer with no licence number, not activated, on its first start.</summary>
+    Private Shared Sub NoLicenceFirstStart()
+        BrimeVel.My.Settings.LicenseNumber = 0
+        BrimeVel.My.Settings.Activated = False
+        For Each fileName As String In {"sz.dat", "dit.dat"}
+            File.Delete(Path.Combine(FileIO.SpecialDirectories.CurrentUserApplicationData, fileName))
+        Next
     End Sub
 
     <Fact>
     Public Sub FirstStart_DefaultSettings_OpenANewDatabaseInTheUsersDocuments()
+        ' nothing saved yet: the paths at their defaults, no legacy registry values, no data folder
+        For Each name As String In {"DocumentsPath", "CasesPath", "databaseFileName"}
+            BrimeVel.My.Settings(name) = String.Empty
+            Utilities.SaveOldSetting(name, String.Empty)
+        Next
+        Dim dataFolder As String = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "BranoBex")
+        If Directory.Exists(dataFolder) Then Directory.Delete(dataFolder, True)
+
         Using main As New frmMain
             ' frmMain_Load: settings upgrade, LoadSettings, skin, then the database is opened
-            RaiseLoad(main)
+            GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {EventArgs.Empty})
         End Using
-        Dim dataFolder As String = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "BranoBex")
         Assert.True(TL2Database.DatabaseReady)
         Assert.Equal(Path.Combine(dataFolder, "branobex.mdb"), TL2Database.DatabaseFileName)
         Assert.Equal(Path.Combine(dataFolder, "Cases") & "\", BrimeVel.My.Settings.CasesPath)
@@ -40,6 +47,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub Trial_InForceUntilTrialPeriod_ThenExpired()
+        NoLicenceFirstStart()
         Dim firstRunFile As String = Path.Combine(Utilities.GetTurboLawGlobalAppDataFolder(), "frd.dat")
         File.WriteAllText(firstRunFile, Date.Today.AddDays(-(BrimeVel.My.Settings.TrialPeriod - 1)).ToString)
         Assert.False(Utilities.IsExpired(True))
@@ -50,7 +58,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub RefusedActivation_LeavesTheTrialState()
-        ' The start-up check on a first run: no licence number, so the trial makes the product valid
+        NoLicenceFirstStart()
+        ' The start-up check: no licence number, so the trial makes the product valid
         Using main As New frmMain
             main.GetType().GetMethod("CheckLicenseStatus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, Nothing)
         End Using
@@ -64,6 +73,8 @@ Public Class StartTests
                                                                           finished.Set()
                                                                       End Sub
             AddHandler Licensing.ActivationComplete, handler
+            ' no message loop here: the worker reports on a pool thread
+            SynchronizationContext.SetSynchronizationContext(Nothing)
             Licensing.activationWorker.RunWorkerAsync("12345")
             Assert.True(finished.WaitOne(60000))
             RemoveHandler Licensing.ActivationComplete, handler
