@@ -34,7 +34,7 @@ Public Class dlgPrintCases
         ' Only the creation date gets the short date format; the closed date prints as the value
         ' formats itself.
         myReport.XrCaseDate.DataBindings.Add(New XRBinding("Text", myReport.DataSource, "CCreationDate", "{0:d}"))
-        myReport.XrClosedDate.DataBindings.Add(New XRBinding("Text", myReport.DataSource, "closed_date"))
+        myReport.XrClosedDate.DataBindings.Add(New XRBinding("Text", myReport.DataSource, "close_date"))
         ' Index 0 is State and 1 is Area of Practice. Any other index, including none selected,
         ' hides the group header.
         If Me.RadioGroupGroupBy.SelectedIndex = 1 Then 'AOP

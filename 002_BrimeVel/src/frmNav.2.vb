@@ -209,14 +209,14 @@ Partial Friend Class frmNav
             ElseIf (c.state = "MA" And c.aop = "Real Estate") Then
                 Dim deedRpt As New RealEstateDeedReport
                 Dim deedRptCol As New ArrayList
-                ' The deed and property lookups take the case index as a string, while the money
-                ' and party lookups take it as it is.
+                ' The deed lookup takes the case index as a string, while the money and party
+                ' lookups take it as it is; the property is found through pReference.
                 deedRptCol.Add(BranoBexDB.RealEstate.Common.Deed.GetDeed(CStr(c.index)))
                 deedRpt.DataSource = deedRptCol
 
                 Dim proRpt As New RealEstatePropertyReport
                 Dim proRptCol As New ArrayList
-                proRptCol.Add(BranoBexDB.RealEstate.Common.PropertyInfo.GetProperty(CStr(c.index)))
+                proRptCol.Add(BranoBexDB.RealEstate.Common.PropertyInfo.GetProperty(c.pReference))
                 proRpt.DataSource = proRptCol
 
                 Dim morRpt As New RealEstateMortgageReport

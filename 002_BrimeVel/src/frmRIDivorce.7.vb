@@ -200,6 +200,7 @@ Partial Public Class frmRIDivorce
             ' shown.
             dlgParent.m_thisParent.gender = "1"
             dlgParent.m_thisParent.positionInCase = "Father"
+            dlgParent.m_thisParent.caseReference = m_case.index
 
             dlgParent.lblParent.Text = "The father is the:"
             If dlgParent.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -221,6 +222,7 @@ Partial Public Class frmRIDivorce
             ' The mother dialog is preset with gender "0" and position "Mother".
             dlgParent.m_thisParent.gender = "0"
             dlgParent.m_thisParent.positionInCase = "Mother"
+            dlgParent.m_thisParent.caseReference = m_case.index
 
             dlgParent.lblParent.Text = "The mother is the:"
             If dlgParent.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -203,7 +203,11 @@ Public Class LicensingUpdateTests
         WriteFile(Path.Combine(m_updates, "program/version.txt"), "99.0.0.0", 0)
         WriteFile(Path.Combine(m_updates, "program/branobex_update.exe"), "installer", 0)
         Dim installer As String = Path.Combine(FileIO.SpecialDirectories.CurrentUserApplicationData, "branobex_update.exe")
-        File.Delete(installer)
+        File.WriteAllText(installer, "previous") 'TEMP
+        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, ic) As DialogResult
+            File.AppendAllText("/tmp/dbg11.txt", t & vbLf & Environment.StackTrace & vbLf)
+            Return DialogResult.OK
+        End Function 'TEMP
         Dim changed As String() = Nothing
         Using update As New frmUpdate
             update.Show()

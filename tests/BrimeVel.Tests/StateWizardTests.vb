@@ -17,6 +17,7 @@ Public Class StateWizardTests
 
     Private ReadOnly m_folder As String = Path.Combine(Path.GetTempPath(), "wiz-" & Guid.NewGuid.ToString("N"))
     Private ReadOnly m_casesPath As String = BrimeVel.My.Settings.CasesPath
+    Private ReadOnly m_timers As New List(Of System.Windows.Forms.Timer)
 
     Public Sub New()
         Directory.CreateDirectory(m_folder)
@@ -27,6 +28,7 @@ Public Class StateWizardTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         DevExpress.XtraEditors.XtraMessageBox.Answerer = Nothing
+        m_timers.ForEach(Sub(t) t.Dispose())
         BrimeVel.My.Settings.CasesPath = m_casesPath
         TL2Database.ForceCloseDatabase()
         Directory.Delete(m_folder, True)
@@ -41,8 +43,9 @@ Public Class StateWizardTests
     End Sub
 
     ''' <summary>Runs act on the next shown form of type T (a modal dialog opened by the code under test).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+    Private Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
         Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+        m_timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
                                  If f Is Nothing Then Return
@@ -53,7 +56,7 @@ Public Class StateWizardTests
     End Sub
 
     ''' <summary>The wizard's name editor (method) run through dlgName.</summary>
-    Private Shared Sub EnterName(ByVal w As Form, ByVal method As String, ByVal first As String, ByVal last As String)
+    Private Sub EnterName(ByVal w As Form, ByVal method As String, ByVal first As String, ByVal last As String)
         WhenShown(Of dlgName)(Sub(d)
                                   d.txtFirstName.Text = first
                                   d.txtLastName.Text = last
@@ -63,7 +66,7 @@ Public Class StateWizardTests
     End Sub
 
     ''' <summary>The wizard's address editor (method) run through dlgAddress.</summary>
-    Private Shared Sub EnterAddress(ByVal w As Form, ByVal method As String, ByVal street As String, ByVal city As String, ByVal state As String)
+    Private Sub EnterAddress(ByVal w As Form, ByVal method As String, ByVal street As String, ByVal city As String, ByVal state As String)
         WhenShown(Of dlgAddress)(Sub(d)
                                      d.txtAddress1.Text = street
                                      d.txtCity.Text = city
@@ -126,6 +129,12 @@ Public Class StateWizardTests
 
             EnterName(w, "EditChildName", "Amy", "Smith")
             w.optChildFemale.Checked = True
+            WhenShown(Of dlgConflicts)(Sub(d) d.btnOK.PerformClick())   ' none expected: the parent is of this case
+            WhenShown(Of dlgRIDivorce_ParentInfo)(Sub(d)
+                                                     EnterName(d, "EditParentName", "Eve", "Stone")
+                                                     d.btnSave.PerformClick()
+                                                 End Sub)
+            Run(w, "EditChildMother")
             w.btnSaveChild.PerformClick()
             EnterName(w, "EditChildName", "Ben", "Jones")
             w.optChildMale.Checked = True
@@ -141,6 +150,8 @@ Public Class StateWizardTests
         Assert.Equal("Bob Law", Divorce.Common.OpposingCounsel.GetOpposingCounsel(defendant.custom5).fullName)
         Assert.Equal("555", Party.GetParty(saved.pReference).custom5)
         Assert.Equal({"Amy Smith 0", "Ben Jones 1"}, Child.GetChildren(index).Cast(Of Child).Select(Function(c) c.fullName & " " & c.gender))
+        Dim mother As Party = Party.GetParties(index, "Mother").Cast(Of Party).Single   ' a parent belongs to the case
+        Assert.Equal({"Eve Stone", CStr(mother.id)}, {mother.fullName, CStr(Child.GetChildren(index).Cast(Of Child).First.mRef)})
         Assert.True(Directory.Exists(CaseFolder(saved)))
 
         Using w As New frmRIDivorce With {.Tag = saved}
