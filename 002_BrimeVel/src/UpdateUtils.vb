@@ -178,7 +178,7 @@ Module UpdateUtils
 
                         If My.Computer.FileSystem.FileExists(updateFileFullPath) Then
                             Try
-                                My.Computer.FileSystem.DeleteFile(updateFileFullPath, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                                My.Computer.FileSystem.DeleteFile(updateFileFullPath, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
                             Catch newEx As Exception
                                 XtraMessageBox.Show(My.Application.Info.ProductName & " encountered a problem when trying to delete a file before downloading a new version of it: " & vbCrLf & vbCrLf & _
                                                     updateFileFullPath & vbCrLf & vbCrLf & _
@@ -234,7 +234,7 @@ Module UpdateUtils
             Try
                 If My.Computer.FileSystem.FileExists(newFile) Then
                     Try
-                        My.Computer.FileSystem.DeleteFile(newFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        My.Computer.FileSystem.DeleteFile(newFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
                     Catch ex As Exception
                         XtraMessageBox.Show(My.Application.Info.ProductName & " could not delete the previous update file: " & newFile & "." & vbCrLf & _
                                             "The error was: " & ex.Message, "Error Removing Previous Update File", MessageBoxButtons.OK, MessageBoxIcon.Error)

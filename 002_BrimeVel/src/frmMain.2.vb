@@ -297,7 +297,7 @@ Partial Friend Class frmMain
 
             ' Upload failures are swallowed; error reporting must never raise a second error.
             Try
-                web.UploadValues("http://reports.example/error-reporting/submit.php", "POST", vals)
+                web.UploadValues(My.Settings.ErrorReportURL, "POST", vals)
             Catch ex As Exception
 
             End Try

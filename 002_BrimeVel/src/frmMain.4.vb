@@ -354,7 +354,7 @@ Partial Friend Class frmMain
             Dim firm As FirmInfo = FirmInfo.GetFirm()
             If firm.phone.Length > 0 Then
                 Dim myid As String = FormatCustomerID(firm.phone)
-                Dim request As HttpWebRequest = DirectCast(WebRequest.Create("http://www.licensing.example/license-management/auto_convert_license.php?id=" & myid), HttpWebRequest)
+                Dim request As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.LicenseServerURL & "auto_convert_license.php?id=" & myid), HttpWebRequest)
                 request.Timeout = 60000
                 Try
                     Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)

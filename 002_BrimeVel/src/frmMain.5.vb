@@ -247,7 +247,7 @@ Partial Friend Class frmMain
             Dim proxy As IWebProxy = WebRequest.GetSystemWebProxy()
             proxy.Credentials = CredentialCache.DefaultCredentials
             Client.Proxy = proxy
-            Client.UploadFile("http://reports.example/uxreporting/submit.php", myReport)
+            Client.UploadFile(My.Settings.UXReportURL, myReport)
         Catch ex As Exception
             My.Application.Log.WriteEntry("Unable to send UX data")
             My.Application.Log.WriteException(ex)

@@ -230,7 +230,7 @@ Partial Friend Class frmNav
     ''' EditValueChanged handler then reloads the list without the filter.
     ''' </summary>
     Private Sub RepositoryItemCmbShowOnly_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles RepositoryItemCmbShowOnly.ButtonClick
-        If e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Clear Then
+        If e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Delete Then
             DirectCast(sender, ComboBoxEdit).SelectedItem = Nothing
             cmbShowOnly.EditValue = Nothing
         End If

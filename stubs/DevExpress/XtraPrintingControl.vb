@@ -52,6 +52,7 @@ Namespace DevExpress.XtraPrinting.Control
                 g.DrawRectangle(Pens.Black, left, top, pageW, pageH)
                 g.SetClip(New Rectangle(left, top, pageW, pageH))
                 g.TranslateTransform(left, top)
+                g.ScaleTransform(g.DpiX / 100.0F, g.DpiY / 100.0F)
                 m_ps.DrawPage(g, i)
                 g.Restore(state)
             Next

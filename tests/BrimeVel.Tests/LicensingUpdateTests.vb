@@ -27,7 +27,8 @@ Public Class LicensingUpdateTests
         m_server = New Servers.Host(0, m_updates, m_serverLog)
         For Each setting As String In {"LicenseServerURL license-management/", "StatusURL subscription/status.php", "BillingStatusURL billing/status.php",
                                        "UpdateCheckURL updates/documents.txt", "UpdateWebRoot updates/documents/",
-                                       "UpdateProgramCheckURL updates/program/version.txt", "ProgramUpdateURL updates/program/branobex_update.exe"}
+                                       "UpdateProgramCheckURL updates/program/version.txt", "ProgramUpdateURL updates/program/branobex_update.exe",
+                                       "ErrorReportURL error-reporting/submit.php", "UXReportURL uxreporting/submit.php"}
             BrimeVel.My.Settings(setting.Split(" "c)(0)) = m_server.BaseUrl & setting.Split(" "c)(1)
         Next
         BrimeVel.My.Settings.DocumentsPath = m_docs & "\" ' as LoadSettings leaves it
@@ -172,6 +173,20 @@ Public Class LicensingUpdateTests
         Assert.Contains("billing-6175550123@example.com is past due", message)
     End Sub
 
+    <Fact>
+    Public Sub ErrorReportAndUxLog_AreSentToTheReportAddresses()
+        Dim uxLog As String = Path.Combine(FileIO.SpecialDirectories.CurrentUserApplicationData, "uxdata.log")
+        File.WriteAllText(uxLog, "event")
+        Using main As New frmMain
+            main.UXReportWorker.RunWorkerAsync()
+            Pump(Function() Not main.UXReportWorker.IsBusy)
+            main.GetType().GetMethod("SendErrorReport", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+            Pump(Function() m_serverLog.ToString().Contains("/error-reporting/submit.php"))
+        End Using
+        Assert.Contains("POST received at /uxreporting/submit.php", m_serverLog.ToString())
+        Assert.False(File.Exists(uxLog)) ' deleted once sent
+    End Sub
+
 #End Region
 
 #Region "Updates"
@@ -203,11 +218,7 @@ Public Class LicensingUpdateTests
         WriteFile(Path.Combine(m_updates, "program/version.txt"), "99.0.0.0", 0)
         WriteFile(Path.Combine(m_updates, "program/branobex_update.exe"), "installer", 0)
         Dim installer As String = Path.Combine(FileIO.SpecialDirectories.CurrentUserApplicationData, "branobex_update.exe")
-        File.WriteAllText(installer, "previous") 'TEMP
-        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, ic) As DialogResult
-            File.AppendAllText("/tmp/dbg11.txt", t & vbLf & Environment.StackTrace & vbLf)
-            Return DialogResult.OK
-        End Function 'TEMP
+        File.WriteAllText(installer, "an earlier update")
         Dim changed As String() = Nothing
         Using update As New frmUpdate
             update.Show()

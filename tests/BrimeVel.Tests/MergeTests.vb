@@ -117,7 +117,9 @@ Public MustInherit Class DocTestBase
 
     ''' <summary>dlgMergeDocument's job for a case: the template merged into target.</summary>
     Protected Sub Merge(ByVal theCase As TLCase, ByVal template As String, ByVal target As String, Optional ByVal formType As String = "Forms")
-        Using dlg As New dlgMergeDocument
+        Using dlg As New dlgMergeDocument, limit As New System.Windows.Forms.Timer With {.Interval = 60000}
+            AddHandler limit.Tick, Sub() dlg.Close()   ' a merge error leaves the dialog open under Mono
+            limit.Start()
             dlg.SetInfo(New Document With {.state = theCase.state, .aop = theCase.aop, .documentFileName = "Doc", .fileType = Path.GetExtension(template).Substring(1), .formType = formType}, theCase, template, target)
             Assert.Equal(DialogResult.OK, dlg.ShowDialog())
         End Using
@@ -129,7 +131,7 @@ Public Class MergeTests
     Inherits DocTestBase
 
     ''' <summary>Two people of the kind the module repeats in its range (for workers' compensation, the case's employee).</summary>
-    Private Shared Sub AddPeople(ByVal c As TLCase)
+    Friend Shared Sub AddPeople(ByVal c As TLCase)
         For Each n As String() In {"Ann Alpha", "Bob Beta"}.Select(Function(x) x.Split(" "c))
             Select Case c.aop
                 Case "Corporate Filings" : Call New Corporate.MA.Party With {.cRef = c.index, .coType = "President", .fullName = n(0) & " " & n(1)}.Save()
@@ -139,9 +141,12 @@ Public Class MergeTests
                 Case "Probate Law" : Call New Probate.Common.Person With {.cReference = c.index, .pType = "Executor", .pPosition = "P", .firstName = n(0), .lastName = n(1)}.Save()
                 Case "Real Estate" : Call New RealEstate.Common.Person With {.cReference = CStr(c.index), .reType = "Purchaser", .firstName = n(0), .lastName = n(1), .reSelected = True}.Save()
                 Case "Workers Compensation"
-                    Dim employee As New WorkersComp.MA.Employee With {.firstName = n(0), .lastName = n(1)}
+                    Dim employee As New WorkersComp.MA.Employee With {.firstName = n(0), .lastName = n(1), .awwActual = "False"}
+                    Dim employer As New WorkersComp.MA.Employer With {.name = "Acme", .selfInsured = "0"}   ' as the case wizard saves them
                     employee.Save()
+                    employer.Save()
                     c.eReference = CStr(employee.id)
+                    c.rReference = CStr(employer.id)
                     c.Save()
                     Return
                 Case Else : Call New Divorce.Common.Child With {.caseReference = c.index, .firstName = n(0), .lastName = n(1), .flagSpecial = True}.Save()

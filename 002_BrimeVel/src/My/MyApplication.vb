@@ -59,7 +59,7 @@ Namespace My
                         ' A failed upload is swallowed so that sending the report cannot throw a
                         ' second exception from inside this handler.
                         Try
-                            myWebClient.UploadValues("http://www.errors.example/error-reporting/submit.php", "POST", myParameters)
+                            myWebClient.UploadValues(My.Settings.ErrorReportURL, "POST", myParameters)
                         Catch ex As Exception
                         End Try
                     End Using

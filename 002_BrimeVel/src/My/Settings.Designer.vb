@@ -328,6 +328,15 @@ Namespace My
             End Set
         End Property
 
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/error-reporting/submit.php")>  _
+        Public ReadOnly Property ErrorReportURL() As String
+            Get
+                Return CType(Me("ErrorReportURL"),String)
+            End Get
+        End Property
+
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property IgnoreAOPs() As Global.System.Collections.Specialized.StringCollection
@@ -859,6 +868,15 @@ Namespace My
             Set
                 Me("UXPromptShown") = value
             End Set
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/uxreporting/submit.php")>  _
+        Public ReadOnly Property UXReportURL() As String
+            Get
+                Return CType(Me("UXReportURL"),String)
+            End Get
         End Property
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
