@@ -6,10 +6,11 @@
 '
 '   <Table()>                                  ' table "Divorce_Common_Party" (full name below
 '   Public Class Party                         ' BranoBexDB, dots made "_"), key column "id"
+'       Inherits TrackedRecord                 ' optional: gives hasChanged (see below)
 '       Public Property id As Integer          ' key: INTEGER PRIMARY KEY, 0 = not saved yet
 '       Public Property caseReference As Integer
 '       Public Property firstName As String = String.Empty
-'       <NotStored()> Public Property hasChanged As Boolean   ' in-memory flag, no column
+'       <NotStored()> Public Property selected As Boolean    ' in-memory flag, no column
 '       Public ReadOnly Property fullName As String          ' no setter: derived, no column
 '           ...
 '       Public Shared Function GetParties(ByVal caseIndex As Integer) As ArrayList
@@ -40,6 +41,9 @@
 ' * WHERE fragments name columns and take values as parameters @p0, @p1, ... in the order of
 '   the values given. Rows come back ordered by the key.
 ' * Missing tables are created and missing columns added when a database is opened/checked.
+' * hasChanged (TrackedRecord) is True when a column value differs from the record's values when
+'   it was created, loaded or saved, or when hasChanged was last set False (Nothing and "" count
+'   as equal, as a bound editor writes ""); setting it True makes it True until the next of these.
 '
 ' Members (Friend, module Storage, callable unqualified anywhere in BranoBexDB.*):
 '   LoadRecords(Of T)() / LoadRecords(Of T)(where, values...) As ArrayList (of T)
@@ -76,6 +80,18 @@ Namespace BranoBexDB
         Inherits Attribute
     End Class
 
+    ''' <summary>A record whose hasChanged tells whether its stored values changed (see the top comment).</summary>
+    Public MustInherit Class TrackedRecord
+        <NotStored()> Public Property hasChanged As Boolean
+            Get
+                Return IsChanged(Me)
+            End Get
+            Set(ByVal value As Boolean)
+                SetChanged(Me, value)
+            End Set
+        End Property
+    End Class
+
     Friend Module Storage
 
         ''' <summary>The open main database; Nothing when no database is open.</summary>
@@ -83,6 +99,34 @@ Namespace BranoBexDB
 
         ''' <summary>One command at a time on the shared connection (background workers use it too).</summary>
         Private ReadOnly m_lock As New Object
+
+        ''' <summary>Each record's column values when it was loaded or saved, or hasChanged was set
+        ''' (an empty array: set True). A record without one compares with a new record of its type.</summary>
+        Private ReadOnly m_snapshots As New System.Runtime.CompilerServices.ConditionalWeakTable(Of Object, Object())
+
+        Private Function ColumnValues(ByVal record As Object) As Object()
+            Dim values As New List(Of Object)
+            For Each p As PropertyInfo In Columns(record.GetType())
+                values.Add(If(p.GetValue(record, Nothing), String.Empty))
+            Next
+            Return values.ToArray()
+        End Function
+
+        Friend Function IsChanged(ByVal record As Object) As Boolean
+            Dim before As Object() = Nothing
+            If Not m_snapshots.TryGetValue(record, before) Then before = ColumnValues(Activator.CreateInstance(record.GetType()))
+            Dim now As Object() = ColumnValues(record)
+            If before.Length <> now.Length Then Return True
+            For i As Integer = 0 To now.Length - 1
+                If Not Object.Equals(before(i), now(i)) Then Return True
+            Next
+            Return False
+        End Function
+
+        Friend Sub SetChanged(ByVal record As Object, ByVal value As Boolean)
+            m_snapshots.Remove(record)
+            m_snapshots.Add(record, If(value, New Object() {}, ColumnValues(record)))
+        End Sub
 
         ''' <summary>Opens (and creates when missing) an SQLite file.</summary>
         Friend Function OpenFile(ByVal fileName As String) As SqliteConnection
@@ -226,6 +270,7 @@ Namespace BranoBexDB
                                 SetValue(record, p, FromDb(reader.GetValue(i), p.PropertyType))
                             End If
                         Next
+                        SetChanged(record, False)
                         result.Add(record)
                     End While
                 End Using
@@ -296,6 +341,7 @@ Namespace BranoBexDB
                     End Using
                 End If
             End SyncLock
+            SetChanged(record, False)
         End Sub
 
         ''' <summary>Saves the record: a new row when its key is 0 (the key is set), else its row.</summary>

@@ -281,9 +281,12 @@ Namespace BranoBexDB.TLCommon
             SourceObject = source
             Dim n As String() = MemberNames(source.GetType)
             m_name = ReadValue(source, n(0), "nameFML")
-            firstName = ReadValue(source, "firstName")
-            middleName = ReadValue(source, "middleName")
-            lastName = ReadValue(source, "lastName")
+            ' A workers' comp record's own name parts are the employee's, not its attorney's.
+            If Array.IndexOf(WorkersCompTypes, source.GetType) < 0 Then
+                firstName = ReadValue(source, "firstName")
+                middleName = ReadValue(source, "middleName")
+                lastName = ReadValue(source, "lastName")
+            End If
             firmName = ReadValue(source, n(1), "firm")
             address1 = ReadValue(source, n(2))
             address2 = ReadValue(source, n(3))
@@ -356,9 +359,11 @@ Namespace BranoBexDB.TLCommon
         ''' <summary>Copies the common values back into SourceObject.</summary>
         Public Sub UpdateSource()
             Dim n As String() = MemberNames(SourceObject.GetType)
-            WriteValue(SourceObject, firstName, "firstName")
-            WriteValue(SourceObject, middleName, "middleName")
-            WriteValue(SourceObject, lastName, "lastName")
+            If Array.IndexOf(WorkersCompTypes, SourceObject.GetType) < 0 Then
+                WriteValue(SourceObject, firstName, "firstName")
+                WriteValue(SourceObject, middleName, "middleName")
+                WriteValue(SourceObject, lastName, "lastName")
+            End If
             WriteValue(SourceObject, nameFML, n(0))
             WriteValue(SourceObject, firmName, n(1), "firm")
             WriteValue(SourceObject, address1, n(2))

@@ -99,7 +99,7 @@ Public Class dlgImportUserTemplate
         Try
             ' With OnlyErrorDialogs and ThrowException, cancelling a Windows error dialog raises
             ' OperationCanceledException, which is caught below and ends the import quietly.
-            My.Computer.FileSystem.CopyFile(filepath, newFilePath, FileIO.UIOption.OnlyErrorDialogs, FileIO.UICancelOption.ThrowException)
+            FileIO.FileSystem.CopyFile(filepath, newFilePath, FileIO.UIOption.OnlyErrorDialogs, FileIO.UICancelOption.ThrowException)
         Catch pathEx As PathTooLongException
             XtraMessageBox.Show(My.Application.Info.ProductName & " could not create the file because the resulting file name is too long.",
                                 "Path Too Long",

@@ -181,7 +181,7 @@ Public Class dlgOfflineProgress
                                     ' This copy is not wrapped in a Try, so an error here reaches
                                     ' the catch in DoWork. With DoNothing, cancelling the shell
                                     ' dialog does not throw.
-                                    My.Computer.FileSystem.CopyFile(localFile.FullName, networkFile.FullName, _
+                                    FileIO.FileSystem.CopyFile(localFile.FullName, networkFile.FullName, _
                                                                     FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
                                 End If
                             End If
@@ -213,7 +213,7 @@ Public Class dlgOfflineProgress
 
                         Else
                             ' here it is ask
-                            My.Computer.FileSystem.CopyFile(localFile.FullName, networkFile.FullName, _
+                            FileIO.FileSystem.CopyFile(localFile.FullName, networkFile.FullName, _
                                                             FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
                         End If
 

@@ -702,7 +702,7 @@ Public Class frmCaseDocs
                 If Not fileInfo.FullName = fullTarget Then
                     ' AllDialogs lets Windows ask about overwriting. A cancel does nothing, and
                     ' the remaining files are still processed.
-                    My.Computer.FileSystem.CopyFile(fileInfo.FullName, fullTarget, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                    FileIO.FileSystem.CopyFile(fileInfo.FullName, fullTarget, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
                 End If
             Next
             Me.RefreshFiles()   ' after copy, reload the list of files

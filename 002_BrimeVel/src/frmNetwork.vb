@@ -184,7 +184,7 @@ Public Class frmNetwork
                 ' database copied earlier stays in the folder, so a retry skips this copy.
                 Try
                     'Copy the database file
-                    My.Computer.FileSystem.CopyFile(My.Settings.databaseFileName, FinalDatabaseFilePath, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.ThrowException)
+                    FileIO.FileSystem.CopyFile(My.Settings.databaseFileName, FinalDatabaseFilePath, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.ThrowException)
                 Catch ex As Exception
                     DevExpress.XtraEditors.XtraMessageBox.Show("Copying the database to your selected network location has been canceled. Your settings have not been changed.", "Copy Canceled", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     e.Cancel = True
@@ -233,7 +233,7 @@ Public Class frmNetwork
         ' This runs whether or not copying was chosen, so a freshly created empty Cases folder
         ' still gets the letterhead from the current Cases folder. It never overwrites an existing
         ' one.
-        If My.Computer.FileSystem.FileExists(Path.Combine(FinalCasesPath, "Letterhead.doc")) = False Then
+        If My.Computer.FileSystem.FileExists(Path.Combine(FinalCasesPath, "Letterhead.doc")) = False And My.Computer.FileSystem.FileExists(Path.Combine(My.Settings.CasesPath, "Letterhead.doc")) Then
             'Copy Letterhead into the new folder
             My.Computer.FileSystem.CopyFile(Path.Combine(My.Settings.CasesPath, "Letterhead.doc"), Path.Combine(FinalCasesPath, "Letterhead.doc"), False)
         End If

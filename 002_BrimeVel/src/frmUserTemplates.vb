@@ -141,7 +141,7 @@ Public Class frmUserTemplates
             Try
                 ' ThrowException turns a user cancel in the shell copy progress into
                 ' OperationCanceledException, which is then ignored.
-                My.Computer.FileSystem.CopyFile(fullPath, selDir, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                FileIO.FileSystem.CopyFile(fullPath, selDir, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
             Catch ex As OperationCanceledException
                 Exit Sub
             Catch ex As IO.PathTooLongException

@@ -97,6 +97,7 @@ Namespace BranoBexDB.Corporate.MA
     ''' <summary>An officer, director or other party of a corporate case in one role (coType).</summary>
     <Table()>
     Public Class Party
+        Inherits TrackedRecord
 
         Public Property id As Integer
         Public Property address1 As String = String.Empty
@@ -118,7 +119,6 @@ Namespace BranoBexDB.Corporate.MA
         Public Property stateFull As String = String.Empty
         Public Property termExpirationDate As String = String.Empty
         Public Property zip As String = String.Empty
-        <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property AddressString As String
             Get

@@ -88,6 +88,7 @@ Namespace BranoBexDB.Criminal.MA
     ''' <summary>A person of a criminal case (pType: defendant, co-defendant, mother, father, child, ...).</summary>
     <Table()>
     Public Class Person
+        Inherits TrackedRecord
 
         Public Property id As Integer
         Public Property address1 As String = String.Empty
@@ -145,7 +146,6 @@ Namespace BranoBexDB.Criminal.MA
         Public Property weight As String = String.Empty
         Public Property workPhone As String = String.Empty
         Public Property zip As String = String.Empty
-        <NotStored()> Public Property hasChanged As Boolean
         Public Property pSelected As Boolean
 
         Public ReadOnly Property nameFML As String

@@ -7,6 +7,7 @@ Namespace BranoBexDB.Divorce.Common
     ''' <summary>A child of the parties of a family case.</summary>
     <Table()>
     Public Class Child
+        Inherits TrackedRecord
 
         Public Property id As Integer
         Public Property address1 As String = String.Empty
@@ -37,7 +38,6 @@ Namespace BranoBexDB.Divorce.Common
         Public Property stateOfBirth As String = String.Empty
         Public Property stateOfBirthFull As String = String.Empty
         Public Property zip As String = String.Empty
-        <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property age As String
             Get
@@ -222,6 +222,7 @@ Namespace BranoBexDB.Divorce.Common
     ''' <summary>A party of a family case (plaintiff, defendant, caretaker, ...).</summary>
     <Table()>
     Public Class Party
+        Inherits TrackedRecord
 
         Public Property id As Integer
         Public Property address1 As String = String.Empty
@@ -253,7 +254,6 @@ Namespace BranoBexDB.Divorce.Common
         Public Property state As String = String.Empty
         Public Property stateFull As String = String.Empty
         Public Property zip As String = String.Empty
-        <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property fullName As String
             Get

@@ -76,6 +76,7 @@ Namespace BranoBexDB.GenLit.MA
     ''' <summary>A party of a general litigation case (glType Plaintiff or Defendant).</summary>
     <Table()>
     Public Class Person
+        Inherits TrackedRecord
 
         Public Property id As Integer
         Public Property address1 As String = String.Empty
@@ -97,7 +98,6 @@ Namespace BranoBexDB.GenLit.MA
         Public Property taxID As String = String.Empty
         Public Property zip As String = String.Empty
         Public Property glSelected As Boolean
-        <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property lfm As String
             Get

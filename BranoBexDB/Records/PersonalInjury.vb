@@ -78,6 +78,7 @@ Namespace BranoBexDB.PersonalInjury.MA
     ''' <summary>A party of a personal injury case (pType).</summary>
     <Table()>
     Public Class Person
+        Inherits TrackedRecord
 
         Public Property id As Integer
         Public Property address1 As String = String.Empty
@@ -105,7 +106,6 @@ Namespace BranoBexDB.PersonalInjury.MA
         Public Property stateFull As String = String.Empty
         Public Property zip As String = String.Empty
         Public Property pSelected As Boolean
-        <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property lfm As String
             Get

@@ -76,6 +76,7 @@ Namespace BranoBexDB.Probate.Common
     ''' <summary>A person of a probate case in one role (pType).</summary>
     <Table()>
     Public Class Person
+        Inherits TrackedRecord
 
         Public Property id As Integer
         Public Property address1 As String = String.Empty
@@ -110,7 +111,6 @@ Namespace BranoBexDB.Probate.Common
         Public Property state As String = String.Empty
         Public Property stateFull As String = String.Empty
         Public Property zip As String = String.Empty
-        <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property lfm As String
             Get

@@ -170,6 +170,7 @@ Namespace BranoBexDB.RealEstate.Common
     ''' <summary>A party of a real estate case in one role (reType).</summary>
     <Table()>
     Public Class Person
+        Inherits TrackedRecord
 
         Public Property id As Integer
         Public Property address1 As String = String.Empty
@@ -193,7 +194,6 @@ Namespace BranoBexDB.RealEstate.Common
         Public Property taxID As String = String.Empty
         Public Property zip As String = String.Empty
         Public Property reSelected As Boolean
-        <NotStored()> Public Property hasChanged As Boolean
 
         Public ReadOnly Property fml As String
             Get

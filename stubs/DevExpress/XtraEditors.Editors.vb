@@ -809,6 +809,19 @@ Namespace DevExpress.XtraEditors
             MyBase.OnCheckedChanged(e)
         End Sub
 
+        ' A radio-style editor draws a round glyph before its caption in place of the check box.
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            If _properties.CheckStyle <> CheckStyles.Radio Then
+                MyBase.OnPaint(e)
+                Return
+            End If
+            ControlPaint.DrawRadioButton(e.Graphics, New Rectangle(0, (Height - 13) \ 2, 13, 13),
+                                         If(Checked, ButtonState.Checked, ButtonState.Normal) Or If(Enabled, ButtonState.Normal, ButtonState.Inactive))
+            TextRenderer.DrawText(e.Graphics, Text, Font, New Rectangle(17, 0, Math.Max(0, Width - 17), Height), If(Enabled, ForeColor, SystemColors.GrayText),
+                                  TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPrefix Or
+                                  If(_properties.Appearance.TextOptions.WordWrap = WordWrap.Wrap, TextFormatFlags.WordBreak, TextFormatFlags.SingleLine))
+        End Sub
+
         ' A click on the checked member of a radio group leaves it checked.
         Protected Overrides Sub OnClick(e As EventArgs)
             If InRadioGroup AndAlso Checked AndAlso AutoCheck Then

@@ -256,7 +256,6 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             UseMnemonic = False
-            AutoSize = True
             AddHandler _appearance.Changed, AddressOf ApplyAppearance
         End Sub
 
@@ -274,7 +273,6 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As LabelAutoSizeMode)
                 _autoSizeMode = value
-                AutoSize = (value = LabelAutoSizeMode.Default OrElse value = LabelAutoSizeMode.Horizontal)
                 FitHeight()
             End Set
         End Property
@@ -322,13 +320,23 @@ Namespace DevExpress.XtraEditors
             FitHeight()
         End Sub
 
-        ' Vertical: the height follows the wrapped text at the label's width.
+        Protected Overrides Sub OnFontChanged(e As EventArgs)
+            MyBase.OnFontChanged(e)
+            FitHeight()
+        End Sub
+
+        ' Default and Horizontal: the size follows the text's lines (the label sizes itself, as Mono applies AutoSize
+        ' only in some parents' layouts); Vertical: the height follows the wrapped text at the label's width.
         Private Sub FitHeight()
-            If _autoSizeMode <> LabelAutoSizeMode.Vertical OrElse _fitting OrElse Width <= 0 Then Return
+            If _autoSizeMode = LabelAutoSizeMode.None OrElse _fitting OrElse Width <= 0 AndAlso _autoSizeMode = LabelAutoSizeMode.Vertical Then Return
             _fitting = True
-            Dim measured = TextRenderer.MeasureText(Text, Font, New Size(Width - Padding.Horizontal, Integer.MaxValue),
-                                                    TextFormatFlags.WordBreak Or TextFormatFlags.NoPrefix)
-            Height = Math.Max(measured.Height + Padding.Vertical, Font.Height)
+            If _autoSizeMode = LabelAutoSizeMode.Vertical Then
+                Dim measured = TextRenderer.MeasureText(Text, Font, New Size(Width - Padding.Horizontal, Integer.MaxValue),
+                                                        TextFormatFlags.WordBreak Or TextFormatFlags.NoPrefix)
+                Height = Math.Max(measured.Height + Padding.Vertical, Font.Height)
+            Else
+                Size = PreferredSize
+            End If
             _fitting = False
         End Sub
     End Class

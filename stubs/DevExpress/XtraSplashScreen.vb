@@ -23,7 +23,9 @@ Namespace DevExpress.XtraSplashScreen
             _splash.StartPosition = FormStartPosition.CenterScreen
             _splash.ShowInTaskbar = False
             _splash.Show()
-            _splash.Update()
+            ' Mono paints a shown window from the message loop, which first runs when the main form shows.
+            Application.DoEvents()
+            _splash.Refresh()
             AddHandler parentForm.Shown, AddressOf CloseSplash
             AddHandler parentForm.HandleDestroyed, AddressOf CloseSplash
             AddHandler parentForm.Disposed, AddressOf CloseSplash

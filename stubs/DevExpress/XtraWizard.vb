@@ -391,6 +391,8 @@ Namespace DevExpress.XtraWizard
                 End If
                 _btnCancel.Text = _cancelText
             End If
+            ' Mono leaves a clicked Next that the new page disables as the active control, framed as if it could be pressed.
+            If Not _btnNext.Enabled AndAlso _btnNext.GetContainerControl()?.ActiveControl Is _btnNext Then Focus()
             LayoutButtons()
         End Sub
 

@@ -45,6 +45,24 @@ Public Class RecordsTests
     End Function
 
     <Fact>
+    Public Sub HasChanged_TellsOfValuesChangedSinceCreatedLoadedOrSaved()
+        Dim party As New DV.Party
+        Assert.False(party.hasChanged)              ' a new empty party: nothing typed yet
+        party.firstName = "Ann"
+        Assert.True(party.hasChanged)
+        party.Save()
+        Assert.False(party.hasChanged)
+        Dim loaded = DV.Party.GetParty(CStr(party.id))
+        Assert.False(loaded.hasChanged)
+        loaded.ssn = "123"
+        Assert.True(loaded.hasChanged)
+        loaded.hasChanged = False                   ' the wizards clear it after showing a party
+        Assert.False(loaded.hasChanged)
+        loaded.hasChanged = True
+        Assert.True(loaded.hasChanged)
+    End Sub
+
+    <Fact>
     Public Sub Divorce_PartiesChildAndCounsel_ReadBackAsTheMergesReadThem()
         Dim c = NewCase("Divorce and Family Law")
         Dim wife As New DV.Party With {.firstName = "Ann", .middleName = "Beth", .lastName = "Cole", .gender = "0", .positionInCase = "Plaintiff", .caseReference = c.index}

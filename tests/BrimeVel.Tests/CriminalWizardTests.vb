@@ -81,7 +81,16 @@ Public Class CriminalWizardTests
         Dim target As String = Path.Combine(m_folder, docName & " (merged).docx")
         Using dlg As New dlgMergeDocument
             dlg.SetInfo(New Document With {.state = theCase.state, .aop = theCase.aop, .documentFileName = docName, .fileType = "docx", .formType = "Forms"}, theCase, template, target)
+            IO.File.AppendAllText("/tmp/crimtrace", "before " & Threading.Thread.CurrentThread.ManagedThreadId & " " & If(Threading.SynchronizationContext.Current Is Nothing, "none", Threading.SynchronizationContext.Current.GetType.Name) & vbLf)
+            AddHandler dlg.Shown, Sub() IO.File.AppendAllText("/tmp/crimtrace", "shown" & vbLf)
+            AddHandler dlg.Load, Sub() IO.File.AppendAllText("/tmp/crimtrace", "load" & vbLf)
+            AddHandler dlg.FormClosed, Sub() IO.File.AppendAllText("/tmp/crimtrace", "closed" & vbLf)
+            DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i)
+                                                                 IO.File.AppendAllText("/tmp/crimtrace", "msg " & t & vbLf)
+                                                                 Return DialogResult.OK
+                                                             End Function
             dlg.ShowDialog()
+            IO.File.AppendAllText("/tmp/crimtrace", "after" & vbLf)
         End Using
         Using doc As WordprocessingDocument = WordprocessingDocument.Open(target, False)
             Return doc.MainDocumentPart.Document.InnerText

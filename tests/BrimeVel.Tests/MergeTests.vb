@@ -4,6 +4,7 @@ Imports BranoBexDB
 Imports BrimeVel
 Imports DocumentFormat.OpenXml.Packaging
 Imports Xunit
+Imports S = DocumentFormat.OpenXml.Spreadsheet
 Imports W = DocumentFormat.OpenXml.Wordprocessing
 
 ''' <summary>Word templates made in code: legacy form fields, merge fields and ranges as the merge modules read them.</summary>
@@ -22,13 +23,18 @@ Friend Module Docx
         Return Fld("MERGEFIELD " & name & " \* MERGEFORMAT", "«" & name & "»")
     End Function
 
+    Friend Function R(ByVal text As String) As String
+        Return "<w:r><w:t xml:space=""preserve"">" & text & "</w:t></w:r>"
+    End Function
+
+    ''' <summary>A paragraph of these runs, a space between each two.</summary>
     Friend Function P(ByVal ParamArray parts As String()) As String
-        Return "<w:p>" & String.Join("<w:r><w:t xml:space=""preserve""> </w:t></w:r>", parts) & "</w:p>"
+        Return "<w:p>" & String.Join(R(" "), parts) & "</w:p>"
     End Function
 
     ''' <summary>A range in one paragraph: "«RangeStart:X»Name: «field»;«RangeEnd:X»".</summary>
     Friend Function Block(ByVal name As String, ByVal field As String) As String
-        Return "<w:p>" & MF("RangeStart:" & name) & "<w:r><w:t xml:space=""preserve"">Name: </w:t></w:r>" & MF(field) & "<w:r><w:t>;</w:t></w:r>" & MF("RangeEnd:" & name) & "</w:p>"
+        Return "<w:p>" & MF("RangeStart:" & name) & R("Name: ") & MF(field) & R(";") & MF("RangeEnd:" & name) & "</w:p>"
     End Function
 
     Friend Function Make(ByVal file As String, ByVal body As String) As String
@@ -121,7 +127,7 @@ Public MustInherit Class DocTestBase
             AddHandler limit.Tick, Sub() dlg.Close()   ' a merge error leaves the dialog open under Mono
             limit.Start()
             dlg.SetInfo(New Document With {.state = theCase.state, .aop = theCase.aop, .documentFileName = "Doc", .fileType = Path.GetExtension(template).Substring(1), .formType = formType}, theCase, template, target)
-            Assert.Equal(DialogResult.OK, dlg.ShowDialog())
+            Assert.True(dlg.ShowDialog() = DialogResult.OK, String.Join(" / ", Messages))
         End Using
     End Sub
 End Class
@@ -180,6 +186,53 @@ Public Class MergeTests
 
         Dim expected As String = If(caseField = "CaseName", "Doe v. Roe", If(range Is Nothing, "Ann Alpha", "d-17")) & If(range Is Nothing, "", "|Name: Ann Alpha;Name: Bob Beta;")
         Assert.Equal(expected, DocText(target))
+    End Sub
+
+    <Fact>
+    Public Sub Merge_RangesFormatsDocVariablesAndCleanup()
+        Dim theCase As TLCase = NewCase("CT", "Family Law")
+        AddPeople(theCase)
+        Dim target As String = Path.Combine(Folder, "out.docx")
+        ' CT checks for a Plaintiffs range but merges "Petitioners", a range this template lacks
+        Dim row As String = "<w:tr><w:tc>" & P(MF("RangeStart:Children") & MF("firstName")) & "</w:tc><w:tc>" & P(MF("lastName") & MF("RangeEnd:Children")) & "</w:tc></w:tr>"
+        Merge(theCase, Make(Path.Combine(Folder, "t.docx"),
+            P(FT("CASE1_DOCK_1", "<w:format w:val=""UPPERCASE""/>")) &
+            P(FT("CASE1_DOM_1", "<w:type w:val=""date""/><w:format w:val=""MMMM d, yyyy""/>"), Fld("DOCVARIABLE CASE1_DOM_1", "x")) &
+            P(Fld("MERGEFIELD Court", "Superior"), MF("Unknown")) &
+            P(MF("RangeStart:Plaintiffs") & MF("fullName") & MF("RangeEnd:Plaintiffs")) &
+            "<w:tbl>" & row & "</w:tbl><w:p/>"), target)
+
+        Dim blank As String = StrDup(5, ChrW(&H2002))
+        Assert.Equal("D-17|January 2, 2020 January 2, 2020|Superior " & blank & "|" & blank & "|Ann|Alpha|Bob|Beta|", DocText(target))
+        Dim docXml As String = Xml(target)
+        Assert.DoesNotContain("MERGEFIELD", docXml)
+        Assert.DoesNotContain("DOCVARIABLE", docXml)
+        Assert.Equal(6, (docXml.Length - docXml.Replace("FORMTEXT", "").Length) \ 8)
+    End Sub
+
+    <Fact>
+    Public Sub Spreadsheet_NamedRangesAndTheirNumberedCopiesFilled_SavedAsXlsm()
+        Dim theCase As TLCase = NewCase("MA", "Divorce and Family Law")
+        theCase.docketNo = "4567"
+        theCase.division = "0123"
+        theCase.Save()
+        Dim names As String() = {"CaseDocket", "CaseDocket1", "CaseDocket20", "CaseDivision"}
+        Dim template As String = Path.Combine(Folder, "t.xls")
+        Using book As SpreadsheetDocument = SpreadsheetDocument.Create(template, DocumentFormat.OpenXml.SpreadsheetDocumentType.MacroEnabledWorkbook)
+            Dim part As WorkbookPart = book.AddWorkbookPart()
+            Dim sheet As WorksheetPart = part.AddNewPart(Of WorksheetPart)()
+            sheet.Worksheet = New S.Worksheet(New S.SheetData())
+            part.Workbook = New S.Workbook(New S.Sheets(New S.Sheet With {.Name = "Sheet1", .SheetId = 1, .Id = part.GetIdOfPart(sheet)}),
+                                           New S.DefinedNames(names.Select(Function(n, i) New S.DefinedName("Sheet1!$A$" & (i + 1)) With {.Name = n})))
+        End Using
+        Merge(theCase, template, Path.Combine(Folder, "out.xls"))
+
+        Using book As SpreadsheetDocument = SpreadsheetDocument.Open(Path.Combine(Folder, "out.xlsm"), False)
+            Assert.Equal(DocumentFormat.OpenXml.SpreadsheetDocumentType.MacroEnabledWorkbook, book.DocumentType)
+            ' text (t="inlineStr") or a number: the copies are always text, a leading zero keeps a number text
+            Dim cells = book.WorkbookPart.WorksheetParts.Single().Worksheet.Descendants(Of S.Cell).Select(Function(c) c.CellReference.Value & "=" & If(c.DataType Is Nothing, "", "t:") & c.InnerText)
+            Assert.Equal({"A1=4567", "A2=t:4567", "A3=t:4567", "A4=t:0123"}, cells)
+        End Using
     End Sub
 
 End Class
