@@ -79,18 +79,10 @@ Public Class CriminalWizardTests
     ''' <summary>dlgMergeDocument's job: the template merged with the case into target; returns the target's text.</summary>
     Private Function Merge(ByVal theCase As TLCase, ByVal docName As String, ByVal template As String) As String
         Dim target As String = Path.Combine(m_folder, docName & " (merged).docx")
+        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i) DialogResult.OK   ' no program opens the merged file here
         Using dlg As New dlgMergeDocument
             dlg.SetInfo(New Document With {.state = theCase.state, .aop = theCase.aop, .documentFileName = docName, .fileType = "docx", .formType = "Forms"}, theCase, template, target)
-            IO.File.AppendAllText("/tmp/crimtrace", "before " & Threading.Thread.CurrentThread.ManagedThreadId & " " & If(Threading.SynchronizationContext.Current Is Nothing, "none", Threading.SynchronizationContext.Current.GetType.Name) & vbLf)
-            AddHandler dlg.Shown, Sub() IO.File.AppendAllText("/tmp/crimtrace", "shown" & vbLf)
-            AddHandler dlg.Load, Sub() IO.File.AppendAllText("/tmp/crimtrace", "load" & vbLf)
-            AddHandler dlg.FormClosed, Sub() IO.File.AppendAllText("/tmp/crimtrace", "closed" & vbLf)
-            DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i)
-                                                                 IO.File.AppendAllText("/tmp/crimtrace", "msg " & t & vbLf)
-                                                                 Return DialogResult.OK
-                                                             End Function
             dlg.ShowDialog()
-            IO.File.AppendAllText("/tmp/crimtrace", "after" & vbLf)
         End Using
         Using doc As WordprocessingDocument = WordprocessingDocument.Open(target, False)
             Return doc.MainDocumentPart.Document.InnerText
@@ -171,7 +163,6 @@ Public Class CriminalWizardTests
         Using pc As New dlgMACriminal_PC With {.Tag = theCase}
             Assert.Equal(DialogResult.OK, pc.ShowDialog())
         End Using
-        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i) DialogResult.OK   ' no program opens the file here
         Dim text As String = Merge(theCase, "Criminal Complaint", MakeTemplate("crim", FormText("CaseName") & FormText("DocketNo") & FormText("Division") & FormText("D1FullName") & FormText("NMCAAddressBlock")))
 
         Assert.Contains("Commonwealth v. Roe", text)
@@ -204,7 +195,6 @@ Public Class CriminalWizardTests
             Assert.Equal(DialogResult.OK, wiz.ShowDialog())
         End Using
 
-        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i) DialogResult.OK
         Dim text As String = Merge(theCase, "Pre-Trial Memorandum", MakeTemplate("memo",
             "<w:p><w:bookmarkStart w:id=""1"" w:name=""WizardContestedIssues""/><w:r><w:t>-</w:t></w:r><w:bookmarkEnd w:id=""1""/></w:p>" &
             "<w:p><w:bookmarkStart w:id=""2"" w:name=""WizardOtherMatters""/><w:r><w:t>-</w:t></w:r><w:bookmarkEnd w:id=""2""/></w:p>"))

@@ -35,8 +35,9 @@ Public Class DocumentJobTests
         Return Path.Combine(BrimeVel.My.Settings.CasesPath, "MA", "General Litigation", CStr(theCase.index))
     End Function
 
-    ''' <summary>The case documents window's Create for the named document.</summary>
-    Private Shared Sub Create(ByVal docs As frmCaseDocs, ByVal name As String)
+    ''' <summary>The case documents window's Create for the named document of a category.</summary>
+    Private Shared Sub Create(ByVal docs As frmCaseDocs, ByVal category As String, ByVal name As String)
+        docs.cmbDocCategory.SelectedItem = category   ' the window opens on "* Favorites"
         docs.lstDocuments.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = name).Selected = True
         docs.btnCreateNewDoc.PerformClick()
     End Sub
@@ -54,7 +55,7 @@ Public Class DocumentJobTests
                                              dlg.btnExcludeSelected.PerformClick()
                                              dlg.btnContinue.PerformClick()
                                          End Sub)
-            Create(docs, "Complaint")
+            Create(docs, "Pleadings", "Complaint")
             Dim saved As String = Path.Combine(CaseFolder(theCase), "Complaint" & m_today & ".docx")
             Assert.Equal("d-17|Name: Ann Alpha;", DocText(saved))
             Assert.Contains(Path.GetFileName(saved), docs.lstFiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
@@ -84,6 +85,7 @@ Public Class DocumentJobTests
             docs.btnDeleteFile.PerformClick()
             Assert.Equal({"dropped.txt"}, Directory.GetFiles(CaseFolder(theCase)).Select(Function(f) Path.GetFileName(f)))
 
+            docs.cmbDocCategory.SelectedItem = "Pleadings"
             docs.lstDocuments.Items(0).Selected = True
             docs.btnFavorite.PerformClick()
             Assert.Equal("Complaint", CType(FavoriteDocs.GetFavorites("MA", "General Litigation")(0), Document).documentFileName)
@@ -99,23 +101,26 @@ Public Class DocumentJobTests
         Dim letterhead As String = Make(Path.Combine(Folder, "letterhead.docx"), P(R("Lee and Lee, Boston")) & "<w:sectPr/>")
         Call New FirmInfo With {.name = "Lee and Lee", .webpage = letterhead}.Save()
         Dim made As New List(Of String)
-        Dim open As Action(Of Form, ListView, Action, String) =
-            Sub(window, list, create, name)
-                WhenShown(Of dlgOpenBlankDoc)(Sub(d) d.linkOpenTemp.PerformClick())   ' view only: a read-only copy in Temp
-                window.Show()
-                Application.DoEvents()
+        Dim open As Action(Of ListView, String, Action) =
+            Sub(list, name, create)
                 list.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name).Selected = True
+                WhenShown(Of dlgOpenBlankDoc)(Sub(d) d.linkOpenTemp.PerformClick())   ' view only: a read-only copy in Temp
                 create()
                 made.Add(Directory.GetFiles(Path.GetTempPath(), name & m_today & "*.docx").OrderBy(Function(f) File.GetLastWriteTime(f)).Last())
             End Sub
         Try
             Using blank As New frmBlankDocs With {.Tag = New AOPInfo("MA", "General Litigation")}
-                open(blank, blank.lstDocuments, Sub() blank.btnOpenBlankDoc.PerformClick(), "Motion")
-                blank.cmbDocCategory.SelectedItem = "Correspondence"
-                open(blank, blank.lstDocuments, Sub() blank.btnOpenBlankDoc.PerformClick(), "Letter")
+                blank.Show()
+                Application.DoEvents()
+                For Each doc As String() In {"Pleadings", "Correspondence"}.Zip({"Motion", "Letter"}, Function(c, n) {c, n})
+                    blank.cmbDocCategory.SelectedItem = doc(0)
+                    open(blank.lstDocuments, doc(1), Sub() blank.btnOpenBlankDoc.PerformClick())
+                Next
             End Using
             Using search As New frmSearchDocs
-                open(search, search.lstDocuments, Sub() search.btnOpenBlankDocument.PerformClick(), "Motion")
+                search.Show()
+                Application.DoEvents()
+                open(search.lstDocuments, "Motion", Sub() search.btnOpenBlankDocument.PerformClick())
             End Using
 
             Dim blankText As String = StrDup(5, ChrW(&H2002)) & " -"
@@ -127,6 +132,72 @@ Public Class DocumentJobTests
                 File.SetAttributes(f, FileAttributes.Normal)
                 File.Delete(f)
             Next
+        End Try
+    End Sub
+
+    ''' <summary>A file or folder dialog's (Mono's own form): the file name typed, then the button.</summary>
+    Private Shared Sub InFileDialog(ByVal button As String, Optional ByVal fileName As String = Nothing)
+        WhenShown(Of Form)(Sub(d)
+                               If fileName IsNot Nothing Then d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = fileName
+                               d.Controls.OfType(Of Button).Single(Function(b) b.Text = button).PerformClick()
+                           End Sub, "DialogForm")
+    End Sub
+
+    <Fact>
+    Public Sub UserTemplates_NewFromASystemTemplate_CaseDocumentFromIt_ExportImportDelete()
+        Dim theCase As TLCase = CaseWithFolder()
+        Install("Pleadings", "Complaint", P(FT("CaseDocket")))
+        Dim mine As String = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "BranoBex Document Software")
+        Dim exported As String = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "Complaint (Customized).doc")
+        Try
+            Using ut As New frmUserTemplates
+                ut.Show()
+                Application.DoEvents()
+                ' the only installed state, area and category come chosen; picking the document proposes the name
+                WhenShown(Of dlgNewUserTemplate)(Sub(d)
+                                                     d.lstDocuments.Items(0).Selected = True
+                                                     Try
+                                                         d.btnCreateTemplate.PerformClick()
+                                                     Catch ex As Win32Exception   ' opening it in a word processor: the host's part, fails here
+                                                     End Try
+                                                     d.Close()
+                                                 End Sub)
+                ut.btnNewTemplate.PerformClick()
+                Assert.True(File.Exists(Path.Combine(mine, "My Templates", "MA", "General Litigation", "Pleadings", "Complaint (Customized).doc")))
+
+                Using docs As New frmCaseDocs With {.Tag = theCase}
+                    docs.Show()
+                    Application.DoEvents()
+                    Create(docs, "Pleadings", "Complaint (Customized)")
+                End Using
+                Using saved As WordprocessingDocument = WordprocessingDocument.Open(Path.Combine(CaseFolder(theCase), "Complaint (Customized)" & m_today & ".docm"), False)
+                    Assert.Equal(DocumentFormat.OpenXml.WordprocessingDocumentType.MacroEnabledDocument, saved.DocumentType)
+                    Assert.Equal("d-17", saved.MainDocumentPart.Document.Body.InnerText.Replace(" FORMTEXT ", ""))
+                End Using
+
+                ut.lstUserTemplates.Items(0).Selected = True
+                InFileDialog("OK")   ' the folder offered: My Documents
+                ut.btnExportTemplate.PerformClick()
+                Assert.True(File.Exists(exported))
+
+                Dim lease As String = Make(Path.Combine(Folder, "Lease.doc"), P(R("x")))
+                InFileDialog("Open", lease)
+                WhenShown(Of dlgImportUserTemplate)(Sub(d) d.btnImportTemplate.PerformClick())
+                ut.btnImportTemplate.PerformClick()
+                Assert.True(File.Exists(Path.Combine(mine, "My Templates", "MA", "General Litigation", "Pleadings", "Lease.doc")))
+
+                ut.lstUserTemplates.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Lease").Selected = True
+                WhenShown(Of dlgConfirmDelete)(Sub(d) d.btnDelete.PerformClick())
+                ut.btnDeleteTemplate.PerformClick()
+                Assert.Equal({"Complaint (Customized)"}, ut.lstUserTemplates.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                Assert.Equal({"Complaint (Customized)"}, UserTemplate.GetDocuments("", "", "").Cast(Of UserTemplate).Select(Function(t) t.documentFileName))
+            End Using
+        Finally
+            For Each t As UserTemplate In UserTemplate.GetDocuments("", "", "")
+                t.Delete()
+            Next
+            If Directory.Exists(mine) Then Directory.Delete(mine, True)
+            File.Delete(exported)
         End Try
     End Sub
 

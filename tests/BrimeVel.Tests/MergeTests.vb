@@ -58,11 +58,11 @@ Friend Module Docx
         End Using
     End Function
 
-    ''' <summary>Runs act on the next shown form of type T (a modal dialog opened by the code under test).</summary>
-    Friend Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+    ''' <summary>Runs act on the next shown form of type T (a modal dialog opened by the code under test), or of the named type.</summary>
+    Friend Sub WhenShown(Of T As Form)(ByVal act As Action(Of T), Optional ByVal typeName As String = Nothing)
         Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
-                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso (typeName Is Nothing OrElse x.GetType().Name = typeName))
                                  If f Is Nothing Then Return
                                  tmr.Stop()
                                  act(f)
@@ -108,6 +108,7 @@ Public MustInherit Class DocTestBase
         BrimeVel.My.Settings.DocumentsPath = CStr(m_settings(0))
         BrimeVel.My.Settings.CasesPath = CStr(m_settings(1))
         BrimeVel.My.Settings.showMessages = CBool(m_settings(2))
+        BrimeVel.My.Settings.Save()
         TL2Database.ForceCloseDatabase()
         For Each f As String In Directory.GetFiles(Folder, "*", SearchOption.AllDirectories)
             File.SetAttributes(f, FileAttributes.Normal)
