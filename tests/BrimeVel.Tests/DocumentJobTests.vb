@@ -14,12 +14,8 @@ Public Class DocumentJobTests
 
     Private ReadOnly m_today As String = String.Format(" ({0}-{1}-{2})", Date.Today.Month, Date.Today.Day, Date.Today.Year)
 
-    ''' <summary>An installed document: its DocumentInfo row and its template (Office Open XML, whatever the recorded type).</summary>
-    Private Function Install(ByVal formType As String, ByVal name As String, ByVal body As String, Optional ByVal pc As Boolean = False) As Document
-        Dim doc As New Document With {.state = "MA", .aop = "General Litigation", .formType = formType, .documentFileName = name, .fileType = "doc", .pc = pc}
-        doc.SaveAsNew()
-        Make(Path.Combine(BrimeVel.My.Settings.DocumentsPath, "MA", "General Litigation", formType, name & ".doc"), body)
-        Return doc
+    Private Shared Function Install(ByVal formType As String, ByVal name As String, ByVal body As String, Optional ByVal pc As Boolean = False) As Document
+        Return DocTestBase.Install(New Document With {.state = "MA", .aop = "General Litigation", .formType = formType, .documentFileName = name, .fileType = "doc", .pc = pc}, body)
     End Function
 
     Private Function CaseWithFolder() As TLCase
@@ -30,17 +26,6 @@ Public Class DocumentJobTests
         Directory.CreateDirectory(CaseFolder(theCase))
         Return theCase
     End Function
-
-    Private Shared Function CaseFolder(ByVal theCase As TLCase) As String
-        Return Path.Combine(BrimeVel.My.Settings.CasesPath, "MA", "General Litigation", CStr(theCase.index))
-    End Function
-
-    ''' <summary>The case documents window's Create for the named document of a category.</summary>
-    Private Shared Sub Create(ByVal docs As frmCaseDocs, ByVal category As String, ByVal name As String)
-        docs.cmbDocCategory.SelectedItem = category   ' the window opens on "* Favorites"
-        docs.lstDocuments.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = name).Selected = True
-        docs.btnCreateNewDoc.PerformClick()
-    End Sub
 
     <Fact>
     Public Sub CaseDocument_FromTheCaseWindow_ChooserThenMerge_SavedDatedInTheCaseFolder()

@@ -21,6 +21,7 @@ Public Class LicensingUpdateTests
     Private ReadOnly m_serverLog As New StringWriter
     Private ReadOnly m_server As Servers.Host
     Private ReadOnly m_firstRunFile As String = Path.Combine(Utilities.GetTurboLawGlobalAppDataFolder(), "frd.dat")
+    Private ReadOnly m_savedSettings As New Dictionary(Of String, Object)
 
     Public Sub New()
         Directory.CreateDirectory(m_updates)
@@ -29,8 +30,10 @@ Public Class LicensingUpdateTests
                                        "UpdateCheckURL updates/documents.txt", "UpdateWebRoot updates/documents/",
                                        "UpdateProgramCheckURL updates/program/version.txt", "ProgramUpdateURL updates/program/branobex_update.exe",
                                        "ErrorReportURL error-reporting/submit.php", "UXReportURL uxreporting/submit.php"}
+            m_savedSettings(setting.Split(" "c)(0)) = BrimeVel.My.Settings(setting.Split(" "c)(0))
             BrimeVel.My.Settings(setting.Split(" "c)(0)) = m_server.BaseUrl & setting.Split(" "c)(1)
         Next
+        m_savedSettings("DocumentsPath") = BrimeVel.My.Settings.DocumentsPath
         BrimeVel.My.Settings.DocumentsPath = m_docs & "\" ' as LoadSettings leaves it
         TL2Database.OpenDatabase(Path.Combine(m_folder, "branobex.mdb"))
         Utilities.isFirstRun() ' dit.dat: the starts below are not the first
@@ -43,6 +46,9 @@ Public Class LicensingUpdateTests
         ' The program adds licence handlers and never removes them; those of disposed forms go here.
         For Each field As String In {"ActivationCompleteEvent", "ValidationCompleteEvent"}
             GetType(Licensing).GetField(field, BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+        Next
+        For Each saved As KeyValuePair(Of String, Object) In m_savedSettings
+            BrimeVel.My.Settings(saved.Key) = saved.Value
         Next
         m_server.Dispose()
         TL2Database.ForceCloseDatabase()

@@ -58,17 +58,21 @@ Friend Module Docx
         End Using
     End Function
 
-    ''' <summary>Runs act on the next shown form of type T (a modal dialog opened by the code under test), or of the named type.</summary>
-    Friend Sub WhenShown(Of T As Form)(ByVal act As Action(Of T), Optional ByVal typeName As String = Nothing)
+    ''' <summary>
+    ''' Runs act on the next shown form of type T (a modal dialog opened by the code under test), or
+    ''' whose type name ends with typeName. Disposing the timer returned stops the wait.
+    ''' </summary>
+    Friend Function WhenShown(Of T As Form)(ByVal act As Action(Of T), Optional ByVal typeName As String = Nothing) As IDisposable
         Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
-                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso (typeName Is Nothing OrElse x.GetType().Name = typeName))
+                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso (typeName Is Nothing OrElse x.GetType().Name.EndsWith(typeName)))
                                  If f Is Nothing Then Return
                                  tmr.Stop()
                                  act(f)
                              End Sub
         tmr.Start()
-    End Sub
+        Return tmr
+    End Function
 
     Friend Function Call_(ByVal o As Object, ByVal name As String, ByVal ParamArray args As Object()) As Object
         Return o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, args)
@@ -97,8 +101,7 @@ Public MustInherit Class DocTestBase
                                                              End SyncLock
                                                              Return If(b = MessageBoxButtons.YesNo, DialogResult.Yes, DialogResult.OK)
                                                          End Function
-        WhenShown(Of dlgActivate)(Sub(d) d.Close())   ' Continue Trial
-        Using main As New frmMain
+        Using activate As IDisposable = WhenShown(Of dlgActivate)(Sub(d) d.Close()), main As New frmMain   ' Continue Trial
             Call_(main, "CheckLicenseStatus")
         End Using
     End Sub
@@ -122,6 +125,24 @@ Public MustInherit Class DocTestBase
         Return c
     End Function
 
+    Protected Shared Function CaseFolder(ByVal theCase As TLCase) As String
+        Return Path.Combine(BrimeVel.My.Settings.CasesPath, theCase.state, theCase.aop, CStr(theCase.index))
+    End Function
+
+    ''' <summary>An installed document: its DocumentInfo row and its template file.</summary>
+    Protected Shared Function Install(ByVal doc As Document, ByVal body As String) As Document
+        doc.SaveAsNew()
+        Make(Path.Combine(BrimeVel.My.Settings.DocumentsPath, doc.state, doc.aop, doc.formType, doc.documentFileName & "." & doc.fileType), body)
+        Return doc
+    End Function
+
+    ''' <summary>The case documents window's Create for the named document of a category.</summary>
+    Protected Shared Sub Create(ByVal docs As frmCaseDocs, ByVal category As String, ByVal name As String)
+        docs.cmbDocCategory.SelectedItem = category   ' the window opens on "* Favorites"
+        docs.lstDocuments.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = name).Selected = True
+        docs.btnCreateNewDoc.PerformClick()
+    End Sub
+
     ''' <summary>dlgMergeDocument's job for a case: the template merged into target.</summary>
     Protected Sub Merge(ByVal theCase As TLCase, ByVal template As String, ByVal target As String, Optional ByVal formType As String = "Forms")
         Using dlg As New dlgMergeDocument, limit As New System.Windows.Forms.Timer With {.Interval = 60000}
@@ -137,16 +158,16 @@ End Class
 Public Class MergeTests
     Inherits DocTestBase
 
-    ''' <summary>Two people of the kind the module repeats in its range (for workers' compensation, the case's employee).</summary>
-    Friend Shared Sub AddPeople(ByVal c As TLCase)
+    ''' <summary>Two people of the kind the module repeats in its range, not yet chosen (for workers' compensation, the case's employee).</summary>
+    Private Shared Sub AddPeople(ByVal c As TLCase)
         For Each n As String() In {"Ann Alpha", "Bob Beta"}.Select(Function(x) x.Split(" "c))
             Select Case c.aop
                 Case "Corporate Filings" : Call New Corporate.MA.Party With {.cRef = c.index, .coType = "President", .fullName = n(0) & " " & n(1)}.Save()
-                Case "Criminal Law" : Call New Criminal.MA.Person With {.cRef = CStr(c.index), .pType = "Defendant", .firstName = n(0), .lastName = n(1), .pSelected = True}.Save()
-                Case "General Litigation" : Call New GenLit.MA.Person With {.cReference = CStr(c.index), .glType = "Plaintiff", .firstName = n(0), .lastName = n(1), .glSelected = True}.Save()
-                Case "Personal Injury" : Call New PersonalInjury.MA.Person With {.cReference = c.index, .pType = "Plaintiff", .firstName = n(0), .lastName = n(1), .pSelected = True}.Save()
+                Case "Criminal Law" : Call New Criminal.MA.Person With {.cRef = CStr(c.index), .pType = "Defendant", .firstName = n(0), .lastName = n(1)}.Save()
+                Case "General Litigation" : Call New GenLit.MA.Person With {.cReference = CStr(c.index), .glType = "Plaintiff", .firstName = n(0), .lastName = n(1)}.Save()
+                Case "Personal Injury" : Call New PersonalInjury.MA.Person With {.cReference = c.index, .pType = "Plaintiff", .firstName = n(0), .lastName = n(1)}.Save()
                 Case "Probate Law" : Call New Probate.Common.Person With {.cReference = c.index, .pType = "Executor", .pPosition = "P", .firstName = n(0), .lastName = n(1)}.Save()
-                Case "Real Estate" : Call New RealEstate.Common.Person With {.cReference = CStr(c.index), .reType = "Purchaser", .firstName = n(0), .lastName = n(1), .reSelected = True}.Save()
+                Case "Real Estate" : Call New RealEstate.Common.Person With {.cReference = CStr(c.index), .reType = "Purchaser", .firstName = n(0), .lastName = n(1)}.Save()
                 Case "Workers Compensation"
                     Dim employee As New WorkersComp.MA.Employee With {.firstName = n(0), .lastName = n(1), .awwActual = "False"}
                     Dim employer As New WorkersComp.MA.Employer With {.name = "Acme", .selfInsured = "0"}   ' as the case wizard saves them
@@ -156,7 +177,7 @@ Public Class MergeTests
                     c.rReference = CStr(employer.id)
                     c.Save()
                     Return
-                Case Else : Call New Divorce.Common.Child With {.caseReference = c.index, .firstName = n(0), .lastName = n(1), .flagSpecial = True}.Save()
+                Case Else : Call New Divorce.Common.Child With {.caseReference = c.index, .firstName = n(0), .lastName = n(1)}.Save()
             End Select
         Next
     End Sub
@@ -179,11 +200,20 @@ Public Class MergeTests
     <InlineData("RI", "Family Law", "CaseDocket", "Children", "fullName")>
     <InlineData("RI", "Probate Law", "CaseDocket", "Petitioners", "fml")>
     <InlineData("RI", "Real Estate", "CASE1_DOCK_1", "Purchasers", "fml")>
-    Public Sub CaseDocument_EachModuleFillsTheCaseFieldAndOneBlockPerParty(state As String, aop As String, caseField As String, range As String, nameField As String)
+    Public Sub CaseDocument_EachModule_ChooserThenMerge_CaseFieldAndOneBlockPerParty(state As String, aop As String, caseField As String, range As String, nameField As String)
         Dim theCase As TLCase = NewCase(state, aop)
         AddPeople(theCase)
-        Dim target As String = Path.Combine(Folder, "out.docx")
-        Merge(theCase, Make(Path.Combine(Folder, "t.docx"), P(FT(caseField)) & If(range Is Nothing, "", Block(range, nameField))), target)
+        Directory.CreateDirectory(CaseFolder(theCase))
+        Install(New Document With {.state = state, .aop = aop, .formType = "Forms", .documentFileName = "Doc", .fileType = "docx", .pc = range IsNot Nothing},
+                P(FT(caseField)) & If(range Is Nothing, "", Block(range, nameField)))
+        ' the case documents window: Create, the party chooser's Continue (every party listed is in), the merge
+        Using chooser As IDisposable = WhenShown(Of Form)(Sub(pc) CType(CallByName(pc, "btnContinue", CallType.Get), DevExpress.XtraEditors.SimpleButton).PerformClick(), "_PC"),
+              docs As New frmCaseDocs With {.Tag = theCase}
+            docs.Show()
+            Application.DoEvents()
+            Create(docs, "Forms", "Doc")
+        End Using
+        Dim target As String = Path.Combine(CaseFolder(theCase), String.Format("Doc ({0}-{1}-{2}).docx", Date.Today.Month, Date.Today.Day, Date.Today.Year))
 
         Dim expected As String = If(caseField = "CaseName", "Doe v. Roe", If(range Is Nothing, "Ann Alpha", "d-17")) & If(range Is Nothing, "", "|Name: Ann Alpha;Name: Bob Beta;")
         Assert.Equal(expected, DocText(target))

@@ -15,11 +15,8 @@ Public Class StandInRuleTests
         Try
             Using dlg As New dlgActivate
                 dlg.Show()
-                For i As Integer = 1 To 10
-                    Application.DoEvents()
-                Next
                 Assert.EndsWith("days left in your trial period.)", dlg.lblActivate.Text)
-                Assert.Equal("", dlg.lblActivate.Bounds.ToString() & GetType(DevExpress.XtraEditors.LabelControl).Assembly.Location & dlg.AutoScaleMode.ToString())
+                Assert.True(dlg.lblActivate.Height >= 4 * dlg.lblActivate.Font.Height)
             End Using
         Finally
             File.Delete(firstRunFile)

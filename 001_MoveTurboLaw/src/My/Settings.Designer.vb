@@ -55,7 +55,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/error-reporting/submit.php")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/error-reporting/submit.php")>  _
         Public ReadOnly Property ErrorReportURL() As String
             Get
                 Return CType(Me("ErrorReportURL"),String)
