@@ -19,7 +19,7 @@ Public Class MainWindowTests
 
     Private Shared ReadOnly Kept As String() = {"databaseFileName", "CasesPath", "lastBUFolder", "lastBackupDate", "tlNetwork",
         "WorkOffline", "NetworkPath", "MasterDatabase", "MasterCaseFolder", "ProgramPath", "BackupReminderInterval", "ShowInactiveCases",
-        "CaseSortColumn", "CaseSortOrder", "autoUpdates", "updateReminder", "MySkinName"}
+        "CaseSortColumn", "CaseSortOrder", "autoUpdates", "updateReminder", "MySkinName", "ConflictOption"}
     Private ReadOnly m_folder As String = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "mw-" & Guid.NewGuid.ToString("N"))
     Private ReadOnly m_db As String = Path.Combine(m_folder, "branobex.mdb")
     Private ReadOnly m_kept As New Dictionary(Of String, Object)
@@ -84,12 +84,17 @@ Public Class MainWindowTests
         Return main
     End Function
 
-    ''' <summary>Runs act on the next visible form that matches (a modal dialog opened by the code under test).</summary>
+    ''' <summary>
+    ''' Runs act on the next visible form that matches (a modal dialog opened by the code under test);
+    ''' one that never comes fails the test rather than leaving it waiting.
+    ''' </summary>
     Private Sub WhenShown(Of T As Form)(ByVal act As Action(Of T), Optional ByVal match As Func(Of T, Boolean) = Nothing)
         Dim tmr As New Timer With {.Interval = 100}
+        Dim limit As Date = Date.Now.AddSeconds(60)
         m_timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso (match Is Nothing OrElse match(x)))
+                                 If f Is Nothing AndAlso Date.Now > limit Then tmr.Stop() : Throw New TimeoutException(GetType(T).Name & " was not shown")
                                  If f Is Nothing Then Return
                                  tmr.Stop()
                                  act(f)
@@ -108,7 +113,7 @@ Public Class MainWindowTests
         WhenShown(Of Form)(Sub(f)
                                Descendants(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
                                Buttons(f).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                           End Sub, Function(f) Descendants(f).OfType(Of ComboBox).Any())
+                           End Sub, Function(f) f.GetType.DeclaringType Is GetType(CommonDialog) AndAlso Descendants(f).OfType(Of ComboBox).Any())
     End Sub
 
     Private Shared Function Descendants(ByVal c As Control) As IEnumerable(Of Control)
@@ -319,6 +324,8 @@ Public Class MainWindowTests
             Assert.True(Directory.Exists(Path.Combine(net, "Cases", "MA", "General Litigation", "1")))
 
             ' Offline with the first case only: a local copy of the database and of that case's folder
+            Dim memo As String = Path.Combine("Cases", "MA", "General Litigation", "1", "memo.txt")
+            File.WriteAllText(Path.Combine(net, memo), "memo")
             WhenShown(Of dlgChooseCases)(Sub(d)
                                              d.lstCases.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Smith v. Jones").Checked = True
                                              d.btnContinue.PerformClick()
@@ -329,12 +336,13 @@ Public Class MainWindowTests
             Assert.Equal(Path.Combine(local, "branobex.mdb"), TL2Database.DatabaseFileName)
             Assert.True(Directory.Exists(Path.Combine(local, "Cases", "MA", "General Litigation", "1")))
             Assert.False(Directory.Exists(Path.Combine(local, "Cases", "MA", "Personal Injury", "2")))
-            ' A document written offline goes to the network folder when going back online
-            File.WriteAllText(Path.Combine(local, "Cases", "MA", "General Litigation", "1", "memo.txt"), "offline memo")
+            ' A document changed offline replaces the network one when going back online ("ask" copies it)
+            File.WriteAllText(Path.Combine(local, memo), "offline memo")
+            BrimeVel.My.Settings.ConflictOption = "ask"
             main.btnWorkOffline.PerformClick()
             Assert.False(BrimeVel.My.Settings.WorkOffline)
             Assert.Equal(Path.Combine(net, "branobex.mdb"), TL2Database.DatabaseFileName)
-            Assert.Equal("offline memo", File.ReadAllText(Path.Combine(net, "Cases", "MA", "General Litigation", "1", "memo.txt")))
+            Assert.Equal("offline memo", File.ReadAllText(Path.Combine(net, memo)))
             Assert.Equal({"Working Offline", "Working Online"}, m_messages)
 
             ' Stand-alone goes back to the data folder in My Documents
@@ -379,9 +387,10 @@ Public Class MainWindowTests
                                          noBboAddDisabled = Not w.btnAddAttorney.Enabled
                                          w.txtAttorneyBBO.Text = "888"
                                          w.btnAddAttorney.PerformClick()
+                                         w.WelcomeWizardControl.SelectedPageIndex = 1 ' the firm page
                                          w.txtFirmZip.Text = "02110"
-                                         w.radioNotAutomatic.Checked = True
                                          w.WelcomeWizardControl.SelectedPageIndex = 2
+                                         w.radioNotAutomatic.Checked = True
                                          Finish(w)
                                      End Sub)
             main.btnWelcomeWizard.PerformClick()

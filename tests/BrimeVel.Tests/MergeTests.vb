@@ -207,7 +207,7 @@ Public Class MergeTests
         Install(New Document With {.state = state, .aop = aop, .formType = "Forms", .documentFileName = "Doc", .fileType = "docx", .pc = range IsNot Nothing},
                 P(FT(caseField)) & If(range Is Nothing, "", Block(range, nameField)))
         ' the case documents window: Create, the party chooser's Continue (every party listed is in), the merge
-        Using chooser As IDisposable = WhenShown(Of Form)(Sub(pc) CType(CallByName(pc, "btnContinue", CallType.Get), DevExpress.XtraEditors.SimpleButton).PerformClick(), "_PC"),
+        Using chooser As IDisposable = WhenShown(Of Form)(Sub(pc) DirectCast(pc.Controls.Find("btnContinue", True)(0), IButtonControl).PerformClick(), "_PC"),
               docs As New frmCaseDocs With {.Tag = theCase}
             docs.Show()
             Application.DoEvents()
@@ -223,6 +223,10 @@ Public Class MergeTests
     Public Sub Merge_RangesFormatsDocVariablesAndCleanup()
         Dim theCase As TLCase = NewCase("CT", "Family Law")
         AddPeople(theCase)
+        For Each child As Divorce.Common.Child In Divorce.Common.Child.GetChildren(theCase.index)
+            child.flagSpecial = True   ' chosen for the document
+            child.Save()
+        Next
         Dim target As String = Path.Combine(Folder, "out.docx")
         ' CT checks for a Plaintiffs range but merges "Petitioners", a range this template lacks
         Dim row As String = "<w:tr><w:tc>" & P(MF("RangeStart:Children") & MF("firstName")) & "</w:tc><w:tc>" & P(MF("lastName") & MF("RangeEnd:Children")) & "</w:tc></w:tr>"
