@@ -7,7 +7,7 @@
 '   <Table()>                                  ' table "Divorce_Common_Party" (full name below
 '   Public Class Party                         ' BranoBexDB, dots made "_"), key column "id"
 '       Inherits TrackedRecord                 ' optional: gives hasChanged (see below)
-'       Public Property id As Integer          ' key: INTEGER PRIMARY KEY, 0 = not saved yet
+'       Public Property id As Integer          ' key: INTEGER PRIMARY KEY AUTOINCREMENT (a deleted record's key is not given out again, as in Access), 0 = not saved yet
 '       Public Property caseReference As Integer
 '       Public Property firstName As String = String.Empty
 '       <NotStored()> Public Property selected As Boolean    ' in-memory flag, no column
@@ -383,7 +383,7 @@ Namespace BranoBexDB
                 Dim defs As New List(Of String)
                 For Each p As PropertyInfo In Columns(t)
                     If key IsNot Nothing AndAlso p.Name = key.Name Then
-                        defs.Add("[" & p.Name & "] INTEGER PRIMARY KEY")
+                        defs.Add("[" & p.Name & "] INTEGER PRIMARY KEY AUTOINCREMENT")
                     Else
                         defs.Add("[" & p.Name & "] " & SqlType(p.PropertyType))
                     End If

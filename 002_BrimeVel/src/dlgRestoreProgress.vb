@@ -156,7 +156,7 @@ Public Class dlgRestoreProgress
         End If
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Utilities.LogUXEvent(System.Reflection.MethodBase.GetCurrentMethod.Name, Me.Name)
         If Me.RestoreWorker.IsBusy And (Not Me.RestoreWorker.CancellationPending) Then
             Me.RestoreWorker.CancelAsync()

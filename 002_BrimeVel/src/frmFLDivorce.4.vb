@@ -189,8 +189,8 @@ Partial Public Class frmFLDivorce
             m_case.stateOfMarriageFull = String.Empty
         Else
             m_case.stateOfMarriage = cmbCaseMarriageState.SelectedItem
-            m_case.stateOfMarriageFull = TL2Database.GetFullStateName(m_case.marriedState)
-            If m_case.stateOfMarriageFull.Length = 0 Then m_case.stateOfMarriageFull = m_case.marriedState
+            m_case.stateOfMarriageFull = TL2Database.GetFullStateName(m_case.stateOfMarriage)
+            If m_case.stateOfMarriageFull.Length = 0 Then m_case.stateOfMarriageFull = m_case.stateOfMarriage
         End If
 
         m_case.Save()

@@ -274,7 +274,7 @@ Partial Class frmMACriminal
         Me.grpCaseInfo.Controls.Add(Me.grpCaseStatus)
         Me.grpCaseInfo.Location = New System.Drawing.Point(3, 3)
         Me.grpCaseInfo.Name = "grpCaseInfo"
-        Me.grpCaseInfo.Size = New System.Drawing.Size(735, 110)
+        Me.grpCaseInfo.Size = New System.Drawing.Size(725, 110)
         Me.grpCaseInfo.TabIndex = 0
         Me.grpCaseInfo.TabStop = False
         Me.grpCaseInfo.Text = "Required Information"
@@ -292,7 +292,7 @@ Partial Class frmMACriminal
         Me.txtCaseName.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txtCaseName.Location = New System.Drawing.Point(120, 22)
         Me.txtCaseName.Name = "txtCaseName"
-        Me.txtCaseName.Size = New System.Drawing.Size(605, 22)
+        Me.txtCaseName.Size = New System.Drawing.Size(595, 22)
         Me.txtCaseName.TabIndex = 1
         '
         'LabelControl6
@@ -318,7 +318,7 @@ Partial Class frmMACriminal
         Me.grpCaseStatus.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.grpCaseStatus.Controls.Add(Me.optCaseActive)
         Me.grpCaseStatus.Controls.Add(Me.optCaseInactive)
-        Me.grpCaseStatus.Location = New System.Drawing.Point(600, 48)
+        Me.grpCaseStatus.Location = New System.Drawing.Point(590, 48)
         Me.grpCaseStatus.Name = "grpCaseStatus"
         Me.grpCaseStatus.Size = New System.Drawing.Size(125, 56)
         Me.grpCaseStatus.TabIndex = 4
@@ -367,7 +367,7 @@ Partial Class frmMACriminal
         Me.grpCaseOptional.Controls.Add(Me.txtCaseDivision)
         Me.grpCaseOptional.Location = New System.Drawing.Point(3, 118)
         Me.grpCaseOptional.Name = "grpCaseOptional"
-        Me.grpCaseOptional.Size = New System.Drawing.Size(735, 150)
+        Me.grpCaseOptional.Size = New System.Drawing.Size(725, 150)
         Me.grpCaseOptional.TabIndex = 1
         Me.grpCaseOptional.TabStop = False
         Me.grpCaseOptional.Text = "Case && Court Information (Optional)"
@@ -489,7 +489,7 @@ Partial Class frmMACriminal
         '
         'lblCaseDivision
         '
-        Me.lblCaseDivision.Location = New System.Drawing.Point(565, 25)
+        Me.lblCaseDivision.Location = New System.Drawing.Point(560, 25)
         Me.lblCaseDivision.Name = "lblCaseDivision"
         Me.lblCaseDivision.Size = New System.Drawing.Size(50, 15)
         Me.lblCaseDivision.TabIndex = 13
@@ -498,9 +498,9 @@ Partial Class frmMACriminal
         '
         'txtCaseDivision
         '
-        Me.txtCaseDivision.Location = New System.Drawing.Point(565, 46)
+        Me.txtCaseDivision.Location = New System.Drawing.Point(560, 46)
         Me.txtCaseDivision.Name = "txtCaseDivision"
-        Me.txtCaseDivision.Size = New System.Drawing.Size(160, 22)
+        Me.txtCaseDivision.Size = New System.Drawing.Size(150, 22)
         Me.txtCaseDivision.TabIndex = 14
         Me.txtCaseDivision.Visible = False
         '
@@ -513,7 +513,7 @@ Partial Class frmMACriminal
         Me.grpCaseFolder.Controls.Add(Me.txtCustomCaseFolder)
         Me.grpCaseFolder.Location = New System.Drawing.Point(3, 276)
         Me.grpCaseFolder.Name = "grpCaseFolder"
-        Me.grpCaseFolder.Size = New System.Drawing.Size(735, 128)
+        Me.grpCaseFolder.Size = New System.Drawing.Size(725, 128)
         Me.grpCaseFolder.TabIndex = 2
         Me.grpCaseFolder.TabStop = False
         Me.grpCaseFolder.Text = "Where will files for this case be saved?"
@@ -556,7 +556,7 @@ Partial Class frmMACriminal
         Me.txtCustomCaseFolder.Name = "txtCustomCaseFolder"
         Me.txtCustomCaseFolder.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "Browse...", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), Nothing, "", Nothing, Nothing, True)})
         Me.txtCustomCaseFolder.Properties.ReadOnly = True
-        Me.txtCustomCaseFolder.Size = New System.Drawing.Size(715, 22)
+        Me.txtCustomCaseFolder.Size = New System.Drawing.Size(705, 22)
         Me.txtCustomCaseFolder.TabIndex = 3
         Me.txtCustomCaseFolder.Visible = False
         '
@@ -831,7 +831,7 @@ Partial Class frmMACriminal
         Me.lstDefendants.HideSelection = False
         Me.lstDefendants.Location = New System.Drawing.Point(430, 6)
         Me.lstDefendants.Name = "lstDefendants"
-        Me.lstDefendants.Size = New System.Drawing.Size(305, 366)
+        Me.lstDefendants.Size = New System.Drawing.Size(295, 366)
         Me.lstDefendants.TabIndex = 31
         Me.lstDefendants.UseCompatibleStateImageBehavior = False
         Me.lstDefendants.View = System.Windows.Forms.View.Details
@@ -850,7 +850,7 @@ Partial Class frmMACriminal
         '
         Me.btnDeleteDefendant.Location = New System.Drawing.Point(430, 378)
         Me.btnDeleteDefendant.Name = "btnDeleteDefendant"
-        Me.btnDeleteDefendant.Size = New System.Drawing.Size(305, 34)
+        Me.btnDeleteDefendant.Size = New System.Drawing.Size(295, 34)
         Me.btnDeleteDefendant.TabIndex = 32
         Me.btnDeleteDefendant.Text = "Delete Defendant"
         Me.btnDeleteDefendant.ImageOptions.Image = My.Resources.Resources.cross
@@ -1063,7 +1063,7 @@ Partial Class frmMACriminal
         Me.lstParties.HideSelection = False
         Me.lstParties.Location = New System.Drawing.Point(430, 6)
         Me.lstParties.Name = "lstParties"
-        Me.lstParties.Size = New System.Drawing.Size(305, 354)
+        Me.lstParties.Size = New System.Drawing.Size(295, 354)
         Me.lstParties.TabIndex = 23
         Me.lstParties.UseCompatibleStateImageBehavior = False
         Me.lstParties.View = System.Windows.Forms.View.Details
@@ -1082,7 +1082,7 @@ Partial Class frmMACriminal
         '
         Me.btnDeleteParty.Location = New System.Drawing.Point(430, 366)
         Me.btnDeleteParty.Name = "btnDeleteParty"
-        Me.btnDeleteParty.Size = New System.Drawing.Size(305, 34)
+        Me.btnDeleteParty.Size = New System.Drawing.Size(295, 34)
         Me.btnDeleteParty.TabIndex = 24
         Me.btnDeleteParty.Text = "Delete Party"
         Me.btnDeleteParty.ImageOptions.Image = My.Resources.Resources.cross

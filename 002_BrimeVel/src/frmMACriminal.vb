@@ -420,7 +420,7 @@ Public Class frmMACriminal
             nameDlg.txtMiddleName.Text = thePerson.middleName
             nameDlg.txtLastName.Text = thePerson.lastName
             nameDlg.txtMaidenName.Text = thePerson.maidenName
-            If Not withMaidenName Then nameDlg.LayoutControlMaidenName.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+            nameDlg.LayoutControlMaidenName.Visibility = If(withMaidenName, DevExpress.XtraLayout.Utils.LayoutVisibility.Always, DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
             If nameDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
                 thePerson.firstName = nameDlg.txtFirstName.Text
                 thePerson.middleName = nameDlg.txtMiddleName.Text

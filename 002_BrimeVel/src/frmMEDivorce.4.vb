@@ -128,10 +128,10 @@ Partial Public Class frmMEDivorce
                 .stateOfMarriageFull = String.Empty
             Else
                 .stateOfMarriage = Me.cmbCaseMarriageState.SelectedItem
-                .stateOfMarriageFull = BranoBexDB.TL2Database.GetFullStateName(.marriedState)
+                .stateOfMarriageFull = BranoBexDB.TL2Database.GetFullStateName(.stateOfMarriage)
                 ' If the full-name lookup returns nothing, the stored value falls back to the
                 ' value that was looked up.
-                If .stateOfMarriageFull.Length = 0 Then .stateOfMarriageFull = .marriedState
+                If .stateOfMarriageFull.Length = 0 Then .stateOfMarriageFull = .stateOfMarriage
             End If
 
             .Save()

@@ -136,7 +136,7 @@ Partial Friend Class frmNav
             txtSearch.EditValue = Nothing
 
             For Each b As DevExpress.XtraEditors.Controls.EditorButton In txtSearch.Properties.Buttons
-                If b.Kind = ButtonPredefines.Clear Then
+                If b.Kind = ButtonPredefines.Delete Then
                     b.Visible = False
                 End If
                 If b.Kind = ButtonPredefines.Search Then
@@ -156,7 +156,7 @@ Partial Friend Class frmNav
     Private Sub txtSearch_EditValueChanged(sender As Object, e As EventArgs) Handles txtSearch.EditValueChanged
         If txtSearch.Text.Length > 0 Then
             For Each b As EditorButton In txtSearch.Properties.Buttons
-                If b.Kind = ButtonPredefines.Clear Then
+                If b.Kind = ButtonPredefines.Delete Then
                     b.Visible = True
                 End If
                 If b.Kind = ButtonPredefines.Search Then
@@ -170,7 +170,7 @@ Partial Friend Class frmNav
             txtSearch.EditValue = Nothing
 
             For Each b As DevExpress.XtraEditors.Controls.EditorButton In txtSearch.Properties.Buttons
-                If b.Kind = ButtonPredefines.Clear Then
+                If b.Kind = ButtonPredefines.Delete Then
                     b.Visible = False
                 End If
                 If b.Kind = ButtonPredefines.Search Then
@@ -230,7 +230,7 @@ Partial Friend Class frmNav
     ''' EditValueChanged handler then reloads the list without the filter.
     ''' </summary>
     Private Sub RepositoryItemCmbShowOnly_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles RepositoryItemCmbShowOnly.ButtonClick
-        If e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Clear Then
+        If e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Delete Then
             DirectCast(sender, ComboBoxEdit).SelectedItem = Nothing
             cmbShowOnly.EditValue = Nothing
         End If

@@ -223,9 +223,9 @@ Partial Public Class frmSCDivorce
         Else
             m_case.stateOfMarriage = cmbCaseMarriageState.SelectedItem
             m_case.stateOfMarriageFull = 
-            TL2Database.GetFullStateName(m_case.marriedState)
+            TL2Database.GetFullStateName(m_case.stateOfMarriage)
             If m_case.stateOfMarriageFull.Length = 0 Then
-                m_case.stateOfMarriageFull = m_case.marriedState
+                m_case.stateOfMarriageFull = m_case.stateOfMarriage
             End If
         End If
 

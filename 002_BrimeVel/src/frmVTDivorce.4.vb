@@ -140,10 +140,10 @@ Partial Public Class frmVTDivorce
         Else
             ' The items are strings, because the list is filled from GetStateAbbreviations.
             m_case.stateOfMarriage = CType(cmbCaseMarriageState.SelectedItem, String)
-            m_case.stateOfMarriageFull = BranoBexDB.TL2Database.GetFullStateName(m_case.marriedState)
+            m_case.stateOfMarriageFull = BranoBexDB.TL2Database.GetFullStateName(m_case.stateOfMarriage)
             ' When the lookup finds no full name, marriedState is stored instead, so
             ' stateOfMarriageFull is not left empty.
-            If m_case.stateOfMarriageFull.Length = 0 Then m_case.stateOfMarriageFull = m_case.marriedState
+            If m_case.stateOfMarriageFull.Length = 0 Then m_case.stateOfMarriageFull = m_case.stateOfMarriage
         End If
 
         m_case.Save()

@@ -199,26 +199,32 @@ Public Class StateWizardTests
     End Sub
 
     <Fact>
-    Public Sub SavingAPartyWhoIsInAnotherCase_ShowsTheConflictThroughDlgConflicts()
+    Public Sub ChoosingAPartyOfAnotherCase_CopiesIt_AndShowsTheConflictThroughDlgConflicts()
         Dim other As New TLCase With {.caseName = "Old Case", .state = "ME", .aop = "Family Matters"}
         other.Save()
         Call New Party With {.firstName = "Mary", .lastName = "Smith", .ssn = "111-22-3333", .caseReference = other.index}.Save()
         Dim shown As String = Nothing
+        Dim index As Integer
         Using w As New frmMEDivorce
             w.Show()
             w.txtCaseName.Text = "New Case"
             w.CaseWizard.SetNextPage()
             w.optPlaintiff.Checked = True
-            EnterName(w, "EditName", "Mary", "Jones")
-            w.txtSSN.Text = "111-22-3333"
+            WhenShown(Of dlgChooseParty)(Sub(d)
+                                             d.lstParties.Items(0).Selected = True
+                                             d.btnOK.PerformClick()
+                                         End Sub)
+            w.GetType().GetMethod("txtName_ButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w, {w.txtName, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(w.txtName.Properties.Buttons(1))})
             WhenShown(Of dlgConflicts)(Sub(d)
                                            shown = d.lblHeading.Text & ": " & String.Join(", ", d.lstConflicts.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                                            d.btnOK.PerformClick()
                                        End Sub)
             w.btnSaveParty.PerformClick()
             Click(w.CaseWizard, w.CaseWizard.FinishText)
+            index = CType(Priv(w, "m_case"), TLCase).index
         End Using
-        Assert.Equal("These parties share the same name/SSN/taxID as Mary Jones: Mary Smith (Old Case)", shown)
+        Assert.Equal("These parties share the same name/SSN/taxID as Mary Smith: Mary Smith (Old Case)", shown)
+        Assert.Equal("Mary Smith 111-22-3333 Plaintiff", Party.GetParties(index).Cast(Of Party).Select(Function(p) p.fullName & " " & p.ssn & " " & p.positionInCase).Single)
     End Sub
 
     <Fact>
