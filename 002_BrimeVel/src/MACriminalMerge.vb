@@ -805,7 +805,7 @@ Module MACriminalMerge
                 MergeUtils.FillCheckbox(field_prefix & "RONo", True)
             Case "Past"
                 MergeUtils.FillCheckbox(field_prefix & "ROPast", True)
-            Case "Current"
+            Case "Present"
                 MergeUtils.FillCheckbox(field_prefix & "ROCurrent", True)
         End Select
 

@@ -146,7 +146,7 @@ Namespace BranoBexDB.Criminal.MA
         Public Property weight As String = String.Empty
         Public Property workPhone As String = String.Empty
         Public Property zip As String = String.Empty
-        Public Property pSelected As Boolean
+        Public Property pSelected As Boolean = True
 
         Public ReadOnly Property nameFML As String
             Get
