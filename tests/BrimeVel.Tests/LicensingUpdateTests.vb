@@ -185,7 +185,7 @@ Public Class LicensingUpdateTests
         File.WriteAllText(uxLog, "event")
         Using main As New frmMain
             main.UXReportWorker.RunWorkerAsync()
-            Pump(Function() Not main.UXReportWorker.IsBusy)
+            Pump(Function() Not File.Exists(uxLog)) ' sent, then deleted by the worker
             main.GetType().GetMethod("SendErrorReport", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
             Pump(Function() m_serverLog.ToString().Contains("/error-reporting/submit.php"))
         End Using
