@@ -144,17 +144,17 @@ Public MustInherit Class DocTestBase
     End Sub
 
     ''' <summary>dlgMergeDocument's job for a case: the template merged into target.</summary>
-    Protected Sub Merge(ByVal theCase As TLCase, ByVal template As String, ByVal target As String, Optional ByVal formType As String = "Forms")
+    Protected Sub Merge(ByVal theCase As TLCase, ByVal template As String, ByVal target As String)
         Using dlg As New dlgMergeDocument, limit As New System.Windows.Forms.Timer With {.Interval = 60000}
             AddHandler limit.Tick, Sub() dlg.Close()   ' a merge error leaves the dialog open under Mono
             limit.Start()
-            dlg.SetInfo(New Document With {.state = theCase.state, .aop = theCase.aop, .documentFileName = "Doc", .fileType = Path.GetExtension(template).Substring(1), .formType = formType}, theCase, template, target)
+            dlg.SetInfo(New Document With {.state = theCase.state, .aop = theCase.aop, .documentFileName = "Doc", .fileType = Path.GetExtension(template).Substring(1), .formType = "Forms"}, theCase, template, target)
             Assert.True(dlg.ShowDialog() = DialogResult.OK, String.Join(" / ", Messages))
         End Using
     End Sub
 End Class
 
-''' <summary>The merge: each state's and area's module through dlgMergeDocument, and the rules of the merge.</summary>
+''' <summary>The merge: each state's and area's module from the case documents window, and the rules of the merge.</summary>
 Public Class MergeTests
     Inherits DocTestBase
 
