@@ -239,6 +239,7 @@ Public Class LicensingUpdateTests
             CallPrivate(update, "lnkViewUpdated_Click", update.lnkViewUpdated, EventArgs.Empty)
         End Using
         Assert.Equal("installer", File.ReadAllText(installer))
+        File.Delete(installer) ' else the next start launches it
         Assert.Contains("Program Update - Version 99.0", Assert.Single(changed))
     End Sub
 

@@ -32,6 +32,7 @@ Public Class StartTests
             BrimeVel.My.Settings(name) = String.Empty
             Utilities.SaveOldSetting(name, String.Empty)
         Next
+        BrimeVel.My.Settings.Save() ' the start's settings upgrade reads back what an earlier run saved
         Dim dataFolder As String = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "BranoBex")
         If Directory.Exists(dataFolder) Then Directory.Delete(dataFolder, True)
 
