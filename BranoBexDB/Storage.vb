@@ -80,8 +80,44 @@ Namespace BranoBexDB
         Inherits Attribute
     End Class
 
-    ''' <summary>A record whose hasChanged tells whether its stored values changed (see the top comment).</summary>
+    ''' <summary>A record with a postal address, and that address as the merges, reports and wizards print it.</summary>
+    Public MustInherit Class AddressRecord
+        Public Property address1 As String = String.Empty
+        Public Property address2 As String = String.Empty
+        Public Property city As String = String.Empty
+        Public Property state As String = String.Empty
+        Public Property stateFull As String = String.Empty
+        Public Property zip As String = String.Empty
+
+        Public ReadOnly Property AddressString As String
+            Get
+                Return RecordFormat.AddressString(address1, address2, city, state, zip)
+            End Get
+        End Property
+
+        Public ReadOnly Property StreetAddress As String
+            Get
+                Return RecordFormat.StreetAddress(address1, address2)
+            End Get
+        End Property
+
+        Public ReadOnly Property AddressBlock As String
+            Get
+                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
+            End Get
+        End Property
+
+        Public ReadOnly Property CityStateZip As String
+            Get
+                Return RecordFormat.CityStateZip(city, state, zip)
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>An address record whose hasChanged tells whether its stored values changed (see the top comment).</summary>
     Public MustInherit Class TrackedRecord
+        Inherits AddressRecord
+
         <NotStored()> Public Property hasChanged As Boolean
             Get
                 Return IsChanged(Me)

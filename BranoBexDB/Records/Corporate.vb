@@ -6,11 +6,9 @@ Namespace BranoBexDB.Corporate.MA
     ''' <summary>The corporation of a corporate case.</summary>
     <Table()>
     Public Class Corporation
+        Inherits AddressRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property commonStockAuthorized As String = String.Empty
         Public Property commonStockIssued As String = String.Empty
         Public Property contactAddress1 As String = String.Empty
@@ -31,25 +29,10 @@ Namespace BranoBexDB.Corporate.MA
         Public Property preferredStockAuthorized As String = String.Empty
         Public Property preferredStockIssued As String = String.Empty
         Public Property publiclyTraded As Boolean
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         Public ReadOnly Property ContactAddressString As String
             Get
                 Return RecordFormat.AddressString(contactAddress1, contactAddress2, contactCity, contactState, contactZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -59,21 +42,9 @@ Namespace BranoBexDB.Corporate.MA
             End Get
         End Property
 
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
         Public ReadOnly Property ContactStreetAddress As String
             Get
                 Return RecordFormat.StreetAddress(contactAddress1, contactAddress2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
             End Get
         End Property
 
@@ -100,9 +71,6 @@ Namespace BranoBexDB.Corporate.MA
         Inherits TrackedRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property coType As String = String.Empty
         Public Property county As String = String.Empty
         Public Property cRef As Integer
@@ -115,38 +83,11 @@ Namespace BranoBexDB.Corporate.MA
         Public Property POstate As String = String.Empty
         Public Property POstateFull As String = String.Empty
         Public Property POzip As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property termExpirationDate As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         Public ReadOnly Property POAddressString As String
             Get
                 Return RecordFormat.AddressString(POaddress1, POaddress2, POcity, POstate, POzip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
             End Get
         End Property
 

@@ -6,12 +6,10 @@ Namespace BranoBexDB.Criminal.MA
     ''' <summary>The attorney of a party of a criminal case; side is the side the attorney is for.</summary>
     <Table()>
     Public Class Attorney
+        Inherits AddressRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property bbo As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property client_id As Integer
         Public Property email As String = String.Empty
         Public Property fax As String = String.Empty
@@ -21,10 +19,7 @@ Namespace BranoBexDB.Criminal.MA
         Public Property lastName As String = String.Empty
         Public Property phone As String = String.Empty
         Public Property side As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property title As String = String.Empty
-        Public Property zip As String = String.Empty
 
         Public ReadOnly Property nameFML As String
             Get
@@ -39,30 +34,6 @@ Namespace BranoBexDB.Criminal.MA
         Public ReadOnly Property AttorneyAddressBlock As String
             Get
                 Return vbVerticalTab & RecordFormat.Lines(firmName, AddressBlock)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
             End Get
         End Property
 
@@ -91,13 +62,10 @@ Namespace BranoBexDB.Criminal.MA
         Inherits TrackedRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property aRef As String = String.Empty
         Public Property cellPhone As String = String.Empty
         Public Property childSupport As Boolean
         Public Property citizenship As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property clothing As String = String.Empty
         Public Property complexion As String = String.Empty
         Public Property county As String = String.Empty
@@ -141,11 +109,8 @@ Namespace BranoBexDB.Criminal.MA
         Public Property siblings As String = String.Empty
         Public Property special_ed As Boolean
         Public Property ssn As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property weight As String = String.Empty
         Public Property workPhone As String = String.Empty
-        Public Property zip As String = String.Empty
         Public Property pSelected As Boolean = True
 
         Public ReadOnly Property nameFML As String
@@ -154,33 +119,9 @@ Namespace BranoBexDB.Criminal.MA
             End Get
         End Property
 
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
         Public ReadOnly Property nameLFM As String
             Get
                 Return RecordFormat.NameLFM(firstName, middleName, lastName)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 

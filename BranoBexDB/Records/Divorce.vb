@@ -10,8 +10,6 @@ Namespace BranoBexDB.Divorce.Common
         Inherits TrackedRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property adoptedFirstName As String = String.Empty
         Public Property adoptedFullName As String = String.Empty
         Public Property adoptedLastName As String = String.Empty
@@ -19,7 +17,6 @@ Namespace BranoBexDB.Divorce.Common
         Public Property AdultDependent As Boolean
         Public Property bfRef As Integer
         Public Property caseReference As Integer
-        Public Property city As String = String.Empty
         Public Property cityOfBirth As String = String.Empty
         Public Property CommonBirth As Boolean
         Public Property countryOfBirth As String = String.Empty
@@ -33,11 +30,8 @@ Namespace BranoBexDB.Divorce.Common
         Public Property middleName As String = String.Empty
         Public Property mRef As Integer
         Public Property ssn As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property stateOfBirth As String = String.Empty
         Public Property stateOfBirthFull As String = String.Empty
-        Public Property zip As String = String.Empty
 
         Public ReadOnly Property age As String
             Get
@@ -60,30 +54,6 @@ Namespace BranoBexDB.Divorce.Common
         Public ReadOnly Property nameLFMI As String
             Get
                 Return RecordFormat.NameLFMI(firstName, middleName, lastName)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -150,51 +120,22 @@ Namespace BranoBexDB.Divorce.Common
     ''' <summary>An attorney of a family case who is not in the user's firm, or a party's pro se entry.</summary>
     <Table()>
     Public Class OpposingCounsel
+        Inherits AddressRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property bboNum As String = String.Empty
         Public Property case_id As Integer
-        Public Property city As String = String.Empty
         Public Property client_id As Integer
         Public Property email As String = String.Empty
         Public Property fax As String = String.Empty
         Public Property firm As String = String.Empty
         Public Property fullName As String = String.Empty
         Public Property phone As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         ''' <summary>The lines under the attorney's name in a signature block: firm, then address.</summary>
         Public ReadOnly Property AttorneyAddressBlock As String
             Get
                 Return RecordFormat.Lines(firm, AddressBlock)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -225,10 +166,7 @@ Namespace BranoBexDB.Divorce.Common
         Inherits TrackedRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property caseReference As Integer
-        Public Property city As String = String.Empty
         Public Property county As String = String.Empty
         Public Property custom5 As String = String.Empty
         Public Property dob As String = String.Empty
@@ -251,9 +189,6 @@ Namespace BranoBexDB.Divorce.Common
         Public Property pob As String = String.Empty
         Public Property positionInCase As String = String.Empty
         Public Property ssn As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
 
         Public ReadOnly Property fullName As String
             Get
@@ -276,30 +211,6 @@ Namespace BranoBexDB.Divorce.Common
         Public ReadOnly Property nameFMIL As String
             Get
                 Return RecordFormat.NameFMIL(firstName, middleName, lastName)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 

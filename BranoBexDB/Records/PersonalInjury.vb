@@ -6,13 +6,11 @@ Namespace BranoBexDB.PersonalInjury.MA
     ''' <summary>The attorney of a personal injury party.</summary>
     <Table()>
     Public Class Attorney
+        Inherits AddressRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property bboNum As String = String.Empty
         Public Property case_id As Integer
-        Public Property city As String = String.Empty
         Public Property client_id As Integer
         Public Property email As String = String.Empty
         Public Property fax As String = String.Empty
@@ -21,38 +19,11 @@ Namespace BranoBexDB.PersonalInjury.MA
         Public Property fullName As String = String.Empty
         Public Property lastName As String = String.Empty
         Public Property phone As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         ''' <summary>The lines under the attorney's name in a signature block: firm, then address.</summary>
         Public ReadOnly Property AttorneyAddressBlock As String
             Get
                 Return RecordFormat.Lines(firmName, AddressBlock)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -81,10 +52,7 @@ Namespace BranoBexDB.PersonalInjury.MA
         Inherits TrackedRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property aReference As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property cReference As Integer
         Public Property custom1 As String = String.Empty
         Public Property ddb As String = String.Empty
@@ -102,9 +70,6 @@ Namespace BranoBexDB.PersonalInjury.MA
         Public Property phone As String = String.Empty
         Public Property pType As String = String.Empty
         Public Property ssn As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
         Public Property pSelected As Boolean
 
         Public ReadOnly Property lfm As String
@@ -116,30 +81,6 @@ Namespace BranoBexDB.PersonalInjury.MA
         Public ReadOnly Property fml As String
             Get
                 Return RecordFormat.NameFML(firstName, middleName, lastName)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 

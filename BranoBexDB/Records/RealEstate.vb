@@ -7,51 +7,22 @@ Namespace BranoBexDB.RealEstate.Common
     ''' <summary>The attorney of a real estate party.</summary>
     <Table()>
     Public Class Attorney
+        Inherits AddressRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property bboNum As String = String.Empty
         Public Property case_id As Integer
-        Public Property city As String = String.Empty
         Public Property client_id As Integer
         Public Property email As String = String.Empty
         Public Property fax As String = String.Empty
         Public Property firmName As String = String.Empty
         Public Property fullName As String = String.Empty
         Public Property phone As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         ''' <summary>The lines under the attorney's name in a signature block: firm, then address.</summary>
         Public ReadOnly Property AttorneyAddressBlock As String
             Get
                 Return RecordFormat.Lines(firmName, AddressBlock)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -173,10 +144,7 @@ Namespace BranoBexDB.RealEstate.Common
         Inherits TrackedRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property aReference As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property county As String = String.Empty
         Public Property cReference As String = String.Empty
         Public Property dob As String = String.Empty
@@ -189,10 +157,7 @@ Namespace BranoBexDB.RealEstate.Common
         Public Property phone As String = String.Empty
         Public Property reType As String = String.Empty
         Public Property ssn As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property taxID As String = String.Empty
-        Public Property zip As String = String.Empty
         Public Property reSelected As Boolean
 
         Public ReadOnly Property fml As String
@@ -216,30 +181,6 @@ Namespace BranoBexDB.RealEstate.Common
         Public ReadOnly Property nameFMIL As String
             Get
                 Return RecordFormat.NameFMIL(firstName, middleName, lastName)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -300,11 +241,9 @@ Namespace BranoBexDB.RealEstate.Common
     ''' <summary>The property of a real estate case and its registry and title references.</summary>
     <Table()>
     Public Class PropertyInfo
+        Inherits AddressRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property closingDate As String = String.Empty
         Public Property county As String = String.Empty
         Public Property description As String = String.Empty
@@ -314,8 +253,6 @@ Namespace BranoBexDB.RealEstate.Common
         Public Property regCert As String = String.Empty
         Public Property regName As String = String.Empty
         Public Property regPage As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property titleBook As String = String.Empty
         Public Property titleCounty As String = String.Empty
         Public Property titleDistrict As String = String.Empty
@@ -323,31 +260,6 @@ Namespace BranoBexDB.RealEstate.Common
         Public Property titleNum As String = String.Empty
         Public Property titlePage As String = String.Empty
         Public Property unitNum As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
-            End Get
-        End Property
 
         ''' <summary>The record with this id; a new, empty record (id 0) when there is none.</summary>
         Public Shared Function GetProperty(ByVal propertyRef As String) As PropertyInfo

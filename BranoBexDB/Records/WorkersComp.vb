@@ -33,14 +33,13 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The injured employee and the employee's attorney.</summary>
     <Table()>
     Public Class Employee
+        Inherits AddressRecord
 
         Public Property id As Integer
         Public Property aAddress1 As String = String.Empty
         Public Property aAddress2 As String = String.Empty
         Public Property aBBONum As String = String.Empty
         Public Property aCity As String = String.Empty
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property aEmail As String = String.Empty
         Public Property aFax As String = String.Empty
         Public Property aFirm As String = String.Empty
@@ -53,7 +52,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property awwEstimated As String = String.Empty
         Public Property aZip As String = String.Empty
         Public Property case_id As Integer
-        Public Property city As String = String.Empty
         Public Property dependentsNo As String = String.Empty
         Public Property dob As String = String.Empty
         Public Property education As String = String.Empty
@@ -65,20 +63,11 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property middleName As String = String.Empty
         Public Property phone As String = String.Empty
         Public Property ssn As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property title As String = String.Empty
-        Public Property zip As String = String.Empty
 
         Public ReadOnly Property nameFML As String
             Get
                 Return RecordFormat.NameFML(firstName, middleName, lastName)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
             End Get
         End Property
 
@@ -91,24 +80,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public ReadOnly Property nameLFM As String
             Get
                 Return RecordFormat.NameLFM(firstName, middleName, lastName)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -158,14 +129,13 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The employer and its attorney.</summary>
     <Table()>
     Public Class Employer
+        Inherits AddressRecord
 
         Public Property id As Integer
         Public Property aAddress1 As String = String.Empty
         Public Property aAddress2 As String = String.Empty
         Public Property aBBONum As String = String.Empty
         Public Property aCity As String = String.Empty
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property aEmail As String = String.Empty
         Public Property aFax As String = String.Empty
         Public Property aFirm As String = String.Empty
@@ -176,44 +146,16 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property aZip As String = String.Empty
         Public Property businessType As String = String.Empty
         Public Property case_id As Integer
-        Public Property city As String = String.Empty
         Public Property industryCode As String = String.Empty
         Public Property name As String = String.Empty
         Public Property phone As String = String.Empty
         Public Property selfInsured As String = String.Empty
         Public Property siNum As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property taxID As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         Public ReadOnly Property AttorneyAddressString As String
             Get
                 Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -302,14 +244,13 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The insurer, its claims representative and its attorney.</summary>
     <Table()>
     Public Class Insurer
+        Inherits AddressRecord
 
         Public Property id As Integer
         Public Property aAddress1 As String = String.Empty
         Public Property aAddress2 As String = String.Empty
         Public Property aBBONum As String = String.Empty
         Public Property aCity As String = String.Empty
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property aEmail As String = String.Empty
         Public Property aFax As String = String.Empty
         Public Property aFirm As String = String.Empty
@@ -320,7 +261,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property aZip As String = String.Empty
         Public Property case_id As Integer
         Public Property caseFileNo As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property CRaddress1 As String = String.Empty
         Public Property CRaddress2 As String = String.Empty
         Public Property CRcity As String = String.Empty
@@ -334,16 +274,7 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property policyNo As String = String.Empty
         Public Property report As String = String.Empty
         Public Property reportDate As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property taxID As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         Public ReadOnly Property CRAddressString As String
             Get
@@ -354,24 +285,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public ReadOnly Property AttorneyAddressString As String
             Get
                 Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -442,11 +355,9 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The treating facility and physician (P*).</summary>
     <Table()>
     Public Class MedicalTreatment
+        Inherits AddressRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property name As String = String.Empty
         Public Property Paddress1 As String = String.Empty
         Public Property Paddress2 As String = String.Empty
@@ -455,37 +366,10 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property Pstate As String = String.Empty
         Public Property PstateFull As String = String.Empty
         Public Property Pzip As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         Public ReadOnly Property PAddressString As String
             Get
                 Return RecordFormat.AddressString(Paddress1, Paddress2, Pcity, Pstate, Pzip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -532,14 +416,13 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>A third party liable for the injury and its attorney.</summary>
     <Table()>
     Public Class ThirdParty
+        Inherits AddressRecord
 
         Public Property id As Integer
         Public Property aAddress1 As String = String.Empty
         Public Property aAddress2 As String = String.Empty
         Public Property aBBONum As String = String.Empty
         Public Property aCity As String = String.Empty
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property aEmail As String = String.Empty
         Public Property aFax As String = String.Empty
         Public Property aFirm As String = String.Empty
@@ -549,41 +432,13 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property aStateFull As String = String.Empty
         Public Property aZip As String = String.Empty
         Public Property case_id As Integer
-        Public Property city As String = String.Empty
         Public Property name As String = String.Empty
         Public Property phone As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
         Public Property status As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         Public ReadOnly Property AttorneyAddressString As String
             Get
                 Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -636,14 +491,13 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The third party's insurer, its claims representative and its attorney.</summary>
     <Table()>
     Public Class ThirdPartyInsurer
+        Inherits AddressRecord
 
         Public Property id As Integer
         Public Property aAddress1 As String = String.Empty
         Public Property aAddress2 As String = String.Empty
         Public Property aBBONum As String = String.Empty
         Public Property aCity As String = String.Empty
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property aEmail As String = String.Empty
         Public Property aFax As String = String.Empty
         Public Property aFirm As String = String.Empty
@@ -654,7 +508,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property aZip As String = String.Empty
         Public Property case_id As Integer
         Public Property cfNum As String = String.Empty
-        Public Property city As String = String.Empty
         Public Property CRaddress1 As String = String.Empty
         Public Property CRaddress2 As String = String.Empty
         Public Property CRcity As String = String.Empty
@@ -666,15 +519,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property name As String = String.Empty
         Public Property phone As String = String.Empty
         Public Property pNum As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
 
         Public ReadOnly Property CRAddressString As String
             Get
@@ -685,24 +529,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public ReadOnly Property AttorneyAddressString As String
             Get
                 Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
             End Get
         End Property
 
@@ -773,12 +599,10 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The vocational rehabilitation provider.</summary>
     <Table()>
     Public Class VocationalRehabilitation
+        Inherits AddressRecord
 
         Public Property id As Integer
-        Public Property address1 As String = String.Empty
-        Public Property address2 As String = String.Empty
         Public Property case_id As Integer
-        Public Property city As String = String.Empty
         Public Property counselor As String = String.Empty
         Public Property dotCode As String = String.Empty
         Public Property goal As String = String.Empty
@@ -786,33 +610,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property phone As String = String.Empty
         Public Property referralDate As String = String.Empty
         Public Property specialist As String = String.Empty
-        Public Property state As String = String.Empty
-        Public Property stateFull As String = String.Empty
-        Public Property zip As String = String.Empty
-
-        Public ReadOnly Property AddressString As String
-            Get
-                Return RecordFormat.AddressString(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property StreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(address1, address2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(address1, address2, city, state, zip)
-            End Get
-        End Property
-
-        Public ReadOnly Property CityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(city, state, zip)
-            End Get
-        End Property
 
         ''' <summary>The record with this id; a new, empty record (id 0) when there is none.</summary>
         Public Shared Function GetVRInfo(ByVal id As String) As VocationalRehabilitation
