@@ -30,12 +30,10 @@ Namespace BranoBexDB.WorkersComp.MA
 
     End Class
 
-    ''' <summary>The injured employee and the employee's attorney.</summary>
-    <Table()>
-    Public Class Employee
+    ''' <summary>A party of a workers' compensation case with its attorney (the a* columns).</summary>
+    Public MustInherit Class RepresentedParty
         Inherits AddressRecord
 
-        Public Property id As Integer
         Public Property aAddress1 As String = String.Empty
         Public Property aAddress2 As String = String.Empty
         Public Property aBBONum As String = String.Empty
@@ -47,10 +45,42 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property aPhone As String = String.Empty
         Public Property aState As String = String.Empty
         Public Property aStateFull As String = String.Empty
+        Public Property aZip As String = String.Empty
+
+        Public ReadOnly Property AttorneyAddressString As String
+            Get
+                Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
+            End Get
+        End Property
+
+        Public ReadOnly Property AttorneyStreetAddress As String
+            Get
+                Return RecordFormat.StreetAddress(aAddress1, aAddress2)
+            End Get
+        End Property
+
+        Public ReadOnly Property AttorneyAddressBlock As String
+            Get
+                Return RecordFormat.AddressBlock(aAddress1, aAddress2, aCity, aState, aZip)
+            End Get
+        End Property
+
+        Public ReadOnly Property AttorneyCityStateZip As String
+            Get
+                Return RecordFormat.CityStateZip(aCity, aState, aZip)
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>The injured employee and the employee's attorney.</summary>
+    <Table()>
+    Public Class Employee
+        Inherits RepresentedParty
+
+        Public Property id As Integer
         Public Property aww As String = String.Empty
         Public Property awwActual As String = String.Empty
         Public Property awwEstimated As String = String.Empty
-        Public Property aZip As String = String.Empty
         Public Property case_id As Integer
         Public Property dependentsNo As String = String.Empty
         Public Property dob As String = String.Empty
@@ -71,12 +101,6 @@ Namespace BranoBexDB.WorkersComp.MA
             End Get
         End Property
 
-        Public ReadOnly Property AttorneyAddressString As String
-            Get
-                Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
         Public ReadOnly Property nameLFM As String
             Get
                 Return RecordFormat.NameLFM(firstName, middleName, lastName)
@@ -86,24 +110,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public ReadOnly Property age As String
             Get
                 Return RecordFormat.Age(dob)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyStreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(aAddress1, aAddress2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyAddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyCityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(aCity, aState, aZip)
             End Get
         End Property
 
@@ -129,21 +135,9 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The employer and its attorney.</summary>
     <Table()>
     Public Class Employer
-        Inherits AddressRecord
+        Inherits RepresentedParty
 
         Public Property id As Integer
-        Public Property aAddress1 As String = String.Empty
-        Public Property aAddress2 As String = String.Empty
-        Public Property aBBONum As String = String.Empty
-        Public Property aCity As String = String.Empty
-        Public Property aEmail As String = String.Empty
-        Public Property aFax As String = String.Empty
-        Public Property aFirm As String = String.Empty
-        Public Property aFullName As String = String.Empty
-        Public Property aPhone As String = String.Empty
-        Public Property aState As String = String.Empty
-        Public Property aStateFull As String = String.Empty
-        Public Property aZip As String = String.Empty
         Public Property businessType As String = String.Empty
         Public Property case_id As Integer
         Public Property industryCode As String = String.Empty
@@ -152,24 +146,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public Property selfInsured As String = String.Empty
         Public Property siNum As String = String.Empty
         Public Property taxID As String = String.Empty
-
-        Public ReadOnly Property AttorneyAddressString As String
-            Get
-                Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyStreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(aAddress1, aAddress2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyAddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
 
         ''' <summary>The record with this id; a new, empty record (id 0) when there is none.</summary>
         Public Shared Function GetPerson(ByVal id As String) As Employer
@@ -244,21 +220,9 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The insurer, its claims representative and its attorney.</summary>
     <Table()>
     Public Class Insurer
-        Inherits AddressRecord
+        Inherits RepresentedParty
 
         Public Property id As Integer
-        Public Property aAddress1 As String = String.Empty
-        Public Property aAddress2 As String = String.Empty
-        Public Property aBBONum As String = String.Empty
-        Public Property aCity As String = String.Empty
-        Public Property aEmail As String = String.Empty
-        Public Property aFax As String = String.Empty
-        Public Property aFirm As String = String.Empty
-        Public Property aFullName As String = String.Empty
-        Public Property aPhone As String = String.Empty
-        Public Property aState As String = String.Empty
-        Public Property aStateFull As String = String.Empty
-        Public Property aZip As String = String.Empty
         Public Property case_id As Integer
         Public Property caseFileNo As String = String.Empty
         Public Property CRaddress1 As String = String.Empty
@@ -282,12 +246,6 @@ Namespace BranoBexDB.WorkersComp.MA
             End Get
         End Property
 
-        Public ReadOnly Property AttorneyAddressString As String
-            Get
-                Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
         Public ReadOnly Property CRStreetAddress As String
             Get
                 Return RecordFormat.StreetAddress(CRaddress1, CRaddress2)
@@ -303,24 +261,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public ReadOnly Property CRCityStateZip As String
             Get
                 Return RecordFormat.CityStateZip(CRcity, CRstate, CRzip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyStreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(aAddress1, aAddress2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyAddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyCityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(aCity, aState, aZip)
             End Get
         End Property
 
@@ -416,49 +356,13 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>A third party liable for the injury and its attorney.</summary>
     <Table()>
     Public Class ThirdParty
-        Inherits AddressRecord
+        Inherits RepresentedParty
 
         Public Property id As Integer
-        Public Property aAddress1 As String = String.Empty
-        Public Property aAddress2 As String = String.Empty
-        Public Property aBBONum As String = String.Empty
-        Public Property aCity As String = String.Empty
-        Public Property aEmail As String = String.Empty
-        Public Property aFax As String = String.Empty
-        Public Property aFirm As String = String.Empty
-        Public Property aFullName As String = String.Empty
-        Public Property aPhone As String = String.Empty
-        Public Property aState As String = String.Empty
-        Public Property aStateFull As String = String.Empty
-        Public Property aZip As String = String.Empty
         Public Property case_id As Integer
         Public Property name As String = String.Empty
         Public Property phone As String = String.Empty
         Public Property status As String = String.Empty
-
-        Public ReadOnly Property AttorneyAddressString As String
-            Get
-                Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyStreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(aAddress1, aAddress2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyAddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyCityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(aCity, aState, aZip)
-            End Get
-        End Property
 
         ''' <summary>The record with this id; a new, empty record (id 0) when there is none.</summary>
         Public Shared Function GetParty(ByVal id As String) As ThirdParty
@@ -491,21 +395,9 @@ Namespace BranoBexDB.WorkersComp.MA
     ''' <summary>The third party's insurer, its claims representative and its attorney.</summary>
     <Table()>
     Public Class ThirdPartyInsurer
-        Inherits AddressRecord
+        Inherits RepresentedParty
 
         Public Property id As Integer
-        Public Property aAddress1 As String = String.Empty
-        Public Property aAddress2 As String = String.Empty
-        Public Property aBBONum As String = String.Empty
-        Public Property aCity As String = String.Empty
-        Public Property aEmail As String = String.Empty
-        Public Property aFax As String = String.Empty
-        Public Property aFirm As String = String.Empty
-        Public Property aFullName As String = String.Empty
-        Public Property aPhone As String = String.Empty
-        Public Property aState As String = String.Empty
-        Public Property aStateFull As String = String.Empty
-        Public Property aZip As String = String.Empty
         Public Property case_id As Integer
         Public Property cfNum As String = String.Empty
         Public Property CRaddress1 As String = String.Empty
@@ -526,12 +418,6 @@ Namespace BranoBexDB.WorkersComp.MA
             End Get
         End Property
 
-        Public ReadOnly Property AttorneyAddressString As String
-            Get
-                Return RecordFormat.AddressString(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
         Public ReadOnly Property CRStreetAddress As String
             Get
                 Return RecordFormat.StreetAddress(CRaddress1, CRaddress2)
@@ -547,24 +433,6 @@ Namespace BranoBexDB.WorkersComp.MA
         Public ReadOnly Property CRCityStateZip As String
             Get
                 Return RecordFormat.CityStateZip(CRcity, CRstate, CRzip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyStreetAddress As String
-            Get
-                Return RecordFormat.StreetAddress(aAddress1, aAddress2)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyAddressBlock As String
-            Get
-                Return RecordFormat.AddressBlock(aAddress1, aAddress2, aCity, aState, aZip)
-            End Get
-        End Property
-
-        Public ReadOnly Property AttorneyCityStateZip As String
-            Get
-                Return RecordFormat.CityStateZip(aCity, aState, aZip)
             End Get
         End Property
 
