@@ -114,6 +114,36 @@ Namespace BranoBexDB
         End Property
     End Class
 
+    ''' <summary>An attorney of a case's party: the columns the attorney tables share.</summary>
+    Public MustInherit Class AttorneyRecord
+        Inherits AddressRecord
+
+        Public Property id As Integer
+        Public Property bboNum As String = String.Empty
+        Public Property case_id As Integer
+        Public Property client_id As Integer
+        Public Property email As String = String.Empty
+        Public Property fax As String = String.Empty
+        Public Property firmName As String = String.Empty
+        Public Property fullName As String = String.Empty
+        Public Property phone As String = String.Empty
+
+        ''' <summary>The lines under the attorney's name in a signature block: firm, then address.</summary>
+        Public ReadOnly Property AttorneyAddressBlock As String
+            Get
+                Return RecordFormat.Lines(firmName, AddressBlock)
+            End Get
+        End Property
+
+        Public Sub Save()
+            SaveRecord(Me)
+        End Sub
+
+        Public Sub Delete()
+            DeleteRecord(Me)
+        End Sub
+    End Class
+
     ''' <summary>An address record whose hasChanged tells whether its stored values changed (see the top comment).</summary>
     Public MustInherit Class TrackedRecord
         Inherits AddressRecord

@@ -7,24 +7,7 @@ Namespace BranoBexDB.RealEstate.Common
     ''' <summary>The attorney of a real estate party.</summary>
     <Table()>
     Public Class Attorney
-        Inherits AddressRecord
-
-        Public Property id As Integer
-        Public Property bboNum As String = String.Empty
-        Public Property case_id As Integer
-        Public Property client_id As Integer
-        Public Property email As String = String.Empty
-        Public Property fax As String = String.Empty
-        Public Property firmName As String = String.Empty
-        Public Property fullName As String = String.Empty
-        Public Property phone As String = String.Empty
-
-        ''' <summary>The lines under the attorney's name in a signature block: firm, then address.</summary>
-        Public ReadOnly Property AttorneyAddressBlock As String
-            Get
-                Return RecordFormat.Lines(firmName, AddressBlock)
-            End Get
-        End Property
+        Inherits AttorneyRecord
 
         ''' <summary>The record with this id; a new, empty record (id 0) when there is none.</summary>
         Public Shared Function GetAttorney(ByVal attorneyRef As String) As Attorney
@@ -34,14 +17,6 @@ Namespace BranoBexDB.RealEstate.Common
         Public Shared Function GetAttorneys() As ArrayList
             Return LoadRecords(Of Attorney)()
         End Function
-
-        Public Sub Save()
-            SaveRecord(Me)
-        End Sub
-
-        Public Sub Delete()
-            DeleteRecord(Me)
-        End Sub
 
     End Class
 
