@@ -4,6 +4,18 @@
 
 Namespace DevExpress.Utils
 
+    ''' <summary>The stand-in's own base of its item collections: AddRange, as the designer code calls it, adds each item.</summary>
+    <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+    Public Class RangeCollection(Of T)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
+
+        Public Sub AddRange(items As T())
+            For Each entry In items
+                Add(entry)
+            Next
+        End Sub
+    End Class
+
     Public Enum DefaultBoolean
         [True] = 0
         [False] = 1

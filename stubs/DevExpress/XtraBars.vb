@@ -849,18 +849,12 @@ Namespace DevExpress.XtraBars
 
     ''' <summary>The designer's list of links; each one added becomes a link of the owner.</summary>
     Public Class LinksInfo
-        Inherits System.Collections.ObjectModel.Collection(Of LinkPersistInfo)
+        Inherits DevExpress.Utils.RangeCollection(Of LinkPersistInfo)
 
         Private ReadOnly _links As BarItemLinkCollection
 
         Friend Sub New(links As BarItemLinkCollection)
             _links = links
-        End Sub
-
-        Public Sub AddRange(infos As LinkPersistInfo())
-            For Each info In infos
-                Add(info)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As LinkPersistInfo)
@@ -1005,18 +999,12 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class Bars
-        Inherits System.Collections.ObjectModel.Collection(Of Bar)
+        Inherits DevExpress.Utils.RangeCollection(Of Bar)
 
         Private ReadOnly _owner As BarManager
 
         Friend Sub New(owner As BarManager)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(bars As Bar())
-            For Each b In bars
-                Add(b)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As Bar)
@@ -1027,18 +1015,12 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class BarItems
-        Inherits System.Collections.ObjectModel.Collection(Of BarItem)
+        Inherits DevExpress.Utils.RangeCollection(Of BarItem)
 
         Private ReadOnly _owner As BarManager
 
         Friend Sub New(owner As BarManager)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(items As BarItem())
-            For Each i In items
-                Add(i)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As BarItem)

@@ -45,13 +45,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class GalleryItemGroupCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GalleryItemGroup)
-
-        Public Sub AddRange(groups As GalleryItemGroup())
-            For Each g In groups
-                Add(g)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of GalleryItemGroup)
     End Class
 
     Public Class InRibbonGallery
@@ -174,18 +168,12 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPageCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RibbonPage)
+        Inherits DevExpress.Utils.RangeCollection(Of RibbonPage)
 
         Private ReadOnly _owner As RibbonControl
 
         Friend Sub New(owner As RibbonControl)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(pages As RibbonPage())
-            For Each p In pages
-                Add(p)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As RibbonPage)
@@ -196,18 +184,12 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPageGroupCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RibbonPageGroup)
+        Inherits DevExpress.Utils.RangeCollection(Of RibbonPageGroup)
 
         Private ReadOnly _owner As RibbonPage
 
         Friend Sub New(owner As RibbonPage)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(groups As RibbonPageGroup())
-            For Each g In groups
-                Add(g)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As RibbonPageGroup)

@@ -182,15 +182,9 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class EditorButtonCollection
-        Inherits Collection(Of EditorButton)
+        Inherits DevExpress.Utils.RangeCollection(Of EditorButton)
 
         Friend Event Changed As EventHandler
-
-        Public Sub AddRange(buttons As EditorButton())
-            For Each b In buttons
-                Add(b)
-            Next
-        End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As EditorButton)
             MyBase.InsertItem(index, item)
@@ -468,15 +462,9 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class RadioGroupItemCollection
-        Inherits Collection(Of RadioGroupItem)
+        Inherits DevExpress.Utils.RangeCollection(Of RadioGroupItem)
 
         Friend Event Changed As EventHandler
-
-        Public Sub AddRange(items As RadioGroupItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As RadioGroupItem)
             MyBase.InsertItem(index, item)

@@ -453,13 +453,7 @@ Namespace DevExpress.XtraEditors.Repository
 
     ''' <summary>The repository items a bar manager or ribbon keeps for its edit items.</summary>
     Public Class RepositoryItemCollection
-        Inherits Collection(Of RepositoryItem)
-
-        Public Sub AddRange(items As RepositoryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of RepositoryItem)
     End Class
 
 End Namespace

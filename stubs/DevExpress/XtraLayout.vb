@@ -226,18 +226,12 @@ Namespace DevExpress.XtraLayout
     End Class
 
     Public Class LayoutGroupItemCollection
-        Inherits Collection(Of BaseLayoutItem)
+        Inherits DevExpress.Utils.RangeCollection(Of BaseLayoutItem)
 
         Private ReadOnly _group As LayoutControlGroup
 
         Friend Sub New(group As LayoutControlGroup)
             _group = group
-        End Sub
-
-        Public Sub AddRange(items As BaseLayoutItem())
-            For Each entry In items
-                Add(entry)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As BaseLayoutItem)

@@ -48,13 +48,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class XRBindingCollection
-        Inherits Collection(Of XRBinding)
-
-        Public Sub AddRange(bindings As XRBinding())
-            For Each b As XRBinding In bindings
-                Add(b)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of XRBinding)
     End Class
 
     Public Class GroupField
@@ -140,13 +134,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class CalculatedFieldCollection
-        Inherits Collection(Of CalculatedField)
-
-        Public Sub AddRange(fields As CalculatedField())
-            For Each f As CalculatedField In fields
-                Add(f)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of CalculatedField)
     End Class
 
     ' ---------------------------------------------------------------- controls
@@ -225,7 +213,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class XRControlCollection
-        Inherits Collection(Of XRControl)
+        Inherits DevExpress.Utils.RangeCollection(Of XRControl)
         Private ReadOnly m_owner As Band
 
         Friend Sub New(owner As Band)
@@ -235,12 +223,6 @@ Namespace DevExpress.XtraReports.UI
         Protected Overrides Sub InsertItem(index As Integer, item As XRControl)
             item.Band = m_owner
             MyBase.InsertItem(index, item)
-        End Sub
-
-        Public Sub AddRange(controls As XRControl())
-            For Each c As XRControl In controls
-                Add(c)
-            Next
         End Sub
     End Class
 
@@ -306,7 +288,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class BandCollection
-        Inherits Collection(Of Band)
+        Inherits DevExpress.Utils.RangeCollection(Of Band)
         Private ReadOnly m_owner As XtraReportBase
 
         Friend Sub New(owner As XtraReportBase)
@@ -316,12 +298,6 @@ Namespace DevExpress.XtraReports.UI
         Protected Overrides Sub InsertItem(index As Integer, item As Band)
             item.Parent = m_owner
             MyBase.InsertItem(index, item)
-        End Sub
-
-        Public Sub AddRange(bands As Band())
-            For Each b As Band In bands
-                Add(b)
-            Next
         End Sub
     End Class
 

@@ -80,18 +80,12 @@ Namespace DevExpress.XtraTab
 
     ''' <summary>All pages of a tab control, shown or not, in their order.</summary>
     Public Class XtraTabPageCollection
-        Inherits Collection(Of XtraTabPage)
+        Inherits DevExpress.Utils.RangeCollection(Of XtraTabPage)
 
         Private ReadOnly _owner As XtraTabControl
 
         Friend Sub New(owner As XtraTabControl)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(pages As XtraTabPage())
-            For Each page In pages
-                Add(page)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As XtraTabPage)

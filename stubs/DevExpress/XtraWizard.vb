@@ -167,18 +167,12 @@ Namespace DevExpress.XtraWizard
 
     ''' <summary>The wizard's pages in navigation order. Adding a page also places it on the wizard.</summary>
     Public Class WizardPageCollection
-        Inherits System.Collections.ObjectModel.Collection(Of BaseWizardPage)
+        Inherits DevExpress.Utils.RangeCollection(Of BaseWizardPage)
 
         Private ReadOnly _owner As WizardControl
 
         Friend Sub New(owner As WizardControl)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(pages As BaseWizardPage())
-            For Each page In pages
-                Add(page)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As BaseWizardPage)
