@@ -85,11 +85,11 @@ Namespace DevExpress.XtraEditors
         End Function
     End Class
 
-    ''' <summary>The WinForms open-file dialog, wrapped.</summary>
-    Public Class XtraOpenFileDialog
+    ''' <summary>The stand-in's own base of the wrapped WinForms file dialogs: what open and save share.</summary>
+    Public MustInherit Class FileDialogComponent(Of TDialog As {FileDialog, New})
         Inherits Component
 
-        Private ReadOnly _dialog As New OpenFileDialog()
+        Protected ReadOnly _dialog As New TDialog()
 
         Public Property FileName As String
             Get
@@ -124,24 +124,6 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As String)
                 _dialog.Title = value
-            End Set
-        End Property
-
-        Public Property Multiselect As Boolean
-            Get
-                Return _dialog.Multiselect
-            End Get
-            Set(value As Boolean)
-                _dialog.Multiselect = value
-            End Set
-        End Property
-
-        Public Property CheckFileExists As Boolean
-            Get
-                Return _dialog.CheckFileExists
-            End Get
-            Set(value As Boolean)
-                _dialog.CheckFileExists = value
             End Set
         End Property
 
@@ -164,47 +146,32 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>The WinForms open-file dialog, wrapped.</summary>
+    Public Class XtraOpenFileDialog
+        Inherits FileDialogComponent(Of OpenFileDialog)
+
+        Public Property Multiselect As Boolean
+            Get
+                Return _dialog.Multiselect
+            End Get
+            Set(value As Boolean)
+                _dialog.Multiselect = value
+            End Set
+        End Property
+
+        Public Property CheckFileExists As Boolean
+            Get
+                Return _dialog.CheckFileExists
+            End Get
+            Set(value As Boolean)
+                _dialog.CheckFileExists = value
+            End Set
+        End Property
+    End Class
+
     ''' <summary>The WinForms save-file dialog, wrapped.</summary>
     Public Class XtraSaveFileDialog
-        Inherits Component
-
-        Private ReadOnly _dialog As New SaveFileDialog()
-
-        Public Property FileName As String
-            Get
-                Return _dialog.FileName
-            End Get
-            Set(value As String)
-                _dialog.FileName = value
-            End Set
-        End Property
-
-        Public Property Filter As String
-            Get
-                Return _dialog.Filter
-            End Get
-            Set(value As String)
-                _dialog.Filter = value
-            End Set
-        End Property
-
-        Public Property InitialDirectory As String
-            Get
-                Return _dialog.InitialDirectory
-            End Get
-            Set(value As String)
-                _dialog.InitialDirectory = value
-            End Set
-        End Property
-
-        Public Property Title As String
-            Get
-                Return _dialog.Title
-            End Get
-            Set(value As String)
-                _dialog.Title = value
-            End Set
-        End Property
+        Inherits FileDialogComponent(Of SaveFileDialog)
 
         Public Property AddExtension As Boolean
             Get
@@ -223,24 +190,6 @@ Namespace DevExpress.XtraEditors
                 _dialog.OverwritePrompt = value
             End Set
         End Property
-
-        Public Property CheckPathExists As Boolean
-            Get
-                Return _dialog.CheckPathExists
-            End Get
-            Set(value As Boolean)
-                _dialog.CheckPathExists = value
-            End Set
-        End Property
-
-        Public Function ShowDialog() As DialogResult
-            Return _dialog.ShowDialog()
-        End Function
-
-        Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then _dialog.Dispose()
-            MyBase.Dispose(disposing)
-        End Sub
     End Class
 
     ''' <summary>A label. By default it sizes itself to its text; with AutoSizeMode Vertical it keeps its width and its height follows the wrapped text; with None it keeps the designer's size.
