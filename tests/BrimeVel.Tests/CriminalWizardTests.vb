@@ -30,35 +30,10 @@ Public Class CriminalWizardTests
         Directory.Delete(m_folder, True)
     End Sub
 
-    Private Shared Function Priv(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(o)
-    End Function
-
     Private Shared Sub Named(ByVal p As Person, ByVal first As String, ByVal last As String, ByVal box As Control)
         p.firstName = first
         p.lastName = last
         box.Text = p.nameFML
-    End Sub
-
-    ''' <summary>Runs act on the next shown form of type T (a modal dialog opened by the code under test).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                 If f Is Nothing Then Return
-                                 tmr.Stop()
-                                 act(f)
-                             End Sub
-        tmr.Start()
-    End Sub
-
-    Private Shared Sub ClickWizardButton(ByVal wizard As Control, ByVal caption As String)
-        For Each c As Control In wizard.Controls
-            For Each b As Button In c.Controls.OfType(Of Button)()
-                If b.Text = caption Then b.PerformClick() : Return
-            Next
-        Next
-        Throw New InvalidOperationException(caption)
     End Sub
 
     Private Function MakeTemplate(ByVal name As String, ByVal body As String) As String

@@ -64,7 +64,7 @@ Public Class DocumentJobTests
             Assert.Contains(Messages, Function(m) m.StartsWith("Error Opening File"))
             Assert.True(File.Exists(saved))
 
-            Call_(docs, "lstFiles_DragDrop", docs.lstFiles, New DragEventArgs(New DataObject(DataFormats.FileDrop, {outside}), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
+            Run(docs, "lstFiles_DragDrop", docs.lstFiles, New DragEventArgs(New DataObject(DataFormats.FileDrop, {outside}), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
             Assert.Equal({"a.docx", "dropped.txt"}, docs.lstFiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(t) t))
             docs.lstFiles.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "a.docx").Selected = True
             docs.btnDeleteFile.PerformClick()

@@ -68,22 +68,6 @@ Public Class LicensingUpdateTests
         Assert.True(done())
     End Sub
 
-    ''' <summary>Runs act on the next shown form of type T named typeName (a modal dialog opened by the code under test).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T), Optional ByVal typeName As String = Nothing)
-        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso (typeName Is Nothing OrElse x.GetType.Name = typeName))
-                                 If f Is Nothing Then Return
-                                 tmr.Stop()
-                                 act(f)
-                             End Sub
-        tmr.Start()
-    End Sub
-
-    Private Shared Sub CallPrivate(ByVal o As Object, ByVal name As String, ParamArray args As Object())
-        o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, args)
-    End Sub
-
     Private Shared Function WriteFile(ByVal file As String, ByVal text As String, ByVal daysOld As Integer) As String
         Directory.CreateDirectory(Path.GetDirectoryName(file))
         IO.File.WriteAllText(file, text)
@@ -146,11 +130,11 @@ Public Class LicensingUpdateTests
         Using main As New frmMain
             WhenShown(Of dlgActivate)(Sub(d) d.Close()) ' no number is entered
             WhenShown(Of Form)(Sub(box) box.Close(), "MessageBoxForm") ' "has not been activated"
-            CallPrivate(main, "CheckLicenseStatus")
+            Run(main, "CheckLicenseStatus")
             Assert.False(Licensing.validproduct)
             Assert.Equal(600000, main.tmrLicenseCheck.Interval)
 
-            CallPrivate(main, "tmrLicenseCheck_Tick", main, EventArgs.Empty)
+            Run(main, "tmrLicenseCheck_Tick", main, EventArgs.Empty)
             ' Validation is refused, so is the automatic re-activation that follows it
             Pump(Function() main.TLStatusBarText.Caption.EndsWith("(License Not Activated)") AndAlso Not Licensing.activationWorker.IsBusy)
             Assert.Contains("validate.php refused", m_serverLog.ToString())
@@ -236,7 +220,7 @@ Public Class LicensingUpdateTests
                                          changed = CType(f.lstUpdated, ListBox).Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray()
                                          f.Close()
                                      End Sub)
-            CallPrivate(update, "lnkViewUpdated_Click", update.lnkViewUpdated, EventArgs.Empty)
+            Run(update, "lnkViewUpdated_Click", update.lnkViewUpdated, EventArgs.Empty)
         End Using
         Assert.Equal("installer", File.ReadAllText(installer))
         File.Delete(installer) ' else the next start launches it

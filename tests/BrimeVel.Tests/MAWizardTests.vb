@@ -26,30 +26,6 @@ Public Class MAWizardTests
         Directory.Delete(m_folder, True)
     End Sub
 
-    Private Shared Function Priv(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
-    End Function
-
-    Private Shared Function Ctl(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
-    End Function
-
-    Private Shared Function Run(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Return o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, args)
-    End Function
-
-    ''' <summary>Runs act on the next shown form of type T (a modal dialog opened by the code under test).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                 If f Is Nothing Then Return
-                                 tmr.Stop()
-                                 act(f)
-                             End Sub
-        tmr.Start()
-    End Sub
-
     ''' <summary>Opens the wizard's name dialog through the given editor and enters the name.</summary>
     Private Shared Sub EnterName(ByVal w As Form, ByVal edit As String, ByVal first As String, ByVal last As String)
         WhenShown(Of dlgName)(Sub(d)
@@ -89,15 +65,6 @@ Public Class MAWizardTests
                                            d.btnSave.PerformClick()
                                        End Sub)
         Run(w, edit)
-    End Sub
-
-    Private Shared Sub ClickWizardButton(ByVal wizard As Control, ByVal caption As String)
-        For Each c As Control In wizard.Controls
-            For Each b As Button In c.Controls.OfType(Of Button)()
-                If b.Text = caption Then b.PerformClick() : Return
-            Next
-        Next
-        Throw New InvalidOperationException(caption)
     End Sub
 
     Private Shared Function Finish(ByVal w As Form, ByVal wizard As DevExpress.XtraWizard.WizardControl) As TLCase

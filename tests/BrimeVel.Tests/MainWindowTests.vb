@@ -65,10 +65,6 @@ Public Class MainWindowTests
         Directory.CreateDirectory(Path.Combine(BrimeVel.My.Settings.CasesPath, "MA", aop, CStr(c.index)))
     End Sub
 
-    Private Shared Sub Run(ByVal o As Object, ByVal method As String, ParamArray args As Object())
-        o.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, args)
-    End Sub
-
     ''' <summary>
     ''' The main window, shown without its start-up work (its Load and Shown: StartTests has those) and
     ''' with its error dialog unhooked, so that an exception fails the test instead.

@@ -7,7 +7,7 @@ Imports Xunit
 Imports S = DocumentFormat.OpenXml.Spreadsheet
 Imports W = DocumentFormat.OpenXml.Wordprocessing
 
-''' <summary>Word templates made in code: legacy form fields, merge fields and ranges as the merge modules read them.</summary>
+''' <summary>Word templates made in code: legacy form fields, merge fields and ranges as the merge modules read them; and the form helpers the test classes share.</summary>
 Friend Module Docx
     Friend Function Fld(ByVal instr As String, ByVal result As String, Optional ByVal ffData As String = "") As String
         Return "<w:r><w:fldChar w:fldCharType=""begin"">" & ffData & "</w:fldChar></w:r><w:r><w:instrText xml:space=""preserve""> " & instr & " </w:instrText></w:r>" &
@@ -74,9 +74,29 @@ Friend Module Docx
         Return tmr
     End Function
 
-    Friend Function Call_(ByVal o As Object, ByVal name As String, ByVal ParamArray args As Object()) As Object
+    Friend Function Run(ByVal o As Object, ByVal name As String, ByVal ParamArray args As Object()) As Object
         Return o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, args)
     End Function
+
+    ''' <summary>The value of the object's field (a form's m_ members).</summary>
+    Friend Function Priv(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(o)
+    End Function
+
+    ''' <summary>The form's control of that name (a Friend WithEvents property).</summary>
+    Friend Function Ctl(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o, Nothing)
+    End Function
+
+    ''' <summary>Clicks the wizard's navigation button with that caption.</summary>
+    Friend Sub ClickWizardButton(ByVal wizard As Control, ByVal caption As String)
+        For Each c As Control In wizard.Controls
+            For Each b As Button In c.Controls.OfType(Of Button)()
+                If b.Text = caption Then b.PerformClick() : Return
+            Next
+        Next
+        Throw New InvalidOperationException(caption)
+    End Sub
 End Module
 
 ''' <summary>
@@ -102,7 +122,7 @@ Public MustInherit Class DocTestBase
                                                              Return If(b = MessageBoxButtons.YesNo, DialogResult.Yes, DialogResult.OK)
                                                          End Function
         Using activate As IDisposable = WhenShown(Of dlgActivate)(Sub(d) d.Close()), main As New frmMain   ' Continue Trial
-            Call_(main, "CheckLicenseStatus")
+            Run(main, "CheckLicenseStatus")
         End Using
     End Sub
 

@@ -34,14 +34,6 @@ Public Class StateWizardTests
         Directory.Delete(m_folder, True)
     End Sub
 
-    Private Shared Function Priv(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
-    End Function
-
-    Private Shared Sub Run(ByVal o As Object, ByVal method As String)
-        o.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, Nothing)
-    End Sub
-
     ''' <summary>Runs act on the next shown form of type T (a modal dialog opened by the code under test).</summary>
     Private Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
         Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
@@ -75,11 +67,6 @@ Public Class StateWizardTests
                                  End Sub)
         Run(w, method)
     End Sub
-
-    ''' <summary>A control (or other member) of a wizard by name, for the wizards that share control names.</summary>
-    Private Shared Function Ctl(ByVal w As Form, ByVal name As String) As Object
-        Return w.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(w, Nothing)
-    End Function
 
     ''' <summary>Clicks the wizard's button with this caption (Finish is on the last page).</summary>
     Private Shared Sub Click(ByVal wizard As DevExpress.XtraWizard.WizardControl, ByVal caption As String)
