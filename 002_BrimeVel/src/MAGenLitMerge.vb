@@ -763,6 +763,6 @@ Module MAGenLitMerge
         Next
     End Sub
     Private Sub DoDropDownExcel(field_name As String, selected_index As Integer)
-
+        FillCell(field_name, selected_index)
     End Sub
 End Module

@@ -1286,6 +1286,7 @@ Module RIFamilyMerge
     End Sub
 
     Private Sub DoDropDownExcel(ByVal field_name As String, ByVal selected_index As Integer)
+        FillCell(field_name, selected_index)
     End Sub
 
 

@@ -271,7 +271,32 @@ Public Class MergeTests
         theCase.docketNo = "4567"
         theCase.division = "0123"
         theCase.Save()
-        Dim names As String() = {"CaseDocket", "CaseDocket1", "CaseDocket20", "CaseDivision"}
+        Merge(theCase, Workbook("CaseDocket", "CaseDocket1", "CaseDocket20", "CaseDivision"), Path.Combine(Folder, "out.xls"))
+
+        Using book As SpreadsheetDocument = SpreadsheetDocument.Open(Path.Combine(Folder, "out.xlsm"), False)
+            Assert.Equal(DocumentFormat.OpenXml.SpreadsheetDocumentType.MacroEnabledWorkbook, book.DocumentType)
+        End Using
+        ' text (t="inlineStr") or a number: the copies are always text, a leading zero keeps a number text
+        Assert.Equal({"A1=4567", "A2=t:4567", "A3=t:4567", "A4=t:0123"}, Cells())
+    End Sub
+
+    ''' <summary>A spreadsheet drop-down keeps its choice, 1 for the first, in its linked cell: a single party's or child's gender "0" is the second.</summary>
+    <Theory>
+    <InlineData("MA", "General Litigation", "PG")>
+    <InlineData("RI", "Family Law", "CHGEN")>
+    Public Sub Spreadsheet_DropDownCellsAndTheirCopiesTakeTheChoice(state As String, aop As String, cell As String)
+        Dim theCase As TLCase = NewCase(state, aop)
+        If state = "MA" Then
+            Call New GenLit.MA.Person With {.cReference = CStr(theCase.index), .glType = "Plaintiff", .glSelected = True, .gender = "0"}.Save()
+        Else
+            Call New Divorce.Common.Child With {.caseReference = theCase.index, .flagSpecial = True, .gender = "0"}.Save()
+        End If
+        Merge(theCase, Workbook(cell, cell & "1"), Path.Combine(Folder, "out.xls"))
+        Assert.Equal({"A1=2", "A2=t:2"}, Cells())
+    End Sub
+
+    ''' <summary>A macro workbook t.xls whose names stand for A1, A2, ... in turn.</summary>
+    Private Function Workbook(ByVal ParamArray names As String()) As String
         Dim template As String = Path.Combine(Folder, "t.xls")
         Using book As SpreadsheetDocument = SpreadsheetDocument.Create(template, DocumentFormat.OpenXml.SpreadsheetDocumentType.MacroEnabledWorkbook)
             Dim part As WorkbookPart = book.AddWorkbookPart()
@@ -280,14 +305,14 @@ Public Class MergeTests
             part.Workbook = New S.Workbook(New S.Sheets(New S.Sheet With {.Name = "Sheet1", .SheetId = 1, .Id = part.GetIdOfPart(sheet)}),
                                            New S.DefinedNames(names.Select(Function(n, i) New S.DefinedName("Sheet1!$A$" & (i + 1)) With {.Name = n})))
         End Using
-        Merge(theCase, template, Path.Combine(Folder, "out.xls"))
+        Return template
+    End Function
 
+    ''' <summary>The cells of the merged out.xlsm as "A1=value", "t:" before a text value.</summary>
+    Private Function Cells() As String()
         Using book As SpreadsheetDocument = SpreadsheetDocument.Open(Path.Combine(Folder, "out.xlsm"), False)
-            Assert.Equal(DocumentFormat.OpenXml.SpreadsheetDocumentType.MacroEnabledWorkbook, book.DocumentType)
-            ' text (t="inlineStr") or a number: the copies are always text, a leading zero keeps a number text
-            Dim cells = book.WorkbookPart.WorksheetParts.Single().Worksheet.Descendants(Of S.Cell).Select(Function(c) c.CellReference.Value & "=" & If(c.DataType Is Nothing, "", "t:") & c.InnerText)
-            Assert.Equal({"A1=4567", "A2=t:4567", "A3=t:4567", "A4=t:0123"}, cells)
+            Return book.WorkbookPart.WorksheetParts.Single().Worksheet.Descendants(Of S.Cell).Select(Function(c) c.CellReference.Value & "=" & If(c.DataType Is Nothing, "", "t:") & c.InnerText).ToArray()
         End Using
-    End Sub
+    End Function
 
 End Class
