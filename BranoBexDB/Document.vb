@@ -121,7 +121,16 @@ Namespace BranoBexDB
             End Using
         End Sub
 
+        ''' <summary>Deletes the template's file (where frmUserTemplates finds it), then its row.</summary>
         Public Overrides Sub Delete()
+            Dim folder As String
+            Try
+                folder = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "BranoBex Document Software")
+            Catch ex As DirectoryNotFoundException
+                folder = FileIO.SpecialDirectories.CurrentUserApplicationData
+            End Try
+            Dim templateFile As String = Path.Combine(folder, "My Templates", state, aop, formType, documentFileName & "." & fileType)
+            If File.Exists(templateFile) Then File.Delete(templateFile)
             Using conn As SqliteConnection = OpenTemplates()
                 ExecuteOn(conn, "DELETE FROM [UserTemplate] WHERE [id]=@p0", id)
             End Using

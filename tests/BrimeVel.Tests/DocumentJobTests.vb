@@ -176,6 +176,7 @@ Public Class DocumentJobTests
                 ut.btnDeleteTemplate.PerformClick()
                 Assert.Equal({"Complaint (Customized)"}, ut.lstUserTemplates.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                 Assert.Equal({"Complaint (Customized)"}, UserTemplate.GetDocuments("", "", "").Cast(Of UserTemplate).Select(Function(t) t.documentFileName))
+                Assert.False(File.Exists(Path.Combine(mine, "My Templates", "MA", "General Litigation", "Pleadings", "Lease.doc")))
             End Using
         Finally
             For Each t As UserTemplate In UserTemplate.GetDocuments("", "", "")
