@@ -503,16 +503,15 @@ Public Class MainWindowTests
             main.btnAbout.PerformClick()
             BrimeVel.My.Forms.dlgAbout = Nothing
 
-            ' What's New and the licence from the program folder; a missing file is reported
+            ' What's New and the licence from the program folder (shipped next to the program); a missing file is reported
             BrimeVel.My.Settings.ProgramPath = m_folder
             main.btnWhatsNew.PerformClick()
             Assert.Equal("File Not Found", m_messages.Last)
-            File.WriteAllText(Path.Combine(m_folder, "update-readme.rtf"), "{\rtf1 New in this version\par}")
-            File.WriteAllText(Path.Combine(m_folder, "license.txt"), "Licence text")
+            BrimeVel.My.Settings.ProgramPath = AppDomain.CurrentDomain.BaseDirectory
             main.btnWhatsNew.PerformClick()
             main.btnLicenseAgreement.PerformClick()
-            Assert.Equal({"What's New: New in this version", "License Agreement: Licence text"},
-                         main.MdiChildren.OfType(Of frmText).Select(Function(t) t.Text & ": " & t.rtxtText.Text.Trim))
+            Assert.Equal({"What's New: What's New in BranoBex", "License Agreement: BranoBex License Agreement"},
+                         main.MdiChildren.OfType(Of frmText).Select(Function(t) t.Text & ": " & t.rtxtText.Lines(0)))
 
             main.btnExit.PerformClick()
         End Using
