@@ -24,9 +24,10 @@ Namespace BranoBexDB
 
         ''' <summary>
         ''' The documents of a state and area ("" or Nothing = all) whose file name contains the
-        ''' search text ("" = all).
+        ''' search text ("" = all); none when no database is open.
         ''' </summary>
         Public Shared Function GetDocuments(ByVal state As String, ByVal aop As String, ByVal searchText As String) As ArrayList
+            If Connection Is Nothing Then Return New ArrayList
             Dim values As New List(Of Object)
             Return LoadRecordsOn(CurrentConnection(), GetType(Document), Filter(state, aop, searchText, values), values.ToArray)
         End Function

@@ -77,6 +77,8 @@ Public Class DatabaseTests
         IO.File.WriteAllText(bad, "Standard Jet DB, not SQLite at all, padded to be long enough for a header")
         Assert.ThrowsAny(Of Exception)(Sub() TL2Database.OpenDatabase(bad))
         Assert.False(TL2Database.DatabaseReady)
+        ' the program's start goes on to count the installed documents (frmMain_Shown): none
+        Assert.Empty(Document.GetDocuments("", "", ""))
     End Sub
 
     <Fact>
