@@ -524,6 +524,27 @@ Public Class MainWindowTests
         Assert.Equal(14, BrimeVel.My.Settings.BackupReminderInterval)
     End Sub
 
+    <Fact>
+    Public Sub AnErrorOnTheWindowThread_TryToContinue_GoesOn_WithTheMainWindowsDialogAlone()
+        Dim shown As New List(Of String)
+        Dim tmr As New Timer With {.Interval = 100}
+        m_timers.Add(tmr)
+        AddHandler tmr.Tick, Sub()
+                                 For Each d As MoveTurboLaw.dlgError In Application.OpenForms.OfType(Of MoveTurboLaw.dlgError).Where(Function(f) f.Visible AndAlso f.DialogResult = DialogResult.None).ToList
+                                     shown.Add(CStr(Priv(d, "m_errorMessage")))
+                                     d.chkSendData.Checked = False
+                                     d.btnContinue.PerformClick()
+                                 Next
+                             End Sub
+        tmr.Start()
+        Run(BrimeVel.My.Application, "OnCreateMainForm") ' the start makes the main window, which hooks its error dialog
+        Dim main As frmMain = BrimeVel.My.Forms.frmMain
+        Application.OnThreadException(New ComponentModel.Win32Exception(2)) ' as Process.Start of a document fails
+        Assert.NotEmpty(shown)
+        Assert.DoesNotContain(shown, Function(m) m.StartsWith("Application-level"))
+        Assert.False(main.IsDisposed)
+    End Sub
+
 #End Region
 
 #Region "Case navigator"

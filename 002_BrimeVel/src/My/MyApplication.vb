@@ -8,6 +8,14 @@ Namespace My
                 ' upload fails.
                 EventLog.WriteEntry(My.Application.Info.ProductName, "Application-level Unhandled Exception: " & e.Exception.Message)
 
+                ' Once the main window is made, its own handler (frmMain.OnThreadException, hooked in
+                ' frmMain.New) shows the error dialog and acts on it: on .NET Framework that hook takes
+                ' the place of this one; under Mono this one runs too and would end the program.
+                If My.Application.MainForm IsNot Nothing Then
+                    e.ExitApplication = False
+                    Exit Sub
+                End If
+
                 ' Handle application-level exception
 
                 ' Check if the exception is related to user.config issue, usually after an upgrade to a new release and delete it
