@@ -37,6 +37,8 @@ Partial Friend Class frmMain
                       , "Error Opening Database", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'OK, switch back
             Call TL2Database.OpenDatabase(oldDBFile)
+            newDBFile = oldDBFile
+            newCasesPath = oldCasesPath
         End Try
         My.Settings.databaseFileName = newDBFile
         My.Settings.CasesPath = newCasesPath

@@ -283,6 +283,9 @@ Public Class MainWindowTests
             recent(1).PerformClick()
             Assert.Equal(m_db, TL2Database.DatabaseFileName)
             Assert.Equal({"Smith v. Jones"}, Names(Nav(main).lstCases))
+            ' A recent file that fails leaves the settings (and so Status below) on the open one
+            Run(main, "AddToMRUList", bad)
+            main.BarOpenRecentItem.ItemLinks(0).Item.PerformClick()
 
             main.btnRepairDatabase.PerformClick()
             Assert.Equal("Repair/Verify Complete", m_messages.Last)
