@@ -252,8 +252,9 @@ Namespace DevExpress.XtraEditors
             If buttonProperties IsNot Nothing Then buttonProperties.RaiseButtonPressed(Me, e)
         End Sub
 
-        Protected Shared Function IsPopupButton(button As EditorButton) As Boolean
-            Return button.Kind = ButtonPredefines.Combo OrElse button.Kind = ButtonPredefines.DropDown OrElse button.Kind = ButtonPredefines.Down
+        ''' <summary>A popup editor's first button opens its popup, whatever glyph it is given.</summary>
+        Protected Function IsPopupButton(button As EditorButton) As Boolean
+            Return DirectCast(_properties, RepositoryItemButtonEdit).Buttons.IndexOf(button) = 0
         End Function
     End Class
 

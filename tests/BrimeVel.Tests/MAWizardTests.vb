@@ -83,6 +83,18 @@ Public Class MAWizardTests
         list.Items.Cast(Of ListViewItem).Single(match).Selected = True
     End Sub
 
+    ''' <summary>Opens the editor's list with its first button, as a user does, and ticks the named items there.</summary>
+    Private Shared Sub CheckInList(ByVal edit As DevExpress.XtraEditors.CheckedComboBoxEdit, ByVal ParamArray names As String())
+        Run(edit.Controls.Cast(Of Control).Single(Function(b) b.Tag Is edit.Properties.Buttons(0)), "OnClick", EventArgs.Empty)
+        ' the drop-down is a window of its own: found among the windows Mono keeps
+        Dim windows As Hashtable = CType(GetType(Control).Assembly.GetType("System.Windows.Forms.Hwnd").GetField("windows", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Hashtable)
+        Dim list As CheckedListBox = windows.Keys.Cast(Of IntPtr).Select(AddressOf Control.FromHandle).OfType(Of CheckedListBox).Single(Function(l) l.Visible)
+        For Each name As String In names
+            list.SetItemChecked(list.Items.IndexOf(name), True)
+        Next
+        CType(list.Parent, ToolStripDropDown).Close()
+    End Sub
+
     ''' <summary>Edit Case: the wizard opened with the saved case in Tag (its closing question answered Yes).</summary>
     Private Shared Function Reopen(Of T As {Form, New})(ByVal c As TLCase) As T
         Dim w As New T With {.Tag = TLCase.GetCase(c.index)}
@@ -274,7 +286,7 @@ Public Class MAWizardTests
             w.optPublicYes.Checked = True
             EnterAddress(w, "EditCorporationAddress", "5 Mill Rd", "Lowell")
             w.CaseWizard.SetNextPage()
-            w.cmbPartyTypes.EditValue = "President, Director"
+            CheckInList(w.cmbPartyTypes, "President", "Director")
             w.txtName.Text = "Pat Boss"
             EnterAddress(w, "EditAddress", "1 Main St", "Boston")
             w.btnSaveParty.PerformClick()
@@ -298,6 +310,7 @@ Public Class MAWizardTests
             Assert.Equal("5 Mill Rd, Lowell, MA", w.txtCorpAddress.Text)
             w.CaseWizard.SetNextPage()
             Pick(w.lstParties, Function(i) i.SubItems(1).Text = "President")
+            Assert.Equal("President", w.cmbPartyTypes.EditValue)
             Assert.Equal("Pat Boss", w.txtName.Text)
             Assert.Equal("1 Main St, Boston, MA", w.txtAddress.Text)
         End Using
