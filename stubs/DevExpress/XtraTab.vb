@@ -168,7 +168,14 @@ Namespace DevExpress.XtraTab
                 If at >= 0 Then MyBase.TabPages.Remove(shown(i))
                 MyBase.TabPages.Insert(i, shown(i))
             Next
-            If selected IsNot Nothing AndAlso MyBase.TabPages.Contains(selected) Then SelectedTab = selected
+            If selected IsNot Nothing AndAlso MyBase.TabPages.Contains(selected) Then
+                SelectedTab = selected
+            ElseIf SelectedIndex >= 0 Then
+                ' Mono keeps the removed selected page's index, and the page moved there stays hidden: select it afresh.
+                Dim index = SelectedIndex
+                SelectedIndex = -1
+                SelectedIndex = index
+            End If
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -125,6 +125,29 @@ Public Class CriminalWizardTests
     End Sub
 
     <Fact>
+    Public Sub CoDefendant_OtherInfoPage_IsShownSavedAndShownAgain()
+        Dim shown As New List(Of String)
+        Using w As New frmMACriminal
+            w.Show()
+            w.txtCaseName.Text = "Commonwealth v. Poe"
+            w.CaseWizard.SetNextPage()
+            Named(CType(Priv(w, "m_currentDefendant"), Person), "Al", "Poe", w.txtDefName)
+            w.optCoDefendant.Checked = True
+            For Each entry As String In {"S1234", Nothing}   ' the licence entered, then the saved co-defendant's info reopened
+                WhenShown(Of dlgMACriminal_DefendantInfo)(
+                    Sub(dlg)
+                        shown.Add(dlg.txtLicenseNumber.Visible & " " & dlg.txtLicenseNumber.Text)
+                        If entry IsNot Nothing Then dlg.txtLicenseNumber.Text = entry
+                        dlg.btnSave.PerformClick()
+                    End Sub)
+                w.btnDefendantInfo.PerformClick()
+                w.lstDefendants.Items(0).Selected = True
+            Next
+        End Using
+        Assert.Equal({"True ", "True S1234"}, shown)
+    End Sub
+
+    <Fact>
     Public Sub CriminalDocument_MergesTheCaseAndTheChosenDefendant()
         Dim theCase As New TLCase With {.caseName = "Commonwealth v. Roe", .state = "MA", .aop = "Criminal Law", .docketNo = "24-77", .custom4 = "District", .division = "Ayer"}
         theCase.Save()
