@@ -23,7 +23,7 @@ Public Class MigrationWizardTests
         Dim folder As String = Path.Combine(root, name, "TurboLaw")
         Directory.CreateDirectory(Path.Combine(folder, "Cases"))
         Directory.CreateDirectory(Path.Combine(root, name, "Docs"))
-        Dim database As String = Path.Combine(folder, "turbolaw.mdb")
+        Dim database As String = Path.Combine(folder, "branobex.mdb")
         TL2Database.OpenDatabase(database)
         For Each c As TLCase In cases
             c.Save()
@@ -60,7 +60,7 @@ Public Class MigrationWizardTests
     End Function
 
     <Fact>
-    Public Sub CreateMigrationFileZipsCasesCustomFoldersAndDatabase()
+    Public Sub CreateMigrationFileZipsCasesCustomFoldersAndDatabase_ThatApplyOnTheNewComputer()
         Dim alt As String = Path.Combine(root, "alt")
         Directory.CreateDirectory(alt)
         File.WriteAllText(Path.Combine(alt, "Letter.txt"), "letter")
@@ -80,10 +80,21 @@ Public Class MigrationWizardTests
 
         Using zip As ZipFile = ZipFile.Read(zipPath)
             Dim names As List(Of String) = zip.EntryFileNames.Select(Function(n) n.Replace("//", "/")).ToList()
-            Assert.Contains("turbolaw.mdb", names)
+            Assert.Contains("branobex.mdb", names)
             Assert.Contains("Cases/notes.txt", names)
             Assert.Contains("Cases/MA/Divorce/1/Letter.txt", names)
         End Using
+
+        ' Applied on the new computer, the migrated database takes the place its settings name
+        Dim newFolder As String = MakeInstall("new")
+        XtraMessageBox.Answerer = Function(text, caption, buttons, icon) DialogResult.OK
+        Using form As New frmMain
+            Dim e As New DoWorkEventArgs(zipPath)
+            RunHandler(form, "ExtractMigrationWorker_DoWork", Nothing, e)
+            Assert.Null(e.Result)
+        End Using
+        TL2Database.OpenDatabase(Path.Combine(newFolder, "branobex.mdb"))
+        Assert.Equal("Divorce", TLCase.GetCases(True, "").Cast(Of TLCase).Single().aop)
     End Sub
 
     <Fact>
@@ -91,7 +102,7 @@ Public Class MigrationWizardTests
         Dim source As String = MakeInstall("source", New TLCase With {.state = "MA", .aop = "Divorce", .custom1 = "/old/computer/case"})
         Dim zipPath As String = Path.Combine(root, "migration.zip")
         Using zip As New ZipFile(zipPath)
-            zip.AddFile(Path.Combine(source, "turbolaw.mdb"), "")
+            zip.AddFile(Path.Combine(source, "branobex.mdb"), "")
             zip.AddEntry("Cases/MA/Divorce/1/Letter.txt", "letter")
             zip.AddEntry("../outside.txt", "outside")
             zip.Save()
@@ -109,7 +120,7 @@ Public Class MigrationWizardTests
         Assert.Single(Directory.GetFiles(folder, "TurboLaw Database Backup*.mdb"))
         Assert.True(File.Exists(Path.Combine(folder, "Cases", "MA", "Divorce", "1", "Letter.txt")))
         Assert.Empty(Directory.GetFiles(Path.Combine(root, "new"), "outside.txt", SearchOption.AllDirectories))
-        TL2Database.OpenDatabase(Path.Combine(folder, "turbolaw.mdb"))
+        TL2Database.OpenDatabase(Path.Combine(folder, "branobex.mdb"))
         Try
             Assert.Equal("0", TLCase.GetCases(True, "").Cast(Of TLCase).Single().custom1)
         Finally

@@ -707,17 +707,17 @@ Public Class frmMain
                 'Add progress reporting handlers
                 AddHandler tlMigrationFile.ExtractProgress, AddressOf Me.MigrateExtractProgress
                 AddHandler tlMigrationFile.ZipError, AddressOf Me.MigrateExtractErrorHandler
-                'Check if the backup file is valid (turbolaw.mdb present)
+                'Check if the backup file is valid (branobex.mdb present)
 
-                If tlMigrationFile.Item("turbolaw.mdb") Is Nothing Then
-                    'File is not a TurboLaw migration file (TurboLaw.mdb not present)
+                If tlMigrationFile.Item("branobex.mdb") Is Nothing Then
+                    'File is not a TurboLaw migration file (branobex.mdb not present)
                     XtraMessageBox.Show("The file specified is not a TurboLaw migration file. (It does not contain" & vbCrLf &
                                         "the TurboLaw database.)" & vbCrLf &
                                         vbCrLf &
                                         "Please try again with a ZIP file made by the TurboLaw Migration Wizard." & vbCrLf &
                                         "The Migration Wizard will now close.",
                                             "Not a migration file", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    e.Result = New FileNotFoundException("Migration file '" & localMigrationFile & "' is not a TurboLaw Migration File (no turbolaw.mdb found).")
+                    e.Result = New FileNotFoundException("Migration file '" & localMigrationFile & "' is not a TurboLaw Migration File (no branobex.mdb found).")
                     Exit Sub
                 End If
 
@@ -780,9 +780,9 @@ Public Class frmMain
         End Try
 
         'Open migrated database to fix Custom1 paths
-        Dim tlDBConnection As New SqliteConnection("Data Source=" & My.Computer.FileSystem.CombinePath(tlFolder, "turbolaw.mdb"))
+        Dim tlDBConnection As New SqliteConnection("Data Source=" & My.Computer.FileSystem.CombinePath(tlFolder, "branobex.mdb"))
 
-        ' This opens the turbolaw.mdb just extracted into the database folder, not the file named
+        ' This opens the branobex.mdb just extracted into the database folder, not the file named
         ' in the settings.
         Try
             tlDBConnection.Open()
