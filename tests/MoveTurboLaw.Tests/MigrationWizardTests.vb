@@ -98,6 +98,17 @@ Public Class MigrationWizardTests
     End Sub
 
     <Fact>
+    Public Sub CreateMigrationFileWithOnlyInactiveCases()
+        MakeInstall("old", New TLCase With {.state = "MA", .aop = "Divorce", .active = False})
+        XtraMessageBox.Answerer = Function(text, caption, buttons, icon) DialogResult.OK
+        Using form As New frmMain
+            Dim e As New DoWorkEventArgs(Path.Combine(root, "inactive.zip"))
+            RunHandler(form, "CreateMigrationWorker_DoWork", Nothing, e)
+            Assert.Null(e.Result)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ApplyMigrationFileBacksUpExtractsInsideFolderAndResetsCustom1()
         Dim source As String = MakeInstall("source", New TLCase With {.state = "MA", .aop = "Divorce", .custom1 = "/old/computer/case"})
         Dim zipPath As String = Path.Combine(root, "migration.zip")

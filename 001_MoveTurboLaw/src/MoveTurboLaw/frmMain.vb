@@ -376,7 +376,7 @@ Public Class frmMain
             Exit Sub
         End Try
 
-        totalCases = TLCase.GetCases(False, "").Count
+        totalCases = TLCase.GetCases(True, "").Count
         CreateMigrationWorker.ReportProgress(0, "Processing case info...")
 
         'Migrate case information
