@@ -197,6 +197,8 @@ Partial Friend Class frmMain
                 'Nothing installed yet: a new, empty database in the stand-alone data folder (as frmNetwork uses)
                 My.Settings.databaseFileName = Path.Combine(Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, My.Application.Info.Title), "branobex.mdb")
                 My.Computer.FileSystem.CreateDirectory(Path.GetDirectoryName(My.Settings.databaseFileName))
+                My.Computer.FileSystem.CreateDirectory(My.Settings.DocumentsPath)
+                My.Computer.FileSystem.CreateDirectory(My.Settings.CasesPath)
                 TL2Database.OpenDatabase(My.Settings.databaseFileName)
             End If
         End If

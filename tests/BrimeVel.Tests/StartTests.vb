@@ -44,6 +44,14 @@ Public Class StartTests
         Assert.Equal(Path.Combine(dataFolder, "branobex.mdb"), TL2Database.DatabaseFileName)
         Assert.Equal(Path.Combine(dataFolder, "Cases") & "\", BrimeVel.My.Settings.CasesPath)
         Assert.Empty(TLCase.GetCases(True, ""))
+        Assert.True(Directory.Exists(Path.Combine(dataFolder, "Documents")))
+        ' Database > Backup right after the first start: the Cases folder is there to zip
+        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i) DialogResult.OK
+        Using backup As New dlgBackupProgress With {.casesBackupFile = Path.Combine(dataFolder, "c.zip"), .databaseBackupFile = Path.Combine(dataFolder, "d.zip")}
+            Dim result As DialogResult = backup.ShowDialog()
+            DevExpress.XtraEditors.XtraMessageBox.Answerer = Nothing
+            Assert.Equal(DialogResult.OK, result)
+        End Using
     End Sub
 
     <Fact>
