@@ -71,12 +71,7 @@ Public Class StateWizardTests
     ''' <summary>Clicks the wizard's button with this caption (Finish is on the last page).</summary>
     Private Shared Sub Click(ByVal wizard As DevExpress.XtraWizard.WizardControl, ByVal caption As String)
         If caption = wizard.FinishText Then wizard.SelectedPageIndex = wizard.Pages.Count - 1
-        For Each c As Control In wizard.Controls
-            For Each b As Button In c.Controls.OfType(Of Button)()
-                If b.Text = caption Then b.PerformClick() : Return
-            Next
-        Next
-        Throw New InvalidOperationException(caption)
+        ClickWizardButton(wizard, caption)
     End Sub
 
     Private Function CaseFolder(ByVal theCase As TLCase) As String
