@@ -4,7 +4,7 @@ Namespace BranoBexDB
 
     ''' <summary>
     ''' The database the program works on: one SQLite file, named by the program. Opening it
-    ''' closes the one open before and creates the tables a new file lacks.
+    ''' closes the one open before, refuses a missing file and creates the tables a new file lacks.
     ''' </summary>
     Public NotInheritable Class TL2Database
 
@@ -13,9 +13,10 @@ Namespace BranoBexDB
         Private Sub New()
         End Sub
 
-        ''' <summary>Opens the database file (a new file gets the schema); closes the open one first.</summary>
+        ''' <summary>Opens the database file (a new, empty file gets the schema); closes the open one first.</summary>
         Public Shared Sub OpenDatabase(ByVal fileName As String)
             ForceCloseDatabase()
+            If Not IO.File.Exists(fileName) Then Throw New IO.FileNotFoundException("Could not find file '" & fileName & "'.", fileName)
             Dim conn As SqliteConnection = OpenFile(fileName)
             Try
                 CreateTables(conn)

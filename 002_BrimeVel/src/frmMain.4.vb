@@ -201,6 +201,7 @@ Partial Friend Class frmMain
                 My.Computer.FileSystem.CreateDirectory(Path.GetDirectoryName(My.Settings.databaseFileName))
                 My.Computer.FileSystem.CreateDirectory(My.Settings.DocumentsPath)
                 My.Computer.FileSystem.CreateDirectory(My.Settings.CasesPath)
+                My.Computer.FileSystem.WriteAllBytes(My.Settings.databaseFileName, New Byte() {}, True)
                 TL2Database.OpenDatabase(My.Settings.databaseFileName)
             End If
         End If

@@ -21,6 +21,7 @@ Public Class RecordsTests
     Private ReadOnly m_file As String = IO.Path.Combine(IO.Path.GetTempPath(), "records-" & Guid.NewGuid.ToString("N") & ".mdb")
 
     Public Sub New()
+        IO.File.WriteAllBytes(m_file, {})
         TL2Database.OpenDatabase(m_file)
     End Sub
 

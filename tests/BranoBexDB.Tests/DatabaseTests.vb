@@ -15,6 +15,7 @@ Public Class DatabaseTests
         IO.Directory.CreateDirectory(m_folder)
         ' the user's application data folder (favourites, user templates) goes under the test folder
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", m_folder)
+        IO.File.WriteAllBytes(m_file, {})
         TL2Database.OpenDatabase(m_file)
     End Sub
 
@@ -55,6 +56,7 @@ Public Class DatabaseTests
     Public Sub OpeningAnotherDatabase_ClosesTheFirst()
         NewCase("Cole v. Cole", "Divorce")
         Dim other As String = IO.Path.Combine(m_folder, "other.mdb")
+        IO.File.WriteAllBytes(other, {})
         TL2Database.OpenDatabase(other)
         Assert.Equal(other, TL2Database.DatabaseFileName)
         Assert.Empty(TLCase.GetCases(True, ""))

@@ -35,6 +35,7 @@ Public Class LicensingUpdateTests
         Next
         m_savedSettings("DocumentsPath") = BrimeVel.My.Settings.DocumentsPath
         BrimeVel.My.Settings.DocumentsPath = m_docs & "\" ' as LoadSettings leaves it
+        File.WriteAllBytes(Path.Combine(m_folder, "branobex.mdb"), {})
         TL2Database.OpenDatabase(Path.Combine(m_folder, "branobex.mdb"))
         Utilities.isFirstRun() ' dit.dat: the starts below are not the first
         ' Ten days into the trial; the start-up check then leaves the product valid (StartTests)

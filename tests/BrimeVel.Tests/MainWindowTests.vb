@@ -37,6 +37,7 @@ Public Class MainWindowTests
         BrimeVel.My.Settings.CaseSortColumn = 0
         BrimeVel.My.Settings.CaseSortOrder = SortOrder.Ascending
         Directory.CreateDirectory(BrimeVel.My.Settings.CasesPath)
+        File.WriteAllBytes(m_db, {})
         TL2Database.OpenDatabase(m_db)
         Call New Attorney With {.fullName = "Ann Lee", .bboNum = "555"}.Save()
         AddCase("Smith v. Jones", "General Litigation", True)
@@ -257,6 +258,7 @@ Public Class MainWindowTests
         Directory.CreateDirectory(Path.GetDirectoryName(bad))
         File.WriteAllText(bad, "no database")
         Directory.CreateDirectory(Path.GetDirectoryName(other))
+        File.WriteAllBytes(other, {})
         TL2Database.OpenDatabase(other)
         Call New TLCase With {.caseName = "Other case", .state = "MA", .aop = "Personal Injury", .cCreationDate = Date.Today}.Save()
         TL2Database.OpenDatabase(m_db)
@@ -283,9 +285,12 @@ Public Class MainWindowTests
             recent(1).PerformClick()
             Assert.Equal(m_db, TL2Database.DatabaseFileName)
             Assert.Equal({"Smith v. Jones"}, Names(Nav(main).lstCases))
-            ' A recent file that fails leaves the settings (and so Status below) on the open one
+            ' A recent file that fails (here one deleted since) leaves the settings (and so Status below) on the open one
+            File.Delete(bad)
             Run(main, "AddToMRUList", bad)
             main.BarOpenRecentItem.ItemLinks(0).Item.PerformClick()
+            Assert.Equal({"Error Opening Database", "Error Opening Database"}, m_messages)
+            Assert.False(File.Exists(bad))
 
             main.btnRepairDatabase.PerformClick()
             Assert.Equal("Repair/Verify Complete", m_messages.Last)

@@ -112,6 +112,7 @@ Public MustInherit Class DocTestBase
 
     Protected Sub New()
         Directory.CreateDirectory(Folder)
+        File.WriteAllBytes(Path.Combine(Folder, "branobex.mdb"), {})
         TL2Database.OpenDatabase(Path.Combine(Folder, "branobex.mdb"))
         BrimeVel.My.Settings.DocumentsPath = Path.Combine(Folder, "Docs")
         BrimeVel.My.Settings.CasesPath = Path.Combine(Folder, "Cases")

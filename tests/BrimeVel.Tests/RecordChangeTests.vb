@@ -14,6 +14,7 @@ Public Class RecordChangeTests
 
     Public Sub New()
         Directory.CreateDirectory(m_folder)
+        File.WriteAllBytes(Path.Combine(m_folder, "branobex.mdb"), {})
         TL2Database.OpenDatabase(Path.Combine(m_folder, "branobex.mdb"))
         Call New BranoBexDB.Attorney With {.fullName = "Ann Lee", .bboNum = "555"}.Save()
     End Sub

@@ -14,6 +14,7 @@ Public Class ReportTests
 
     Public Sub New()
         Directory.CreateDirectory(m_folder)
+        File.WriteAllBytes(Path.Combine(m_folder, "branobex.mdb"), {})
         TL2Database.OpenDatabase(Path.Combine(m_folder, "branobex.mdb"))
     End Sub
 

@@ -22,6 +22,7 @@ Public Class StateWizardTests
     Public Sub New()
         Directory.CreateDirectory(m_folder)
         BrimeVel.My.Settings.CasesPath = Path.Combine(m_folder, "Cases")
+        File.WriteAllBytes(Path.Combine(m_folder, "branobex.mdb"), {})
         TL2Database.OpenDatabase(Path.Combine(m_folder, "branobex.mdb"))
         Call New BranoBexDB.Attorney With {.fullName = "Ann Lee", .bboNum = "555"}.Save()
     End Sub

@@ -24,6 +24,7 @@ Public Class MigrationWizardTests
         Directory.CreateDirectory(Path.Combine(folder, "Cases"))
         Directory.CreateDirectory(Path.Combine(root, name, "Docs"))
         Dim database As String = Path.Combine(folder, "branobex.mdb")
+        File.WriteAllBytes(database, {})
         TL2Database.OpenDatabase(database)
         For Each c As TLCase In cases
             c.Save()
