@@ -45,8 +45,7 @@ Partial Public Class dlgMACriminal_DefendantInfo
 
         chkSpecialEducation.DataBindings.Add(New Binding("Checked", m_currentParty, "special_ed", False, DataSourceUpdateMode.OnPropertyChanged))
 
-        ' This binding targets the child object held at the time of the call, not the party.
-        chkCurrentlyEnrolled.DataBindings.Add(New Binding("Checked", m_currentChild, "enrolled", False, DataSourceUpdateMode.OnPropertyChanged))
+        chkCurrentlyEnrolled.DataBindings.Add(New Binding("Checked", m_currentParty, "enrolled", False, DataSourceUpdateMode.OnPropertyChanged))
 
     End Sub
 

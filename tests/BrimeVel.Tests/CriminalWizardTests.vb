@@ -136,15 +136,15 @@ Public Class CriminalWizardTests
             For Each entry As String In {"S1234", Nothing}   ' the licence entered, then the saved co-defendant's info reopened
                 WhenShown(Of dlgMACriminal_DefendantInfo)(
                     Sub(dlg)
-                        shown.Add(dlg.txtLicenseNumber.Visible & " " & dlg.txtLicenseNumber.Text)
-                        If entry IsNot Nothing Then dlg.txtLicenseNumber.Text = entry
+                        shown.Add(dlg.txtLicenseNumber.Visible & " " & dlg.txtLicenseNumber.Text & " " & dlg.chkCurrentlyEnrolled.Checked)
+                        If entry IsNot Nothing Then dlg.txtLicenseNumber.Text = entry : dlg.chkCurrentlyEnrolled.Checked = True
                         dlg.btnSave.PerformClick()
                     End Sub)
                 w.btnDefendantInfo.PerformClick()
                 w.lstDefendants.Items(0).Selected = True
             Next
         End Using
-        Assert.Equal({"True ", "True S1234"}, shown)
+        Assert.Equal({"True  False", "True S1234 True"}, shown)
     End Sub
 
     <Fact>
