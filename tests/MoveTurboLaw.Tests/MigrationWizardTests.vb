@@ -67,6 +67,12 @@ Public Class MigrationWizardTests
         Dim folder As String = MakeInstall("old", New TLCase With {.state = "MA", .aop = "Divorce", .custom1 = alt})
         File.WriteAllText(Path.Combine(folder, "Cases", "notes.txt"), "notes")
         Dim zipPath As String = Path.Combine(root, "TurboLaw Migration File.zip")
+        ' The main program's two sqlite files and a user template's file where it keeps them (the row where the library reads it)
+        Dim userData As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "BranoBex", "BranoBex", "5.0.4.478")
+        Dim moved() As String = {Path.Combine(userData, "favoritedocs.sqlite"), Path.Combine(userData, "usertemplates.sqlite"),
+            Path.Combine(FileIO.SpecialDirectories.MyDocuments, "BranoBex Document Software", "My Templates", "MA", "Divorce", "Pleadings", "Mine.docx")}
+        Call New UserTemplate With {.state = "MA", .aop = "Divorce", .formType = "Pleadings", .documentFileName = "Mine", .fileType = "docx"}.Save()
+        For Each f As String In moved : Directory.CreateDirectory(Path.GetDirectoryName(f)) : File.WriteAllText(f, f) : Next
 
         Using form As New frmMain
             form.ButtonEditBrowse.Text = zipPath
@@ -86,6 +92,7 @@ Public Class MigrationWizardTests
         End Using
 
         ' Applied on the new computer, the migrated database takes the place its settings name
+        For Each f As String In moved : File.Delete(f) : Next
         Dim newFolder As String = MakeInstall("new")
         XtraMessageBox.Answerer = Function(text, caption, buttons, icon) DialogResult.OK
         Using form As New frmMain
@@ -95,6 +102,7 @@ Public Class MigrationWizardTests
         End Using
         TL2Database.OpenDatabase(Path.Combine(newFolder, "branobex.mdb"))
         Assert.Equal("Divorce", TLCase.GetCases(True, "").Cast(Of TLCase).Single().aop)
+        Assert.All(moved, Sub(f) Assert.Equal(f, File.ReadAllText(f)))
     End Sub
 
     <Fact>

@@ -305,16 +305,16 @@ Public Class frmMain
         tlDatabaseFile = Utilities.GetOldSetting("databaseFileName")
         'Get favoritedocs.sqlite
         tlFavoriteDocsSQLiteFile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "EvsaVex Corporation")
-        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "TurboLaw")
-        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "2.8.0.0")
+        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "BranoBex")
+        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "BranoBex")
+        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "5.0.4.478")
         tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "favoritedocs.sqlite")
 
         'Get usertemplates.sqlite
         tlUserTemplatesSQLiteFile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "EvsaVex Corporation")
-        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "TurboLaw")
-        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "2.8.0.0")
+        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "BranoBex")
+        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "BranoBex")
+        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "5.0.4.478")
         tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "usertemplates.sqlite")
 
         'Figure out where the templates are saved
@@ -324,7 +324,7 @@ Public Class frmMain
             ' The MyDocuments property throws DirectoryNotFoundException when that folder is
             ' missing. The fallback then uses AppData without the program's subfolder.
             TLTemplatesPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-            TLTemplatesPath = Path.Combine(TLTemplatesPath, "TurboLaw Document Software")
+            TLTemplatesPath = Path.Combine(TLTemplatesPath, "BranoBex Document Software")
         Catch ex As DirectoryNotFoundException
             'MyDocuments folder wasn't found - use AppData/Local instead
             TLTemplatesPath = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData
@@ -594,23 +594,23 @@ Public Class frmMain
         Dim tlUserTemplatesSQLiteFile As String
         'Get favoritedocs.sqlite
         tlFavoriteDocsSQLiteFile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "EvsaVex Corporation")
-        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "TurboLaw")
+        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "BranoBex")
+        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "BranoBex")
         ' On this side the variable holds the settings folder, not the file path, because it is
         ' used as an extraction target.
-        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "2.8.0.0")
+        tlFavoriteDocsSQLiteFile = Path.Combine(tlFavoriteDocsSQLiteFile, "5.0.4.478")
 
         'Get usertemplates.sqlite
         tlUserTemplatesSQLiteFile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "EvsaVex Corporation")
-        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "TurboLaw")
-        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "2.8.0.0")
+        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "BranoBex")
+        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "BranoBex")
+        tlUserTemplatesSQLiteFile = Path.Combine(tlUserTemplatesSQLiteFile, "5.0.4.478")
 
         'Figure out where the templates are saved
         Dim TLTemplatesPath As String
         Try
             TLTemplatesPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-            TLTemplatesPath = Path.Combine(TLTemplatesPath, "TurboLaw Document Software")
+            TLTemplatesPath = Path.Combine(TLTemplatesPath, "BranoBex Document Software")
         Catch ex As DirectoryNotFoundException
             'MyDocuments folder wasn't found - use AppData/Local instead
             TLTemplatesPath = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData
