@@ -17,6 +17,7 @@ Public Class MigrationWizardTests
     Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "MoveTurboLaw.Tests-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly savedValues As New Dictionary(Of String, Object)
     Private Shared ReadOnly key As String = Utilities.GetTurboLawUserRegistryKey()
+    Private template As UserTemplate
 
     ' An install under root\name: the registry points at its database, Cases and Docs folders.
     Private Function MakeInstall(name As String, ParamArray cases() As TLCase) As String
@@ -71,7 +72,8 @@ Public Class MigrationWizardTests
         Dim userData As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "BranoBex", "BranoBex", "5.0.4.478")
         Dim moved() As String = {Path.Combine(userData, "favoritedocs.sqlite"), Path.Combine(userData, "usertemplates.sqlite"),
             Path.Combine(FileIO.SpecialDirectories.MyDocuments, "BranoBex Document Software", "My Templates", "MA", "Divorce", "Pleadings", "Mine.docx")}
-        Call New UserTemplate With {.state = "MA", .aop = "Divorce", .formType = "Pleadings", .documentFileName = "Mine", .fileType = "docx"}.Save()
+        template = New UserTemplate With {.state = "MA", .aop = "Divorce", .formType = "Pleadings", .documentFileName = "Mine", .fileType = "docx"}
+        template.Save()
         For Each f As String In moved : Directory.CreateDirectory(Path.GetDirectoryName(f)) : File.WriteAllText(f, f) : Next
 
         Using form As New frmMain
@@ -193,6 +195,7 @@ Public Class MigrationWizardTests
     Public Sub Dispose() Implements IDisposable.Dispose
         XtraMessageBox.Answerer = Nothing
         TL2Database.CloseDatabase()
+        template?.Delete()
         For Each saved In savedValues
             If saved.Value IsNot Nothing Then
                 My.Computer.Registry.SetValue(key, saved.Key, saved.Value)
