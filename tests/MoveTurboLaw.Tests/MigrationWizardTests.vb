@@ -17,6 +17,7 @@ Public Class MigrationWizardTests
     Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "MoveTurboLaw.Tests-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly savedValues As New Dictionary(Of String, Object)
     Private Shared ReadOnly key As String = Utilities.GetTurboLawUserRegistryKey()
+    Private template As UserTemplate
 
     ' An install under root\name: the registry points at its database, Cases and Docs folders.
     Private Function MakeInstall(name As String, ParamArray cases() As TLCase) As String
@@ -68,6 +69,13 @@ Public Class MigrationWizardTests
         Dim folder As String = MakeInstall("old", New TLCase With {.state = "MA", .aop = "Divorce", .custom1 = alt})
         File.WriteAllText(Path.Combine(folder, "Cases", "notes.txt"), "notes")
         Dim zipPath As String = Path.Combine(root, "TurboLaw Migration File.zip")
+        ' The main program's two sqlite files and a user template's file where it keeps them (the row where the library reads it)
+        Dim userData As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "BranoBex", "BranoBex", "5.0.4.478")
+        Dim moved() As String = {Path.Combine(userData, "favoritedocs.sqlite"), Path.Combine(userData, "usertemplates.sqlite"),
+            Path.Combine(FileIO.SpecialDirectories.MyDocuments, "BranoBex Document Software", "My Templates", "MA", "Divorce", "Pleadings", "Mine.docx")}
+        template = New UserTemplate With {.state = "MA", .aop = "Divorce", .formType = "Pleadings", .documentFileName = "Mine", .fileType = "docx"}
+        template.Save()
+        For Each f As String In moved : Directory.CreateDirectory(Path.GetDirectoryName(f)) : File.WriteAllText(f, f) : Next
 
         Using form As New frmMain
             form.ButtonEditBrowse.Text = zipPath
@@ -87,6 +95,7 @@ Public Class MigrationWizardTests
         End Using
 
         ' Applied on the new computer, the migrated database takes the place its settings name
+        For Each f As String In moved : File.Delete(f) : Next
         Dim newFolder As String = MakeInstall("new")
         XtraMessageBox.Answerer = Function(text, caption, buttons, icon) DialogResult.OK
         Using form As New frmMain
@@ -96,6 +105,7 @@ Public Class MigrationWizardTests
         End Using
         TL2Database.OpenDatabase(Path.Combine(newFolder, "branobex.mdb"))
         Assert.Equal("Divorce", TLCase.GetCases(True, "").Cast(Of TLCase).Single().aop)
+        Assert.All(moved, Sub(f) Assert.Equal(f, File.ReadAllText(f)))
     End Sub
 
     <Fact>
@@ -186,6 +196,7 @@ Public Class MigrationWizardTests
     Public Sub Dispose() Implements IDisposable.Dispose
         XtraMessageBox.Answerer = Nothing
         TL2Database.CloseDatabase()
+        template?.Delete()
         For Each saved In savedValues
             If saved.Value IsNot Nothing Then
                 My.Computer.Registry.SetValue(key, saved.Key, saved.Value)
