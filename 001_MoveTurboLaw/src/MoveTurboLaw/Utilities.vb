@@ -28,7 +28,7 @@ Module Utilities
             Case 32
                 RegistryPath = "HKEY_CURRENT_USER\Software\Promethean\TurboLaw"
             Case 64
-                RegistryPath = "HKEY_CURRENT_USER\Software\WOW6432Node\Promethean\TurboLaw"
+                RegistryPath = "HKEY_CURRENT_USER\Software\Promethean\TurboLaw"
             Case Else
                 RegistryPath = "HKEY_CURRENT_USER\Software\Promethean\TurboLaw"
         End Select
