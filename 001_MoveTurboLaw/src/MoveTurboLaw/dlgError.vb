@@ -48,10 +48,11 @@ Class dlgError
     Private Sub lnkDetails_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkDetails.LinkClicked
         Try
             'show the error details
-            Dim errorMsg As New dlgErrorDetails()
+            Using errorMsg As New dlgErrorDetails()
             ' If errorMessage was never set, the details box shows empty text.
             errorMsg.txtError.Text = m_errorMessage
             errorMsg.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show("The details could not be displayed because of this error:" & vbNewLine & ex.Message, "Error Displaying Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
