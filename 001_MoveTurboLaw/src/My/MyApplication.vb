@@ -52,6 +52,8 @@ Partial Friend Class MyApplication
             Or result = Windows.Forms.DialogResult.Cancel Then
             ' exit immediately
             System.Windows.Forms.Application.Exit()
+        Else
+            e.ExitApplication = False
         End If
     End Sub
 End Class
