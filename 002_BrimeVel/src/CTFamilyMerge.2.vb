@@ -139,8 +139,10 @@ Partial Module CTFamilyMerge
 				' children does not count.
 				If thisParty.id = thisChild.mRef Or thisParty.id = thisChild.bfRef Then
 					Select Case thisParty.positionInCase
-						Case "Plaintiff" : PKid.Add(thisParty)
-						Case "Defendant" : DKid.Add(thisParty)
+						Case "Plaintiff"
+							If Not PKid.Contains(thisParty) Then PKid.Add(thisParty)
+						Case "Defendant"
+							If Not DKid.Contains(thisParty) Then DKid.Add(thisParty)
 					End Select 'position in case
 				End If
 			Next thisChild   '   child list
