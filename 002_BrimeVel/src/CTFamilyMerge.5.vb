@@ -15,9 +15,9 @@ Partial Module CTFamilyMerge
                 Case "NLFM"
                     FillCell(thisCellName, .fullName)
                 Case "FMIL"
-                    FillField(thisCellName, .nameFMIL)
+                    FillCell(thisCellName, .nameFMIL)
                 Case "NLFI"
-                    FillField(thisCellName, .nameLFMI)
+                    FillCell(thisCellName, .nameLFMI)
                 Case "FINM"
                     FillCell(thisCellName, .firstName)
                 Case "MINM"
@@ -57,11 +57,11 @@ Partial Module CTFamilyMerge
                 Case "DOB"
                     FillCell(thisCellName, .dob)
                 Case "DOBD"
-                    FillField(thisCellName, .dob_day)
+                    FillCell(thisCellName, .dob_day)
                 Case "DOBM"
-                    FillField(thisCellName, .dob_month)
+                    FillCell(thisCellName, .dob_month)
                 Case "DOBY"
-                    FillField(thisCellName, .dob_year)
+                    FillCell(thisCellName, .dob_year)
                 Case "AGE"
                     FillCell(thisCellName, .age)
                 Case "GEND"
