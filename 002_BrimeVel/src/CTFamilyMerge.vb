@@ -299,7 +299,7 @@ Partial Module CTFamilyMerge
         ' the merge data source. All range merges run before the field pass, and no cancel check
         ' runs between them.
         If MergeRangeExists("Plaintiffs") Then
-            docObject.MailMerge.Execute(massPlaintiffsArrayList, "Petitioners")
+            docObject.MailMerge.Execute(massPlaintiffsArrayList, "Plaintiffs")
 
         End If
 
