@@ -167,6 +167,7 @@ Partial Module FLFamilyMerge
                         Case "Respondent"
                             resPRList.Add(thisParty)
                     End Select
+                    Exit For
                 End If
             Next
 
