@@ -165,7 +165,7 @@ Partial Module FLFamilyMerge
                 Case "MDNM" 'maiden
                     FillCell(thisCellName, .maidenName)
                 Case "FMIL" 'name first mi last
-                    FillField(thisCellName, .nameFMIL)
+                    FillCell(thisCellName, .nameFMIL)
                 Case "DADR"
                     FillCell(thisCellName, .AddressString)
                 Case "DADB"
@@ -194,11 +194,11 @@ Partial Module FLFamilyMerge
                 Case "DOB"
                     FillCell(thisCellName, .dob)
                 Case "DOBD"
-                    FillField(thisCellName, .dob_day)
+                    FillCell(thisCellName, .dob_day)
                 Case "DOBM"
-                    FillField(thisCellName, .dob_month)
+                    FillCell(thisCellName, .dob_month)
                 Case "DOBY"
-                    FillField(thisCellName, .dob_year)
+                    FillCell(thisCellName, .dob_year)
                 Case "AGE"
                     FillCell(thisCellName, .age)
                 Case "EML"
