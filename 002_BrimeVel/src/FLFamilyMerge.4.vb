@@ -109,7 +109,7 @@ Partial Module FLFamilyMerge
                 Case "NAME"
                     Call FillField(thisField.FormData.Name, .fullName)
                 Case "NLFM"
-                    Call FillField(thisField.FormData.Name, .fullName)
+                    Call FillField(thisField.FormData.Name, .nameLFM)
                 Case "FMIL"
                     Call FillField(thisField.FormData.Name, .nameFMIL)
                 Case "NLFI"
