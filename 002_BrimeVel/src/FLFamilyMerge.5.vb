@@ -15,8 +15,8 @@ Partial Module FLFamilyMerge
                 Case "NAME"
                     Call MergeUtils.FillCell(thisCellName, .fullName)
 
-                Case "NLFM" 'Last name, first name middle initial
-                    Call MergeUtils.FillCell(thisCellName, .fullName)
+                Case "NLFM" 'Last name, first name middle name
+                    Call MergeUtils.FillCell(thisCellName, .nameLFM)
 
                 Case "FMIL" 'First Middle Initial Last name for Children
                     Call MergeUtils.FillField(thisCellName, .nameFMIL)
