@@ -200,13 +200,14 @@ Partial Module FLFamilyMerge
 			End If
 			mySBChildrenFullName.Append(chld.fullName)
 			' The full-name and adopted-name strings are built side by side from the same children
-			' in the same order. A comma is added only once the builder is non-empty. So an empty
-			' adopted name in first place adds no separator, and an empty one later leaves a
-			' trailing ", ".
-			If mySBChildrenAdoptedFullName.Length > 0 Then
-				mySBChildrenAdoptedFullName.Append(", ")
+			' in the same order. A comma is added only once the builder is non-empty. An empty
+			' adopted name is skipped, so it adds neither a name nor a separator.
+			If Not String.IsNullOrEmpty(chld.adoptedFullName) Then
+				If mySBChildrenAdoptedFullName.Length > 0 Then
+					mySBChildrenAdoptedFullName.Append(", ")
+				End If
+				mySBChildrenAdoptedFullName.Append(chld.adoptedFullName)
 			End If
-			mySBChildrenAdoptedFullName.Append(chld.adoptedFullName)
 		Next
 		For Each chld As Child In myMinorCommonChildren
 			If mySBMinorCommonChildrenFullName.Length > 0 Then
