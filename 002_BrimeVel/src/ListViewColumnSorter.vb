@@ -26,20 +26,20 @@ Public Class ListViewColumnSorter
         listviewX = CType(x, System.Windows.Forms.ListViewItem)
         listviewY = CType(y, System.Windows.Forms.ListViewItem)
 
-        ' A column index past this row's subitems resets the stored SortColumn to 0 for this and
-        ' all later comparisons, not just this one.
-        If ColumnToSort >= listviewX.SubItems.Count Then ColumnToSort = 0
+        ' A column index past a row's subitems reads that row's cell as empty text.
+        Dim textX As String = If(ColumnToSort < listviewX.SubItems.Count, listviewX.SubItems(ColumnToSort).Text, "")
+        Dim textY As String = If(ColumnToSort < listviewY.SubItems.Count, listviewY.SubItems(ColumnToSort).Text, "")
 
         Dim compareResult As Integer
         ' Dates are tested before numbers, and both cells must pass the same test. A date cell
         ' next to a text cell falls through to a text comparison.
-        If IsDate(listviewX.SubItems(ColumnToSort).Text) And IsDate(listviewY.SubItems(ColumnToSort).Text) Then
-            compareResult = Date.Compare(CDate(listviewX.SubItems(ColumnToSort).Text), CDate(listviewY.SubItems(ColumnToSort).Text))
-        ElseIf IsNumeric(listviewX.SubItems(ColumnToSort).Text) And IsNumeric(listviewY.SubItems(ColumnToSort).Text) Then
+        If IsDate(textX) And IsDate(textY) Then
+            compareResult = Date.Compare(CDate(textX), CDate(textY))
+        ElseIf IsNumeric(textX) And IsNumeric(textY) Then
             ' Compared as Double so "9" sorts before "10". As text, "10" would come first.
-            compareResult = Me.ObjectCompare.Compare(CDbl(listviewX.SubItems(ColumnToSort).Text), CDbl(listviewY.SubItems(ColumnToSort).Text))
+            compareResult = Me.ObjectCompare.Compare(CDbl(textX), CDbl(textY))
         Else
-            compareResult = Me.ObjectCompare.Compare(listviewX.SubItems(ColumnToSort).Text, listviewY.SubItems(ColumnToSort).Text)
+            compareResult = Me.ObjectCompare.Compare(textX, textY)
         End If
 
         'Compare the two items
