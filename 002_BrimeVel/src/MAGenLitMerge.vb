@@ -116,7 +116,7 @@ Module MAGenLitMerge
         Next
 
         If plaintiffs.Count = 1 Then
-            DoDropDown("PP", 1)
+            DoDropDown("PP", 0)
             ' Gender "0" selects entry 1 and "1" selects entry 0. Any other code selects entry 2,
             ' and entry 3 is the plural choice used below.
             Select Case CType(plaintiffs.Item(0), BranoBexDB.GenLit.MA.Person).gender
@@ -127,13 +127,13 @@ Module MAGenLitMerge
                 Case Else
                     DoDropDown("PG", 2)
             End Select
-            ' A single plaintiff and many plaintiffs use different PParty entries (0 and 2). With
+            ' A single plaintiff and many plaintiffs use different PParty entries (0 and 1). With
             ' no plaintiffs, none of the P dropdowns is touched.
             DoDropDown("PParty", 0)
         ElseIf plaintiffs.Count > 1 Then
             DoDropDown("PP", 1)
             DoDropDown("PG", 3)
-            DoDropDown("PParty", 2)
+            DoDropDown("PParty", 1)
         End If
 
         ' Prefixes restart at 1 for each group, so plaintiffs and defendants both begin at 1 (P1,
@@ -495,11 +495,11 @@ Module MAGenLitMerge
         ' codes pick the GF, GM or GN checkbox below.
         Select Case thisParty.gender
             Case "0"
-                DoField(field_prefix & "NameFMLSalut", "Ms." & thisParty.fml)
-                DoField(field_prefix & "NameLSalut", "Ms." & thisParty.lastName)
+                DoField(field_prefix & "NameFMLSalut", "Ms. " & thisParty.fml)
+                DoField(field_prefix & "NameLSalut", "Ms. " & thisParty.lastName)
             Case "1"
-                DoField(field_prefix & "NameFMLSalut", "Mr." & thisParty.fml)
-                DoField(field_prefix & "NameLSalut", "Mr." & thisParty.lastName)
+                DoField(field_prefix & "NameFMLSalut", "Mr. " & thisParty.fml)
+                DoField(field_prefix & "NameLSalut", "Mr. " & thisParty.lastName)
             Case Else
                 DoField(field_prefix & "NameFMLSalut", thisParty.fml)
                 DoField(field_prefix & "NameLSalut", thisParty.lastName)
@@ -570,11 +570,11 @@ Module MAGenLitMerge
 
         Select Case thisParty.gender
             Case "0"
-                FillCell(field_prefix & "NameFMLSalut", "Ms." & thisParty.fml)
-                FillCell(field_prefix & "NameLSalut", "Ms." & thisParty.lastName)
+                FillCell(field_prefix & "NameFMLSalut", "Ms. " & thisParty.fml)
+                FillCell(field_prefix & "NameLSalut", "Ms. " & thisParty.lastName)
             Case "1"
-                FillCell(field_prefix & "NameFMLSalut", "Mr." & thisParty.fml)
-                FillCell(field_prefix & "NameLSalut", "Mr." & thisParty.lastName)
+                FillCell(field_prefix & "NameFMLSalut", "Mr. " & thisParty.fml)
+                FillCell(field_prefix & "NameLSalut", "Mr. " & thisParty.lastName)
             Case Else
                 FillCell(field_prefix & "NameFMLSalut", thisParty.fml)
                 FillCell(field_prefix & "NameLSalut", thisParty.lastName)
