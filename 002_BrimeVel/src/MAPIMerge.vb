@@ -265,10 +265,8 @@ Module MAPIMerge
             myBackgroundWorker.ReportProgress(percentCalc)
 
             FillParty("P", aPartyObject)
-            ' The numeric suffix is percentComplete, which keeps counting across the plaintiff,
-            ' defendant, insurer, decedent and physician loops. With two selected plaintiffs, the
-            ' first selected defendant fills the D3 fields, not D1, and the first plaintiff
-            ' insurer continues from there.
+            ' The numeric suffix starts at 1 for plaintiffs; each later group numbers its own
+            ' parties from 1 with x.
             FillParty("P" & percentComplete, aPartyObject)
 
             ' Rewritten on every pass with the same joined list, not the current party's name.
@@ -294,9 +292,9 @@ Module MAPIMerge
             myBackgroundWorker.ReportProgress(percentCalc)
 
             FillParty("D", aPartyObject)
-            FillParty("D" & percentComplete, aPartyObject)
+            FillParty("D" & x, aPartyObject)
             DoField("DAll", sbFML_D.ToString)
-
+            x = x + 1
         Next
         If DefendantArrayList.Count > 0 Then
             FillPartyDropdowns("D", DefendantArrayList.Item(0), DefendantArrayList.Count)
@@ -315,7 +313,7 @@ Module MAPIMerge
             myBackgroundWorker.ReportProgress(percentCalc)
 
             FillParty("PI", aPartyObject)
-            FillParty("PI" & percentComplete, aPartyObject)
+            FillParty("PI" & x, aPartyObject)
             DoField("PIAll", sbFML_PI.ToString)
             x = x + 1
         Next
@@ -335,7 +333,7 @@ Module MAPIMerge
             myBackgroundWorker.ReportProgress(percentCalc)
 
             FillParty("DI", aPartyObject)
-            FillParty("DI" & percentComplete, aPartyObject)
+            FillParty("DI" & x, aPartyObject)
             DoField("DIAll", sbFML_DI.ToString)
             x = x + 1
         Next
@@ -355,7 +353,7 @@ Module MAPIMerge
             myBackgroundWorker.ReportProgress(percentCalc)
 
             FillParty("Dec", aPartyObject)
-            FillParty("Dec" & percentComplete, aPartyObject)
+            FillParty("Dec" & x, aPartyObject)
             DoField("DecAll", sbFML_Dec.ToString)
             x = x + 1
         Next
@@ -375,7 +373,7 @@ Module MAPIMerge
             myBackgroundWorker.ReportProgress(percentCalc)
 
             FillParty("Dr", aPartyObject)
-            FillParty("Dr" & percentComplete, aPartyObject)
+            FillParty("Dr" & x, aPartyObject)
             DoField("DrAll", sbFML_Phys.ToString)
             x = x + 1
         Next
