@@ -58,8 +58,7 @@ Module MAProbateMerge
         Dim myFirmClients As New ArrayList
         Dim notMyFirmClients As New ArrayList
         Dim people As New ArrayList
-        ' The order of this list sets the numbering within every role, such as AD1 and AD2,
-        ' and decides when the executor and administrator fallbacks below fire.
+        ' The order of this list sets the numbering within every role, such as AD1 and AD2.
         people = BranoBexDB.Probate.Common.Person.GetPeople(theCase.index)
 
 
@@ -138,19 +137,6 @@ Module MAProbateMerge
 
             End Select
 
-            ' Runs after every person, so executors are copied in only while pers_reps is
-            ' still empty. Once it holds anyone, later executors are not added to it. The
-            ' numbering of PR1, PR2 and so on therefore follows the order GetPeople returns.
-            If pers_reps.Count = 0 And execs.Count > 0 Then
-                pers_reps.AddRange(execs)
-            End If
-            ' Same rule for special representatives: administrators are copied in only while
-            ' special_reps is still empty.
-            If special_reps.Count = 0 And admins.Count > 0 Then
-                special_reps.AddRange(admins)
-            End If
-
-
             ' An attorney id of 0 means the person has no attorney record, and such people go
             ' into neither client list. Otherwise the attorney's BBO number decides whether
             ' the party is filled as this firm's client (C prefix) or as someone else's (NMC
@@ -164,6 +150,18 @@ Module MAProbateMerge
                 End If
             End If
         Next
+
+        ' Runs once after all people are sorted, so executors are copied in only when the
+        ' case has no personal representative. The numbering of PR1, PR2 and so on follows
+        ' the order GetPeople returns.
+        If pers_reps.Count = 0 And execs.Count > 0 Then
+            pers_reps.AddRange(execs)
+        End If
+        ' Same rule for special representatives: administrators are copied in only when
+        ' the case has no special representative.
+        If special_reps.Count = 0 And admins.Count > 0 Then
+            special_reps.AddRange(admins)
+        End If
 
 
         ' Timing starts only after the people are loaded, sorted and matched to attorneys, so
@@ -474,7 +472,6 @@ Module MAProbateMerge
                 e.Cancel = True
                 Exit Sub
             End If
-            i += 1
             percent = i / people.Count * 100
             myBackgroundWorker.ReportProgress(percent)
             FillParty("GC" & counter, gc)
@@ -642,6 +639,8 @@ Module MAProbateMerge
         If MergeUtils.MergeRangeExists("Respondents") Then
             MergeUtils.docObject.MailMerge.Execute(respondents, "Respondents")
         End If
+
+        i = 0
 
 
         myBackgroundWorker.ReportProgress(0, "Merging data, please wait...")
@@ -869,16 +868,6 @@ Module MAProbateMerge
                 parents.Add(thisPerson)
             End If
 
-            ' Same order-dependent fallback as in MergeDocument: executors are copied only
-            ' while pers_reps is empty.
-            If pers_reps.Count = 0 And execs.Count > 0 Then
-                pers_reps.AddRange(execs)
-            End If
-            If special_reps.Count = 0 And admins.Count > 0 Then
-                special_reps.AddRange(admins)
-            End If
-
-
             ' Same client split as in MergeDocument: id 0 means no attorney, and the BBO
             ' number picks between C and NMC.
             Dim c As BranoBexDB.Probate.Common.Attorney = BranoBexDB.Probate.Common.Attorney.GetAttorney(thisPerson.aRef)
@@ -890,6 +879,15 @@ Module MAProbateMerge
                 End If
             End If
         Next
+
+        ' Same fallback as in MergeDocument, run once after all people are sorted:
+        ' executors are copied only when pers_reps is empty.
+        If pers_reps.Count = 0 And execs.Count > 0 Then
+            pers_reps.AddRange(execs)
+        End If
+        If special_reps.Count = 0 And admins.Count > 0 Then
+            special_reps.AddRange(admins)
+        End If
 
 
         stopWatch.Start()
@@ -1156,6 +1154,8 @@ Module MAProbateMerge
             counter += 1
         Next
         FillCell("RENames", MakeNameList(respondents))
+
+        i = 0
 
         myBackgroundWorker.ReportProgress(0, "Merging data, please wait...")
         counter = 1
