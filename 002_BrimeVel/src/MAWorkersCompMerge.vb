@@ -590,8 +590,8 @@ Module MAWorkersCompMerge
         witnessNames.Add(thisParty.witness2)
         witnessNames.Add(thisParty.witness3)
         witnessNames.Add(thisParty.witness4)
-        ' Follows the same joining rule as FillInjury, so empty witness slots still contribute
-        ' separators after the first name.
+        ' Follows the same joining rule as FillInjury, so empty witness slots are left out of the
+        ' list.
         MergeUtils.FillCell("WitnessList", MakeNameList(witnessNames))
     End Sub
 
@@ -790,7 +790,7 @@ Module MAWorkersCompMerge
         DoField("MTPAddressBlock", thisParty.PAddressBlock)
         DoField("MTPAddressBloc", thisParty.PAddressBlock)
         DoField("MTPStreetAddress", thisParty.PStreetAddress)
-        DoField("MTPCityStateZ", thisParty.CityStateZip)
+        DoField("MTPCityStateZ", thisParty.PCityStateZip)
         DoField("MTPStAddr", thisParty.PStreetAddress)
         DoField("MTPFullStAddr", thisParty.PAddressString)
         DoField("MTPBlkAddr", thisParty.PAddressBlock)
@@ -1185,7 +1185,7 @@ Module MAWorkersCompMerge
     End Sub
 
     ''' <summary>
-    ''' Employer overload. Its document fields end at StreetAddress.
+    ''' Employer overload, with the same field set as the Employee overload.
     ''' </summary>
     Private Sub FillAttorney(ByVal field_prefix As String, ByRef thisParty As BranoBexDB.WorkersComp.MA.Employer)
         DoField(field_prefix & "FullName", thisParty.aFullName)
@@ -1215,6 +1215,10 @@ Module MAWorkersCompMerge
         DoField(field_prefix & "AddressBlock", thisParty.AttorneyAddressBlock)
         DoField(field_prefix & "AddressBloc", thisParty.AttorneyAddressBlock)
         DoField(field_prefix & "StreetAddress", thisParty.AttorneyStreetAddress)
+        DoField(field_prefix & "CityStateZ", thisParty.AttorneyCityStateZip)
+        DoField(field_prefix & "StAddr", thisParty.AttorneyStreetAddress)
+        DoField(field_prefix & "FullStAddr", thisParty.AttorneyAddressString)
+        DoField(field_prefix & "BlkAddr", thisParty.AttorneyAddressBlock)
     End Sub
 
     ''' <summary>
@@ -1462,9 +1466,9 @@ Module MAWorkersCompMerge
     Private Function MakeNameList(ByRef theNames As List(Of String)) As String
         Dim result As New StringBuilder
         For Each name In theNames
-            ' A separator is added only once some text has been written. Empty entries before the
-            ' first name therefore vanish, but empty entries after it still add a separator. For
-            ' example, ("", "Ann", "", "Bo") gives "Ann, , Bo".
+            ' Empty entries are skipped, and a separator is added only once some text has been
+            ' written. For example, ("", "Ann", "", "Bo") gives "Ann, Bo".
+            If String.IsNullOrEmpty(name) Then Continue For
             If result.Length > 0 Then result.Append(", ")
             result.Append(name)
         Next

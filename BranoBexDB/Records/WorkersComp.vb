@@ -319,6 +319,12 @@ Namespace BranoBexDB.WorkersComp.MA
             End Get
         End Property
 
+        Public ReadOnly Property PCityStateZip As String
+            Get
+                Return RecordFormat.CityStateZip(Pcity, Pstate, Pzip)
+            End Get
+        End Property
+
         Public ReadOnly Property PAddressBlock As String
             Get
                 Return RecordFormat.AddressBlock(Paddress1, Paddress2, Pcity, Pstate, Pzip)
