@@ -195,7 +195,7 @@ Partial Module MEFamilyMerge
                     ElseIf p.positionInCase = "Defendant" Then 'defendant
                         defendantCustodians.Add(p)
                     End If
-
+                    Exit For
                 End If
             Next
             'After that for person is done, if s/he is not in custodian lists, then add him/her to noncustodian lists
