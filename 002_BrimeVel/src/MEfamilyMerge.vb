@@ -176,6 +176,7 @@ Partial Module MEFamilyMerge
                     ElseIf tParty.positionInCase = "Defendant" Then
                         tempRespondentParentArray.Add(tParty)
                     End If
+                    Exit For
                 End If
             Next
             ' A party already in either parent list is kept out of both non-parent lists, so a
@@ -258,7 +259,7 @@ Partial Module MEFamilyMerge
         ' All range merges run before the field-by-field pass and before the first cancellation
         ' check. A cancel requested while they run takes effect only after every range is merged.
         stpw.Start()
-        If MergeUtils.MergeRangeExists("Plaintiffs") Then MergeUtils.docObject.MailMerge.Execute(tempPetitionerArray, "Petitioners")
+        If MergeUtils.MergeRangeExists("Plaintiffs") Then MergeUtils.docObject.MailMerge.Execute(tempPetitionerArray, "Plaintiffs")
         ' Each range merge here runs only when the template contains a range of that name, so a
         ' template without a given list skips it. GemBox repeats the named range for each item of
         ' the list and fills its merge fields from that item's properties.
@@ -282,8 +283,8 @@ Partial Module MEFamilyMerge
         If MergeUtils.MergeRangeExists("MinorChildren") Then MergeUtils.docObject.MailMerge.Execute(tempMinorChildArray, "MinorChildren")
         If MergeUtils.MergeRangeExists("MinorCommonChildren") Then MergeUtils.docObject.MailMerge.Execute(tempMinorCommonChildArray, "MinorCommonChildren")
         If MergeUtils.MergeRangeExists("MinorNonCommonChildren") Then MergeUtils.docObject.MailMerge.Execute(tempMinorNonCommonChildArray, "MinorNonCommonChildren")
-        If MergeUtils.MergeRangeExists("CommonChildren") Then MergeUtils.docObject.MailMerge.Execute(tempMinorCommonChildArray, "CommonChildren")
-        If MergeUtils.MergeRangeExists("NonCommonChildren") Then MergeUtils.docObject.MailMerge.Execute(tempMinorNonCommonChildArray, "NonCommonChildren")
+        If MergeUtils.MergeRangeExists("CommonChildren") Then MergeUtils.docObject.MailMerge.Execute(tempCommonChildArray, "CommonChildren")
+        If MergeUtils.MergeRangeExists("NonCommonChildren") Then MergeUtils.docObject.MailMerge.Execute(tempNonCommonChildArray, "NonCommonChildren")
         ' The AdultDependentChildren range takes tempAllChildArray, which holds only flagged
         ' children aged 18 or more with AdultDependent set.
         If MergeUtils.MergeRangeExists("AdultDependentChildren") Then MergeUtils.docObject.MailMerge.Execute(tempAllChildArray, "AdultDependentChildren")
