@@ -417,12 +417,12 @@ Module MergeUtils
             Case "nantucket"
                 FillField("CourtAddress1", "16 Broad Street")
                 FillField("CourtAddress2", "P.O. Box 1116")
-                FillField("CourtAddress3", "Nantucket, MA 01970")
+                FillField("CourtAddress3", "Nantucket, MA 02554")
                 FillField("CourtAddress4", "(508) 228-2669")
                 FillField("CourtAddress5", "")
                 FillField("CourtAddressBlock", "16 Broad Street" & Chr(11) & _
                           "P.O. Box 1116" & Chr(11) & _
-                          "Nantucket, MA 01970")
+                          "Nantucket, MA 02554")
 
             Case "norfolk"
                 FillField("CourtAddress1", "35 Shawmut Road")
@@ -560,12 +560,12 @@ Module MergeUtils
             Case "nantucket"
                 FillCell("CourtAddress1", "16 Broad Street")
                 FillCell("CourtAddress2", "P.O. Box 1116")
-                FillCell("CourtAddress3", "Nantucket, MA 01970")
+                FillCell("CourtAddress3", "Nantucket, MA 02554")
                 FillCell("CourtAddress4", "(508) 228-2669")
                 FillCell("CourtAddress5", "")
                 FillCell("CourtAddressBlock", "16 Broad Street" & Chr(11) & _
                           "P.O. Box 1116" & Chr(11) & _
-                          "Nantucket, MA 01970")
+                          "Nantucket, MA 02554")
 
             Case "norfolk"
                 FillCell("CourtAddress1", "35 Shawmut Road")
