@@ -41,6 +41,7 @@ Namespace My
 
                     ' Close the app
                     Windows.Forms.Application.Exit()
+                    Exit Sub
                 End If
 
                 ' Otherwise, show an user-friendly message to be submitted to the development team for follow-up as needed
