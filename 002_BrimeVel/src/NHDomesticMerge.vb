@@ -115,9 +115,9 @@ Module NHDomesticMerge
             ' DateDiff by month counts month boundaries crossed, not whole months. A marriage on
             ' 31 January counts as 1 month on 1 February.
             DoField("MRLengthMonths", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), System.DateTime.Today))
-            ' The month count divided by 12 is a Double, so 30 months gives 2.5. It becomes text
-            ' through the current culture's decimal separator.
-            DoField("MRLengthYears", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), System.DateTime.Today) / 12)
+            ' The month count is divided by 12 with integer division, so 30 months gives 2. It
+            ' becomes text as a whole number.
+            DoField("MRLengthYears", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), System.DateTime.Today) \ 12)
         End If
 
         DoField("MLAddress1", theCase.marriedAddress1)
@@ -412,8 +412,8 @@ Module NHDomesticMerge
         MergeUtils.FillCell("MRDOM", theCase.dateOfMarriage)
         If IsDate(theCase.dateOfMarriage) Then
             MergeUtils.FillCell("MRLengthMonths", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), System.DateTime.Today))
-            ' The month count divided by 12 is a Double, so 30 months gives 2.5.
-            MergeUtils.FillCell("MRLengthYears", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), System.DateTime.Today) / 12)
+            ' The month count is divided by 12 with integer division, so 30 months gives 2.
+            MergeUtils.FillCell("MRLengthYears", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), System.DateTime.Today) \ 12)
         End If
 
         MergeUtils.FillCell("MLAddress1", theCase.marriedAddress1)
