@@ -459,7 +459,7 @@ Module RIProbateMerge
             beneCount = beneCount + 1
         Next
 
-        DoField("PRNames", MakeNameList(petitioners))
+        DoField("PRNames", MakeNameList(respondents))
 
         stepper = 0
 
@@ -519,7 +519,7 @@ Module RIProbateMerge
 
     ''' <summary>
     ''' Spreadsheet counterpart of MergeDocument. It sorts parties the same way, apart from the
-    ''' missing Heir and Beneficiary cases, and writes values to named cells through FillCell. It
+    ''' missing Beneficiary case, and writes values to named cells through FillCell. It
     ''' has no repeating-range merge step.
     ''' </summary>
     Friend Sub MergeSpreadsheet(ByRef theCase As TLCase, ByRef myBackgroundWorker As BackgroundWorker, ByVal e As DoWorkEventArgs)
@@ -556,10 +556,11 @@ Module RIProbateMerge
                     nomineeParties.Add(p)
             End Select
 
-            ' Unlike MergeDocument, there is no "Heir" or "Beneficiary" case here. A party typed
-            ' plain "Heir" is not added to the heir list, and no BE fields are written in the
-            ' spreadsheet path.
+            ' Unlike MergeDocument, there is no "Beneficiary" case here, so no BE fields are
+            ' written in the spreadsheet path.
             Select Case p.pType
+                Case "Heir"
+                    heirParties.Add(p)
                 Case "Decedent"
                     deceased = p
                 Case "Administrator"
@@ -839,7 +840,7 @@ Module RIProbateMerge
             beneCount = beneCount + 1
         Next
 
-        FillCell("PRNames", MakeNameList(petitioners))
+        FillCell("PRNames", MakeNameList(respondents))
 
         stepper = 0
 
