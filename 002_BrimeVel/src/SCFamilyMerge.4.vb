@@ -10,8 +10,8 @@ Module SCFamilyMerge
             Select Case field_code
                 Case "NAME" : FillCell(thisCellName, .fullName)
                 Case "NLFM" : FillCell(thisCellName, .fullName)
-                Case "FMIL" : FillField(thisCellName, .nameFMIL)
-                Case "NLFI" : FillField(thisCellName, .nameLFMI)
+                Case "FMIL" : FillCell(thisCellName, .nameFMIL)
+                Case "NLFI" : FillCell(thisCellName, .nameLFMI)
                 Case "FINM" : FillCell(thisCellName, .firstName)
                 Case "MINM" : FillCell(thisCellName, .middleName)
                 Case "LANM" : FillCell(thisCellName, .lastName)
@@ -34,9 +34,9 @@ Module SCFamilyMerge
                 Case "ZIP" : FillCell(thisCellName, .zip)
                 Case "SSN" : FillCell(thisCellName, .ssn)
                 Case "DOB" : FillCell(thisCellName, .dob)
-                Case "DOBD" : FillField(thisCellName, .dob_day)
-                Case "DOBM" : FillField(thisCellName, .dob_month)
-                Case "DOBY" : FillField(thisCellName, .dob_year)
+                Case "DOBD" : FillCell(thisCellName, .dob_day)
+                Case "DOBM" : FillCell(thisCellName, .dob_month)
+                Case "DOBY" : FillCell(thisCellName, .dob_year)
                 Case "AGE" : FillCell(thisCellName, .age)
                 Case "GEND" : FillCell(thisCellName, .GenderString)
                 ' A mark is written only when gender is exactly "1". For any other value the cell
