@@ -167,9 +167,9 @@ Partial Module SCFamilyMerge
                 If (caseParty.id = caseChild.mRef) Or (caseParty.id = caseChild.bfRef) Then
                     ' Only parties on a named side go into C or D. A matching party with any other
                     ' position is neither a parent list member nor a non-parent list member.
-                    If caseParty.positionInCase = "Plaintiff" Then
+                    If caseParty.positionInCase = "Plaintiff" AndAlso Not mergeCollectionC.Contains(caseParty) Then
                         mergeCollectionC.Add(caseParty)
-                    ElseIf caseParty.positionInCase = "Defendant" Then
+                    ElseIf caseParty.positionInCase = "Defendant" AndAlso Not mergeCollectionD.Contains(caseParty) Then
                         mergeCollectionD.Add(caseParty)
                     End If
                 End If
@@ -302,7 +302,7 @@ Partial Module SCFamilyMerge
         ' Repeating ranges are merged before the form field loop, and each runs only if the
         ' template defines it. A range whose list is empty still gets Execute with no items.
         If MergeRangeExists("Plaintiffs") Then
-            docObject.MailMerge.Execute(CType(mergeCollectionA, System.Collections.IEnumerable), "Petitioners")
+            docObject.MailMerge.Execute(CType(mergeCollectionA, System.Collections.IEnumerable), "Plaintiffs")
         End If
         If MergeRangeExists("Defendants") Then
             docObject.MailMerge.Execute(CType(mergeCollectionB, System.Collections.IEnumerable), "Defendants")
@@ -343,8 +343,8 @@ Partial Module SCFamilyMerge
         If MergeRangeExists("OpposingParties") Then
             docObject.MailMerge.Execute(CType(mergeCollectionK, System.Collections.IEnumerable), "OpposingParties")
         End If
-        ' Children ranges take P, R, L, M and Y as built above. Their item order follows
-        ' GetChildren, which is the same order the CH, MCH, MCC, MNC and DCH prefixes use.
+        ' Children ranges take P, R, L, M, S, T and Y as built above. Their item order follows
+        ' GetChildren, which is the same order the CH, MCH, MCC, MNC, CCH, NCH and DCH prefixes use.
         If MergeRangeExists("Children") Then
             docObject.MailMerge.Execute(CType(mergeCollectionP, System.Collections.IEnumerable), "Children")
         End If
@@ -358,10 +358,10 @@ Partial Module SCFamilyMerge
             docObject.MailMerge.Execute(CType(mergeCollectionM, System.Collections.IEnumerable), "MinorNonCommonChildren")
         End If
         If MergeRangeExists("CommonChildren") Then
-            docObject.MailMerge.Execute(CType(mergeCollectionL, System.Collections.IEnumerable), "CommonChildren")
+            docObject.MailMerge.Execute(CType(mergeCollectionS, System.Collections.IEnumerable), "CommonChildren")
         End If
         If MergeRangeExists("NonCommonChildren") Then
-            docObject.MailMerge.Execute(CType(mergeCollectionM, System.Collections.IEnumerable), "NonCommonChildren")
+            docObject.MailMerge.Execute(CType(mergeCollectionT, System.Collections.IEnumerable), "NonCommonChildren")
         End If
         If MergeRangeExists("AdultDependentChildren") Then
             docObject.MailMerge.Execute(CType(mergeCollectionY, System.Collections.IEnumerable), "AdultDependentChildren")
