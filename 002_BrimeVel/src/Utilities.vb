@@ -281,12 +281,12 @@ Module Utilities
 
                 ' Open the outFile stream
                 Try
-                    ' Because this Exit Sub leaves the whole method, a log file that cannot be
-                    ' opened also means no web hit is sent for this event.
+                    ' A log file that cannot be opened skips only the local write; the web hit
+                    ' below is still sent for this event.
                     outFile = New StreamWriter(finalPath, True)
                 Catch ex As Exception
                     ' Just ignore it and move on - we can try again next time
-                    Exit Sub
+                    Throw
                 End Try
 
                 ' Replace single quotes with '\''
@@ -474,10 +474,9 @@ Module Utilities
             Case 32
                 systemRegistryPath = "HKEY_CURRENT_USER\Software\Promethean\TurboLaw"
             Case 64
-                ' Windows does not redirect HKCU\Software for 32-bit processes. A 64-bit process
-                ' using this path therefore reads a different HKCU key from the one a 32-bit
-                ' process uses.
-                systemRegistryPath = "HKEY_CURRENT_USER\Software\WOW6432Node\Promethean\TurboLaw"
+                ' Windows does not redirect HKCU\Software for 32-bit processes, so a 64-bit
+                ' process uses the same HKCU key as a 32-bit process.
+                systemRegistryPath = "HKEY_CURRENT_USER\Software\Promethean\TurboLaw"
             Case Else
                 systemRegistryPath = "HKEY_CURRENT_USER\Software\Promethean\TurboLaw"
         End Select
@@ -1296,18 +1295,6 @@ Module Utilities
         ' after each new document is saved.
         theFaves = BranoBexDB.FavoriteDocs.GetFavorites(myState, myAOP)
 
-        ' Clear the Documents from the PRIMARY DB
-        Try
-            ' Once this delete succeeds, any later exit, whether from a read error or a
-            ' cancellation, leaves this State/AOP with none of its previous documents.
-            BranoBexDB.Document.DeleteDocuments(myState, myAOP)
-        Catch ex As Exception
-            My.Application.Log.WriteEntry("Error deleting documents for module installation")
-            My.Application.Log.WriteException(ex)
-            theMDBDBC.Close()
-            Exit Sub
-        End Try
-
         ' Erase theDocs
         theDocs.Clear()
 
@@ -1325,7 +1312,9 @@ Module Utilities
                     ' Check for event cancellation if we've been run in a Background Worker thread
                     If Not theWorker Is Nothing Then
                         If theWorker.CancellationPending() Then
-                            ' This return skips closing the reader and the connection.
+                            ' Close the reader and the connection before returning.
+                            myReader.Close()
+                            theMDBDBC.Close()
                             Exit Sub
                         End If
                     End If
@@ -1342,6 +1331,18 @@ Module Utilities
 
         'Close the database connection as we no longer need it
         theMDBDBC.Close()
+
+        ' Clear the Documents from the PRIMARY DB
+        Try
+            ' Runs only after the module's documents are read, so a read error or a
+            ' cancellation above leaves this State/AOP's previous documents in place.
+            BranoBexDB.Document.DeleteDocuments(myState, myAOP)
+        Catch ex As Exception
+            My.Application.Log.WriteEntry("Error deleting documents for module installation")
+            My.Application.Log.WriteException(ex)
+            theMDBDBC.Close()
+            Exit Sub
+        End Try
 
         'Save the Documents to the PRIMARY DB
         Try
