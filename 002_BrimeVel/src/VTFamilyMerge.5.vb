@@ -16,8 +16,8 @@ Partial Module VTFamilyMerge
             Select Case field_code
 
                 Case "NAME" : MergeUtils.FillCell(thisCellName, .fullName)
-                ' NLFM fills the same full name as NAME.
-                Case "NLFM" : MergeUtils.FillCell(thisCellName, .fullName)
+                ' NLFM fills the name in last, first, middle order.
+                Case "NLFM" : MergeUtils.FillCell(thisCellName, .nameLFM)
                 Case "FMIL" : MergeUtils.FillField(thisCellName, .nameFMIL)
                 Case "NLFI" : MergeUtils.FillField(thisCellName, .nameLFMI)
                 Case "FINM" : MergeUtils.FillCell(thisCellName, .firstName)
