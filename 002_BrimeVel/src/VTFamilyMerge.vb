@@ -156,6 +156,7 @@ Partial Module VTFamilyMerge
                     ElseIf thisParty.positionInCase = "Defendant" Then
                         ParentDefendants.Add(thisParty)
                     End If
+                    Exit For
                 End If
             Next
             ' The Contains checks run after every child has been compared for this party, so a
@@ -282,7 +283,7 @@ Partial Module VTFamilyMerge
         ' Each region is executed only if the template contains it, so a template can use any
         ' subset of these regions. A region that exists is executed even when its list is empty.
         If MergeRangeExists("Plaintiffs") Then
-            docObject.MailMerge.Execute(Plaintiffs, "Petitioners")
+            docObject.MailMerge.Execute(Plaintiffs, "Plaintiffs")
         End If
         If MergeRangeExists("Defendants") Then
             docObject.MailMerge.Execute(Defendants, "Defendants")
