@@ -62,6 +62,8 @@ Friend Class dlgAbout
             Dim RectF As New RectangleF(0, yPos, CreditsPanel.Width, SizeF.Height)
 
             e.Graphics.DrawString(My.Resources.credits, F, Brushes.Black, RectF, C)
+            F.Dispose()
+            C.Dispose()
             ' The offset moves one pixel per paint, not per tick, so any extra repaint also
             ' advances the scroll.
             yPos -= 1
