@@ -46,7 +46,10 @@ Public Class dlgCaseNotes
     Private Sub CreateDetailArea(sender As Object, e As CreateAreaEventArgs)
         ' Measures with the editor width as the wrap limit, so the brick is tall enough for
         ' wrapped lines.
-        Dim bound As SizeF = Graphics.FromHwnd(IntPtr.Zero).MeasureString(txtNotes.Text, txtNotes.Font, txtNotes.Width)
+        Dim bound As SizeF
+        Using g As Graphics = Graphics.FromHwnd(IntPtr.Zero)
+            bound = g.MeasureString(txtNotes.Text, txtNotes.Font, txtNotes.Width)
+        End Using
         Dim TxtBrick As TextBrick = New TextBrick(0, 0, Color.Red, txtNotes.BackColor, txtNotes.ForeColor)
         TxtBrick.Rect = New RectangleF(New PointF(0, 0), bound)
         TxtBrick.Font = txtNotes.Font
@@ -71,6 +74,7 @@ Public Class dlgCaseNotes
         lnk.CreateDocument()
         previewDlg.MyPrintControl.PrintingSystem = lnk.PrintingSystem
         previewDlg.ShowDialog()
+        previewDlg.Dispose()
     End Sub
 
     Private Sub BarButtonTimestamp_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonTimestamp.ItemClick
