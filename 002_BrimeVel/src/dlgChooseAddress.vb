@@ -3,6 +3,7 @@ Imports DevExpress.XtraEditors.Controls
 
 Public Class dlgChooseAddress
     Private myListViewSorter As New ListViewColumnSorter
+    Private mySuppliedParties As ArrayList = Nothing
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Utilities.LogUXEvent(System.Reflection.MethodBase.GetCurrentMethod().Name, Me.Name)
@@ -39,7 +40,10 @@ Public Class dlgChooseAddress
         ' The caller can pass its own ArrayList of parties in Tag; otherwise every stored party is
         ' loaded. Each item must be a CommonParty.
         If TypeOf Me.Tag Is ArrayList Then
-            partyList = CType(Me.Tag, ArrayList)
+            mySuppliedParties = CType(Me.Tag, ArrayList)
+        End If
+        If mySuppliedParties IsNot Nothing Then
+            partyList = mySuppliedParties
         Else
             partyList = TL2Database.GetAllParties()
         End If
