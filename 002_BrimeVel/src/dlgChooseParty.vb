@@ -124,6 +124,7 @@ Public Class dlgChooseParty
                 If myButton.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph Then myButton.Visible = False
             Next
 
+            RefreshPartyList()
             For Each lvi As ListViewItem In Me.lstParties.Items
                 ' The match is on the name column only, ignoring case under the current culture.
                 If lvi.Text.IndexOf(Me.txtSearch.Text, StringComparison.CurrentCultureIgnoreCase) < 0 Then
