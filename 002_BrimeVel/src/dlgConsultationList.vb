@@ -99,6 +99,7 @@ Public Class dlgConsultationList
         Else
             ' Reset list sorter so that it knows to sort about this new column number ascending.
             m_consultListSorter.SortColumn = e.Column
+            m_consultListSorter.Order = Windows.Forms.SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
@@ -143,7 +144,7 @@ Public Class dlgConsultationList
     End Sub
 
     Private Sub lstConsult_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstConsult.SelectedIndexChanged
-        If lstConsult.SelectedItems.Count > 0 Then
+        If lstConsult.SelectedItems.Count > 0 AndAlso Not My.Settings.WorkOffline Then
             btnRemove.Enabled = True
         Else
             btnRemove.Enabled = False
