@@ -72,7 +72,11 @@ Public Class dlgDeleteDuplicates
             ' e.Error.
             Throw e.Error
         End If
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        If e.Cancelled Then
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Else
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        End If
         Me.Close()
     End Sub
 
