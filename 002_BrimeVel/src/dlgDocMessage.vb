@@ -28,10 +28,11 @@ Friend Class dlgDocMessage
     Private Sub btnPrintPreview_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPrintPreview.ItemClick
         Utilities.LogUXEvent(MethodBase.GetCurrentMethod().Name, Me.Name)
 
-        Dim PrintPreview As New frmPrintPreview()
-        MessagePrintingSystem.Links(MessagePrintingSystem.Links.Count - 1).CreateDocument()
-        PrintPreview.MyPrintControl.PrintingSystem = MessagePrintingSystem
-        PrintPreview.ShowDialog()
+        Using PrintPreview As New frmPrintPreview()
+            MessagePrintingSystem.Links(MessagePrintingSystem.Links.Count - 1).CreateDocument()
+            PrintPreview.MyPrintControl.PrintingSystem = MessagePrintingSystem
+            PrintPreview.ShowDialog()
+        End Using
     End Sub
 
     Private Sub dlgDocMessage_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
