@@ -42,6 +42,7 @@ Public Class dlgEditParty
 
         'We need to disable some fields depending on the source object type.
 
+        If Not myParty.SourceObject Is Nothing Then
         Select Case myParty.SourceObject.GetType
 
             ' No fields are disabled for this type, but it must stay listed or Case Else throws.
@@ -150,6 +151,7 @@ Public Class dlgEditParty
             Case Else
                 Throw New InvalidCastException("Unable to update source object type '" & myParty.SourceObject.GetType.Name & "'.")
         End Select
+        End If
 
     End Sub
 
