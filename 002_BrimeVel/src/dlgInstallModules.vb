@@ -32,6 +32,7 @@ Public Class dlgInstallModules
                         ' Answering No stops the remaining files. Yes moves on, and the failed
                         ' file still counts toward progress.
                         If XtraMessageBox.Show("There was an error loading the documents from the file:" & vbCrLf & databaseFileName & vbCrLf & vbCrLf & ex2.Message & vbCrLf & vbCrLf & "Do you want to continue?", "Error Loading Documents", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.No Then
+                            e.Cancel = True
                             Exit Sub
                         End If
                     End Try
@@ -75,7 +76,11 @@ Public Class dlgInstallModules
     End Sub
 
     Private Sub ModuleWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ModuleWorker.RunWorkerCompleted
-        DialogResult = Windows.Forms.DialogResult.OK
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            DialogResult = Windows.Forms.DialogResult.Abort
+        Else
+            DialogResult = Windows.Forms.DialogResult.OK
+        End If
         Me.Close()
     End Sub
 
