@@ -216,6 +216,7 @@ Partial Public Class dlgMACriminal_DefendantInfo
                 End Try
 
                 'Deletion succeeded, create a new mother for data-bound fields
+                m_currentParty.mRef = String.Empty
                 m_mother = New MA.Person
 
                 'Re-bind fields
@@ -283,6 +284,7 @@ Partial Public Class dlgMACriminal_DefendantInfo
                 End Try
 
                 'Deletion succeeded, create a new father for data-bound fields
+                m_currentParty.fRef = String.Empty
                 m_father = New MA.Person
 
                 'Re-bind fields
@@ -411,6 +413,7 @@ Partial Public Class dlgMACriminal_DefendantInfo
         lstChildren.Items.Clear()
         Me.Cursor = Cursors.WaitCursor
         lstChildren.BeginUpdate()
+        Try
 
         'Get the children
         Dim itemList As New List(Of ListViewItem)
@@ -446,8 +449,10 @@ Partial Public Class dlgMACriminal_DefendantInfo
         'Sort the list
         lstChildren.Sort()
 
+        Finally
         lstChildren.EndUpdate()
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
     Private Sub EditMotherName()
