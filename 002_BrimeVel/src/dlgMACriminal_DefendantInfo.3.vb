@@ -22,6 +22,19 @@ Partial Public Class dlgMACriminal_DefendantInfo
                 e.Cancel = True
                 Exit Sub
             End If
+            If response = Windows.Forms.DialogResult.Yes Then
+                If TabChildren.PageVisible Then
+                    If txtChildName.Text.Length > 0 And m_currentChild.hasChanged Then
+                        SaveChild()
+                    End If
+                End If
+                If TabParents.PageVisible Then
+                    SaveMother()
+                    SaveFather()
+                End If
+                SaveCurrentParty()
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+            End If
         End If
     End Sub
     Private Sub dlgMACriminal_DefendantInfo_Load(sender As Object, e As EventArgs) Handles Me.Load
