@@ -7,6 +7,7 @@ Public Class dlgMACriminal_PC
         If Not TypeOf (Me.Tag) Is BranoBexDB.TLCase Then
             Me.DialogResult = DialogResult.OK
             Me.Close()
+            Return
         End If
 
         'setup two comparers to sort the parties
