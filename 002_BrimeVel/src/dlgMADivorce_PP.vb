@@ -107,7 +107,7 @@ Public Class dlgMADivorce_PP
         ' but we cannot swap a party position if there 
         ' is only one party.
 
-        If (m_plaintiff.id = 0 And m_defendant.id = 0) Then
+        If (m_plaintiff.id = 0 Or m_defendant.id = 0) Then
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Else
