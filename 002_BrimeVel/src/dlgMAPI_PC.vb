@@ -14,6 +14,7 @@ Public Class dlgMAPI_PC
         If TypeOf Me.Tag IsNot BranoBexDB.TLCase Then
             Me.DialogResult = DialogResult.OK
             Me.Close()
+            Return
         End If
 
         ' Column 0 is the only column, Name, in both lists.
