@@ -444,7 +444,7 @@ Public Class dlgMergeDocument
             ' A destination ending in .xls is saved with .xlsm instead. For example, "Budget.xls"
             ' becomes "Budget.xlsm".
             If m_destinationFile.EndsWith(".xls") Then
-                m_destinationFile = m_destinationFile.Replace(".xls", ".xlsm")
+                m_destinationFile = m_destinationFile & "m"
             End If
             MergeUtils.excelObject.Save(m_destinationFile)
 
@@ -537,6 +537,11 @@ Public Class dlgMergeDocument
 
     Private Sub LetterheadWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) _
         Handles LetterheadWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            My.Application.Log.WriteEntry("Error during LetterheadWorker:")
+            My.Application.Log.WriteException(e.Error)
+            Throw e.Error
+        End If
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
@@ -594,7 +599,7 @@ Public Class dlgMergeDocument
                 Dim lhSect As Section = MergeUtils.docObject.Import(sect, True, importMapping)
                 ' Each letterhead section starts on a new page.
                 lhSect.PageSetup.SectionStart = SectionStart.NewPage
-                MergeUtils.docObject.Sections.Insert(0, lhSect)
+                MergeUtils.docObject.Sections.Insert(indexSect, lhSect)
                 indexSect += 1
             Next
 
@@ -707,12 +712,16 @@ Public Class dlgMergeDocument
 
                     ' No merge text is carried over, so every replaced merge field comes out as an
                     ' empty form field.
-                    mf.ParentCollection.Insert(mf.ParentCollection.IndexOf(mf), tempElement)
+                    If mf.ParentCollection Is Nothing Then ' This field is nested within another
+                        mf.Content.Start.InsertRange(tempElement.Content)
+                    Else
+                        mf.ParentCollection.Insert(mf.ParentCollection.IndexOf(mf), tempElement)
+                    End If
 
                     MergeUtils.documentFields.Add(data.Name, tempElement) ' add this replacement merge field to the list of replaced fields
                 End If
 
-                mf.ParentCollection.Remove(mf) ' remove this unused merge field from the document
+                mf.ParentCollection?.Remove(mf) ' remove this unused merge field from the document
             Next
 
             ' As in the merge path, protection is reapplied only when a calculation text field was
@@ -735,7 +744,7 @@ Public Class dlgMergeDocument
             '-------------------------------------------------
             BlankWorker.ReportProgress(0, "Saving document...")
             If m_destinationFile.EndsWith(".xls") Then
-                m_destinationFile = m_destinationFile.Replace(".xls", ".xlsm")
+                m_destinationFile = m_destinationFile & "m"
             End If
             MergeUtils.excelObject.Save(m_destinationFile)
             '-------------------------------------------------
@@ -763,6 +772,11 @@ Public Class dlgMergeDocument
 
     Private Sub BlankWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) _
         Handles BlankWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            My.Application.Log.WriteEntry("Error during BlankWorker:")
+            My.Application.Log.WriteException(e.Error)
+            Throw e.Error
+        End If
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
