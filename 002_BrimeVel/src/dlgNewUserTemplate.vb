@@ -31,7 +31,7 @@ Public Class dlgNewUserTemplate
         ' Names are compared case-insensitively, and only against the documents in the current
         ' list.
         For Each item As ListViewItem In lstDocuments.Items
-            If CType(item.Tag, Document).documentFileName.ToLower = txtTemplateName.Text.ToLower Then
+            If CType(item.Tag, Document).documentFileName.ToLower = txtTemplateName.Text.Trim.ToLower Then
                 tipError.ToolTipIcon = ToolTipIcon.Error
                 tipError.ToolTipTitle = "Unique Name Required"
                 tipError.Show("There is already a document with that name - please enter a unique name for your template.", txtTemplateName, 1)
@@ -52,10 +52,6 @@ Public Class dlgNewUserTemplate
         newDoc.showMessage = sourceDocument.showMessage
         newDoc.state = sourceDocument.state
         newDoc.documentFileName = txtTemplateName.Text.Trim
-
-        ' The record is saved before any folder or file step, so an exit below leaves it saved
-        ' even when no file is copied.
-        newDoc.Save()
 
         ' Source layout is DocumentsPath\state\aop\formType\name.fileType. For example, state
         ' "TX", aop "Family", formType "Motions", name "Petition" and fileType "docx" give
@@ -115,6 +111,10 @@ Public Class dlgNewUserTemplate
             ' Other exceptions are rethrown unchanged.
             Throw
         End Try
+
+        ' The record is saved only after the file has been copied, so an exit above leaves no
+        ' record behind.
+        newDoc.Save()
 
         ' Opens the copy in the application associated with its file type.
         Process.Start(newFilePath)
