@@ -98,6 +98,8 @@ Public Class dlgOfflineProgress
     Private Sub SynchronizeDirectoryTrees(sourceDirectory As String, destinationDirectory As String, ByRef e As DoWorkEventArgs)
 
         SyncWorker.ReportProgress(0, "Synchronizing case files...")
+        If SyncWorker.CancellationPending Then e.Cancel = True
+        If e.Cancel Then Return
 
         ' With no source folder there is nothing to push, so nothing is synced at all, including
         ' network-only subfolders.
@@ -188,12 +190,12 @@ Public Class dlgOfflineProgress
 
                         ElseIf My.Settings.ConflictOption = "createDuplicate" Then
                             Dim dupNum As Integer = 2
-                            ' Name already includes the extension, so for brief.docx the first
-                            ' candidate is "brief.docx (2).docx".
-                            Dim dupName As String = IO.Path.Combine(destinationDirectory, localFile.Name & " (" & dupNum & ")" & localFile.Extension)
+                            ' The number goes before the extension, so for brief.docx the first
+                            ' candidate is "brief (2).docx".
+                            Dim dupName As String = IO.Path.Combine(destinationDirectory, IO.Path.GetFileNameWithoutExtension(localFile.Name) & " (" & dupNum & ")" & localFile.Extension)
                             While My.Computer.FileSystem.FileExists(dupName)
                                 dupNum += 1
-                                dupName = IO.Path.Combine(destinationDirectory, localFile.Name & " (" & dupNum & ")" & localFile.Extension)
+                                dupName = IO.Path.Combine(destinationDirectory, IO.Path.GetFileNameWithoutExtension(localFile.Name) & " (" & dupNum & ")" & localFile.Extension)
                                 ' Gives up once the (101) candidate is built; the copy below still
                                 ' targets it, and because overwrite is False an existing file
                                 ' there makes CopyFile throw, which is logged.
@@ -243,6 +245,7 @@ Public Class dlgOfflineProgress
             SyncWorker.ReportProgress(CInt((counter / CInt(localFileList.Count)) * 100), "Synchronizing: " & localFile.FullName)
             counter += 1
 
+            If SyncWorker.CancellationPending Then e.Cancel = True
             If e.Cancel Then Return
 
         Next
@@ -309,6 +312,9 @@ Public Class dlgOfflineProgress
                 If e.Cancel Then Return
             Next
 
+
+            If SyncWorker.CancellationPending Then e.Cancel = True
+            If e.Cancel Then Return
 
             My.Application.Log.WriteEntry("Done switching to online mode!")
 
@@ -395,6 +401,7 @@ Public Class dlgOfflineProgress
                     End If
                 End If
 
+                If SyncWorker.CancellationPending Then e.Cancel = True
                 If e.Cancel Then Return
             Next
         End If
@@ -437,6 +444,7 @@ Public Class dlgOfflineProgress
                     Throw
                 End Try
 
+                If SyncWorker.CancellationPending Then e.Cancel = True
                 If e.Cancel Then Return
             End If
         Next
@@ -448,6 +456,7 @@ Public Class dlgOfflineProgress
         My.Settings.MasterDatabase = My.Settings.databaseFileName
         My.Settings.Save()
 
+        If SyncWorker.CancellationPending Then e.Cancel = True
         If Not e.Cancel Then
             My.Application.Log.WriteEntry("Done switching to work offline mode!")
             My.Settings.CasesPath = m_localCaseFolder
