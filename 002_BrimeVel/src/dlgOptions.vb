@@ -121,6 +121,9 @@ Public Class dlgOptions
         DevExpress.XtraEditors.XtraMessageBox.Show("On the following screen, you will be able to design your own letterhead for use within BranoBex. Simply type your letterhead out as you would like it to appear, and then SAVE the document. The text you entered will be automatically inserted at the very top of any document which requires letterhead.", "Letterhead Instructions", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ' The user must save the file at this path for it to be detected as a custom letterhead
         ' next time.
+        If Not File.Exists(strLetterhead) Then
+            File.Create(strLetterhead).Dispose()
+        End If
         Process.Start(strLetterhead)
 
 
