@@ -189,6 +189,7 @@ Public Class dlgPartyAttorney
                             m_ProSeInfo.stateFull = m_ProSeInfo.state
                         End If
                     End If
+                    m_ProSeInfo.addressString = m_ProSeInfo.GetAddressString
                 Else
                     m_address.address1 = dlg.txtAddress1.Text
                     m_address.address2 = dlg.txtAddress2.Text
