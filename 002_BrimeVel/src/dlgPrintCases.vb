@@ -141,8 +141,11 @@ Public Class dlgPrintCases
             arrCases = TLCase.GetCases(True, "")
         End If
         myReport = Me.PrepareCasesReport(arrCases)
-        Dim PrintTool As ReportPrintTool = New ReportPrintTool(myReport)
-        PrintTool.PrintDialog()
+        Using myReport
+            Using PrintTool As ReportPrintTool = New ReportPrintTool(myReport)
+                PrintTool.PrintDialog()
+            End Using
+        End Using
     End Sub
 
     Private Sub dlgPrintCases_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -537,6 +537,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class ReportPrintTool
+        Implements IDisposable
         Private ReadOnly m_report As XtraReport
 
         Public Sub New(report As XtraReport)
@@ -547,6 +548,10 @@ Namespace DevExpress.XtraReports.UI
         Public Sub PrintDialog()
             If m_report.Pages.Count = 0 Then m_report.CreateDocument()
             m_report.PrintingSystem.PrintDlg()
+        End Sub
+
+        ''' <summary>The tool holds nothing of its own; the report stays its caller's.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
