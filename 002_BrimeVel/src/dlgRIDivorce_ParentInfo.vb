@@ -36,6 +36,8 @@ Public Class dlgRIDivorce_ParentInfo
 
                 m_thisParent.dob = .dob
             End With
+            ' Rebinding reloads the SSN, phone and email boxes from the values just copied in.
+            BindParentFields()
             ShowParent()
         ElseIf optDefendant.Checked Then
             With m_defendant
