@@ -195,6 +195,7 @@ Public Class dlgRIProbate_PC
         Else
             ' Set the column number that is to be sorted; default to ascending.
             Me.m_petitionersListSorter.SortColumn = e.Column
+            Me.m_petitionersListSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
@@ -213,6 +214,7 @@ Public Class dlgRIProbate_PC
         Else
             ' Set the column number that is to be sorted; default to ascending.
             Me.m_respondentsListSorter.SortColumn = e.Column
+            Me.m_respondentsListSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
@@ -231,6 +233,7 @@ Public Class dlgRIProbate_PC
         Else
             ' Set the column number that is to be sorted; default to ascending.
             Me.m_nomineesListSorter.SortColumn = e.Column
+            Me.m_nomineesListSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
@@ -249,6 +252,7 @@ Public Class dlgRIProbate_PC
         Else
             ' Set the column number that is to be sorted; default to ascending.
             Me.m_partiesListSorter.SortColumn = e.Column
+            Me.m_partiesListSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
