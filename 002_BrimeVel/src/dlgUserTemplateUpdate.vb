@@ -47,6 +47,7 @@ Public Class dlgUserTemplateUpdate
                 Catch ex As Exception
                     XtraMessageBox.Show(My.Application.Info.ProductName & " could not open the folder where the template files are located - perhaps the folder has been moved or deleted?", "Template Folder Not Found",
                                         MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
                     Exit Sub
                 End Try
                 TargetDoc = IO.Path.Combine(TargetDoc, "My Templates")
