@@ -199,7 +199,10 @@ Public Class frmBlankDocs
                     End If
                     destPath = destPath.Replace(".doc", fileExt)
                 Else
-                    If destPath.EndsWith(".xls") Then destPath = destPath.Replace(".xls", ".xlsm")
+                    If destPath.EndsWith(".xls") Then
+                        fileExt = ".xlsm"
+                        destPath = destPath.Replace(".xls", fileExt)
+                    End If
                 End If
                 ' The first clash gets " (2)" and later ones count upward, for example "Motion
                 ' (M-D-YYYY) (2).docx". After (100) has been tried, copyCount is 101 and the loop
