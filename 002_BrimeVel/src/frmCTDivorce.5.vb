@@ -44,7 +44,7 @@ Partial Public Class frmCTDivorce
                 ' No stored counsel and the client is the Defendant: the case attorney
                 ' (aReference) is loaded and custom5 is set to its bboNum. That assignment stays
                 ' on the party even if the dialog is then cancelled.
-                If newOpposingCounsel.id = 0 AndAlso m_case.clientPosition = "Defendant" Then
+                If newOpposingCounsel.id = 0 AndAlso m_case.clientPosition = "Defendant" AndAlso Not Attorney.IsAttorneyInMyFirm(m_currentParty.custom5) Then
                     'if counsel for case hasn't been selected, load their info. 
                     Dim selectedAttorney As Attorney = Attorney.GetAttorney(m_case.aReference)
                     newOpposingCounsel.fullName = selectedAttorney.fullName
@@ -136,12 +136,13 @@ Partial Public Class frmCTDivorce
                     newOpposingCounsel.client_id = CInt(m_currentParty.id)
                     newOpposingCounsel.case_id = CInt(m_case.index)
 
-                    ' A failed save is reported but not rethrown. Execution continues to the
-                    ' custom5 assignment below.
+                    ' A failed save is reported but not rethrown. The edit then ends without
+                    ' reaching the custom5 assignment below.
                     Try
                         newOpposingCounsel.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return
                     End Try
                     ' Here custom5 takes the counsel record's id, not a bboNum.
                     m_currentParty.custom5 = newOpposingCounsel.id
@@ -167,6 +168,7 @@ Partial Public Class frmCTDivorce
                         newOpposingCounsel.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return
                     End Try
                     m_currentParty.custom5 = newOpposingCounsel.id
                 ElseIf dlgAttorney.optNone.Checked Then
@@ -405,29 +407,31 @@ Partial Public Class frmCTDivorce
 
     Private Sub optDefendant_CheckedChanged(sender As Object, e As EventArgs) Handles optDefendant.CheckedChanged
         ' Fires both when this option becomes checked and when it becomes unchecked. It tests the
-        ' case's client position, not this option's state. Only a new, unsaved party (id 0) is
-        ' affected: it gets the case attorney from cmbCaseAttorney, or has the attorney text
+        ' case's client position and this option's state. Only a new, unsaved party (id 0) is
+        ' affected: it gets the case attorney from cmbCaseAttorney, or has the attorney
         ' cleared.
-        If m_case.clientPosition = "Defendant" And m_currentParty.id = 0 Then
+        If m_case.clientPosition = "Defendant" And optDefendant.Checked And m_currentParty.id = 0 Then
             If TypeOf cmbCaseAttorney.SelectedItem Is Attorney Then
                 Dim attny As Attorney = CType(cmbCaseAttorney.SelectedItem, Attorney)
                 m_currentParty.custom5 = attny.bboNum
                 txtAttorney.Text = m_currentParty.AttorneyDisplayName
             End If
         Else
+            If m_currentParty.id = 0 Then m_currentParty.custom5 = String.Empty
             If m_currentParty.id = 0 Then txtAttorney.Text = String.Empty
         End If
     End Sub
 
     Private Sub optPlaintiff_CheckedChanged(sender As Object, e As EventArgs) Handles optPlaintiff.CheckedChanged
         ' Same rule as optDefendant, for a case whose client is the Plaintiff.
-        If m_case.clientPosition = "Plaintiff" And m_currentParty.id = 0 Then
+        If m_case.clientPosition = "Plaintiff" And optPlaintiff.Checked And m_currentParty.id = 0 Then
             If TypeOf cmbCaseAttorney.SelectedItem Is Attorney Then
                 Dim attny As Attorney = CType(cmbCaseAttorney.SelectedItem, Attorney)
                 m_currentParty.custom5 = attny.bboNum
                 txtAttorney.Text = m_currentParty.AttorneyDisplayName
             End If
         Else
+            If m_currentParty.id = 0 Then m_currentParty.custom5 = String.Empty
             If m_currentParty.id = 0 Then txtAttorney.Text = String.Empty
         End If
     End Sub
