@@ -35,9 +35,10 @@ Partial Public Class frmMADivorce
         Else
             Dim counsel As New OpposingCounsel
             counsel = OpposingCounsel.GetOpposingCounsel(m_plaintiff.custom5)
-            ' Falls back to the case's counsel reference only when custom5 found no counsel. When
+            ' Falls back to the case's counsel reference only when custom5 found no counsel and the
+            ' client is the defendant. When
             ' that lookup succeeds, custom5 is repaired in memory so a later save keeps the link.
-            If counsel.id = 0 And m_case.ocReference.Length > 0 Then
+            If counsel.id = 0 And m_case.clientPosition = "Defendant" And m_case.ocReference.Length > 0 Then
                 counsel = OpposingCounsel.GetOpposingCounsel(m_case.ocReference)
                 If counsel.id <> 0 Then
                     m_plaintiff.custom5 = m_case.ocReference
