@@ -183,7 +183,7 @@ Partial Public Class frmMADivorce
                     ' When no counsel record is found and the firm's client is the defendant, the
                     ' case attorney stands in. Its BBO number is written back to custom5 so later
                     ' lookups go through the firm branch.
-                    If attorney.id = 0 AndAlso m_case.clientPosition = "Defendant" Then
+                    If attorney.id = 0 AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_defendant.custom5) AndAlso m_case.clientPosition = "Defendant" Then
                         Dim caseAttorney As BranoBexDB.Attorney = BranoBexDB.Attorney.GetAttorney(m_case.aReference)
                         attorney.fullName = caseAttorney.fullName
                         attorney.bboNum = caseAttorney.bboNum
@@ -273,13 +273,14 @@ Partial Public Class frmMADivorce
                         attorney.fax = .txtOtherFax.Text
 
                         ' The record is tied to this party and this case before saving. A save
-                        ' error is reported, and the steps after it still run.
+                        ' error is reported, and the choice is then left unapplied.
                         attorney.client_id = m_defendant.id
                         attorney.case_id = m_case.index
                         Try
                             attorney.Save()
                         Catch ex As Exception
                             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
 
                         ' custom5 now stores the counsel id, whereas a firm attorney stores a BBO
@@ -460,6 +461,7 @@ Partial Public Class frmMADivorce
                             attorney.Save()
                         Catch ex As Exception
                             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
 
                         m_plaintiff.custom5 = attorney.id
