@@ -37,15 +37,17 @@ Partial Class frmMAPI
                                 "Error Saving Case",
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
 
-        ' The default folder is created even when SaveCase failed above. It is skipped while index
+        ' The default folder is created only after SaveCase succeeded above. It is skipped while index
         ' is 0, so no folder named "0" is made.
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
             CreateDefaultCaseFolder()
         End If
 
-        ' This flag is set after the save attempt, whether or not the save succeeded.
+        ' This flag is set only after the save succeeded.
         m_cancelClicked = True
 
     End Sub
