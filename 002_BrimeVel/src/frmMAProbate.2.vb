@@ -231,6 +231,7 @@ Partial Public Class frmMAProbate
             'but we have to allow only one choice, so we must duplicate the
             'party object coming into this method for every checked item in
             'the checked list box (which will always be one)
+            Dim originalDeleted As Boolean = False
             If (Me.m_currentParty.id = 0) Then
                 For Each checkedItem As DevExpress.XtraEditors.Controls.CheckedListBoxItem In Me.cmbPartyTypes.Properties.Items
                     If checkedItem.CheckState = CheckState.Checked Then
@@ -270,6 +271,7 @@ Partial Public Class frmMAProbate
                             'delete the element
                             Try
                                 Me.m_currentParty.Delete()
+                                originalDeleted = True
                             Catch ex As Exception
                                 XtraMessageBox.Show("There was a problem updating the party: " & vbNewLine & vbNewLine & _
                                                     ex.Message, "Error Updating Party", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -323,7 +325,7 @@ Partial Public Class frmMAProbate
 
             'Now save the corresponding attorney information, but only if it's a case-specific attorney - make
             'sure that don't save the attorney if it is one of 'my' permanent attorneys (not case specific)
-            If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(Me.m_currentParty.aRef) Then
+            If Not originalDeleted AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(Me.m_currentParty.aRef) Then
                 'save attorney (attorney specific to the case and not 'my' permanent attorney
                 Dim theAtty As BranoBexDB.Probate.Common.Attorney = BranoBexDB.Probate.Common.Attorney.GetAttorney(Me.m_currentParty.aRef)
                 'set the case id
