@@ -243,6 +243,7 @@ Partial Public Class frmMAProbate
         Else
             ' Set the column number that is to be sorted.
             myListViewSorter.SortColumn = e.Column
+            myListViewSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
