@@ -50,6 +50,7 @@ Partial Public Class frmMARealEstate
         DoConflictCheck(m_currentParty.ssn, m_currentParty.fml, m_case.index)
 
         'Get the party types
+        Dim partyDeleted As Boolean = False
         If m_currentParty.id = 0 Then
             ' A new party is saved once per checked role. The same m_currentParty object is reused
             ' for each save, with only reType changed between saves.
@@ -82,6 +83,7 @@ Partial Public Class frmMARealEstate
                         'Delete this party
                         Try
                             m_currentParty.Delete()
+                            partyDeleted = True
                         Catch ex As Exception
                             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem updating the party: " & vbCrLf & vbCrLf & ex.Message, "Error Updating Party", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Sub
@@ -119,7 +121,7 @@ Partial Public Class frmMARealEstate
         End If
 
         'Save the first party's attorney
-        If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) Then
+        If Not partyDeleted AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) Then
             ' This links the attorney to m_currentParty.id. For a party saved under several roles,
             ' that is the record from the last save in the loop above.
             Dim at As Common.Attorney = BranoBexDB.RealEstate.Common.Attorney.GetAttorney(m_currentParty.aReference)
