@@ -20,8 +20,9 @@ Partial Public Class frmMARealEstate
                 myListViewSorter.Order = SortOrder.Ascending
             End If
         Else
-            ' Set the column number that is to be sorted.
+            ' Set the column number that is to be sorted, ascending by default.
             myListViewSorter.SortColumn = e.Column
+            myListViewSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
