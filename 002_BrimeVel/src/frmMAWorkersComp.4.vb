@@ -211,11 +211,14 @@ Partial Public Class frmMAWorkersComp
         m_injury.Save()
     End Sub
     Private Sub ShowInjury()
-        ' Any value but "1" checks No, including empty.
+        ' "1" checks Yes, "0" checks No, and any other value, empty included, leaves both unchecked.
         If m_injury.returned = "1" Then
             optInjuryReturnYes.Checked = True
-        Else
+        ElseIf m_injury.returned = "0" Then
             optInjuryReturnNo.Checked = True
+        Else
+            optInjuryReturnYes.Checked = False
+            optInjuryReturnNo.Checked = False
         End If
 
         ' Every item in these lists must be a WCCode, because the typed loop variable casts each
