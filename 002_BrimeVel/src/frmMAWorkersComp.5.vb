@@ -282,6 +282,8 @@ Partial Public Class frmMAWorkersComp
             SaveCase()
         Catch ex As Exception
             XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Return
         End Try
 
         ' The case has been successfully saved-- we should create a default case folder, if requested.
