@@ -43,7 +43,7 @@ Partial Public Class frmMAWorkersComp
                     attorneyDlg.m_ProSeInfo.addressString = m_employee.AttorneyAddressString
                     attorneyDlg.m_ProSeInfo.city = m_employee.aCity
                     attorneyDlg.m_ProSeInfo.state = m_employee.aState
-                    attorneyDlg.m_ProSeInfo.stateFull = m_employee.stateFull
+                    attorneyDlg.m_ProSeInfo.stateFull = m_employee.aStateFull
                     attorneyDlg.m_ProSeInfo.zip = m_employee.aZip
                     attorneyDlg.m_ProSeInfo.phone = m_employee.aPhone
                     attorneyDlg.m_ProSeInfo.fax = m_employee.aFax
@@ -233,7 +233,7 @@ Partial Public Class frmMAWorkersComp
                     attorneyDlg.m_ProSeInfo.addressString = m_employer.AttorneyAddressString
                     attorneyDlg.m_ProSeInfo.city = m_employer.aCity
                     attorneyDlg.m_ProSeInfo.state = m_employer.aState
-                    attorneyDlg.m_ProSeInfo.stateFull = m_employer.stateFull
+                    attorneyDlg.m_ProSeInfo.stateFull = m_employer.aStateFull
                     attorneyDlg.m_ProSeInfo.zip = m_employer.aZip
                     attorneyDlg.m_ProSeInfo.phone = m_employer.aPhone
                     attorneyDlg.m_ProSeInfo.fax = m_employer.aFax
@@ -326,14 +326,14 @@ Partial Public Class frmMAWorkersComp
                         .aFax = attorneyDlg.txtOtherFax.Text
                     End With
                 ElseIf attorneyDlg.optProSe.Checked Then
-                    ' Here the BBO number and firm are taken from the dialog's text boxes. The
+                    ' Here the BBO number and firm are cleared. The
                     ' next opening treats the record as pro se only if the firm is empty and the
                     ' name still contains the employer's name.
                     With m_employer
                         .aFullName = attorneyDlg.txtOtherName.Text
-                        .aBBONum = attorneyDlg.txtOtherBBO.Text
+                        .aBBONum = String.Empty
                         .aEmail = attorneyDlg.txtOtherEmail.Text
-                        .aFirm = attorneyDlg.txtOtherFirm.Text
+                        .aFirm = String.Empty
                         .aAddress1 = attorneyDlg.m_ProSeInfo.address1
                         .aAddress2 = attorneyDlg.m_ProSeInfo.address2
                         .aCity = attorneyDlg.m_ProSeInfo.city
@@ -400,7 +400,7 @@ Partial Public Class frmMAWorkersComp
                     attorneyDlg.m_ProSeInfo.addressString = m_insurer.AttorneyAddressString
                     attorneyDlg.m_ProSeInfo.city = m_insurer.aCity
                     attorneyDlg.m_ProSeInfo.state = m_insurer.aState
-                    attorneyDlg.m_ProSeInfo.stateFull = m_insurer.stateFull
+                    attorneyDlg.m_ProSeInfo.stateFull = m_insurer.aStateFull
                     attorneyDlg.m_ProSeInfo.zip = m_insurer.aZip
                     attorneyDlg.m_ProSeInfo.phone = m_insurer.aPhone
                     attorneyDlg.m_ProSeInfo.fax = m_insurer.aFax
@@ -493,14 +493,14 @@ Partial Public Class frmMAWorkersComp
                         .aFax = attorneyDlg.txtOtherFax.Text
                     End With
                 ElseIf attorneyDlg.optProSe.Checked Then
-                    ' Here the BBO number and firm are taken from the dialog's text boxes. The
+                    ' Here the BBO number and firm are cleared. The
                     ' next opening treats the record as pro se only if the firm is empty and the
                     ' name still contains the insurer's name.
                     With m_insurer
                         .aFullName = attorneyDlg.txtOtherName.Text
-                        .aBBONum = attorneyDlg.txtOtherBBO.Text
+                        .aBBONum = String.Empty
                         .aEmail = attorneyDlg.txtOtherEmail.Text
-                        .aFirm = attorneyDlg.txtOtherFirm.Text
+                        .aFirm = String.Empty
                         .aAddress1 = attorneyDlg.m_ProSeInfo.address1
                         .aAddress2 = attorneyDlg.m_ProSeInfo.address2
                         .aCity = attorneyDlg.m_ProSeInfo.city
