@@ -46,7 +46,7 @@ Partial Public Class frmMAWorkersComp
                     C.m_ProSeInfo.addressString = m_thirdParty.AttorneyAddressString
                     C.m_ProSeInfo.city = m_thirdParty.aCity
                     C.m_ProSeInfo.state = m_thirdParty.aState
-                    C.m_ProSeInfo.stateFull = m_thirdParty.stateFull
+                    C.m_ProSeInfo.stateFull = m_thirdParty.aStateFull
                     C.m_ProSeInfo.zip = m_thirdParty.aZip
                     C.m_ProSeInfo.phone = m_thirdParty.aPhone
                     C.m_ProSeInfo.fax = m_thirdParty.aFax
@@ -232,7 +232,7 @@ Partial Public Class frmMAWorkersComp
                     C.m_ProSeInfo.addressString = m_thirdPartyInsurer.AttorneyAddressString
                     C.m_ProSeInfo.city = m_thirdPartyInsurer.aCity
                     C.m_ProSeInfo.state = m_thirdPartyInsurer.aState
-                    C.m_ProSeInfo.stateFull = m_thirdPartyInsurer.stateFull
+                    C.m_ProSeInfo.stateFull = m_thirdPartyInsurer.aStateFull
                     C.m_ProSeInfo.zip = m_thirdPartyInsurer.aZip
                     C.m_ProSeInfo.phone = m_thirdPartyInsurer.aPhone
                     C.m_ProSeInfo.fax = m_thirdPartyInsurer.aFax
