@@ -206,6 +206,7 @@ Partial Public Class frmMEDivorce
         Else
             'Set the column number that is to be sorted; default to ascending.
             Me.childListViewSorter.SortColumn = e.Column
+            Me.childListViewSorter.Order = SortOrder.Ascending
         End If
         'Perform the sort with these new sort options.
         Me.lstChildren.Sort()
