@@ -39,11 +39,11 @@ Partial Public Class frmMEDivorce
                     addAttorney = BranoBexDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_currentParty.custom5)
                 End If
 
-                ' When no saved counsel record was found (id 0) and the client is the
-                ' defendant, the case attorney is used instead, and that attorney's BBO number
-                ' is written to custom5. This runs before the dialog opens, so custom5 keeps
-                ' it even if the dialog is cancelled.
-                If addAttorney.id = 0 AndAlso m_case.clientPosition = "Defendant" Then
+                ' When the party has no firm attorney, no saved counsel record was found (id 0)
+                ' and the client is the defendant, the case attorney is used instead, and that
+                ' attorney's BBO number is written to custom5. This runs before the dialog
+                ' opens, so custom5 keeps it even if the dialog is cancelled.
+                If addAttorney.id = 0 AndAlso m_case.clientPosition = "Defendant" AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.custom5) Then
                     Dim ctliAttorney As BranoBexDB.Attorney = BranoBexDB.Attorney.GetAttorney(m_case.aReference)
                     addAttorney.fullName = ctliAttorney.fullName
                     addAttorney.bboNum = ctliAttorney.bboNum
@@ -142,6 +142,7 @@ Partial Public Class frmMEDivorce
                         addAttorney.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     ' For outside and pro se counsel, custom5 gets the counsel record id
                     ' rather than a BBO number.
@@ -165,6 +166,7 @@ Partial Public Class frmMEDivorce
                         addAttorney.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_currentParty.custom5 = addAttorney.id
                 ElseIf frmPA.optNone.Checked Then
@@ -386,13 +388,14 @@ Partial Public Class frmMEDivorce
     Private Sub optDefendant_CheckedChanged(sender As Object, e As EventArgs) Handles optDefendant.CheckedChanged
         ' Applies only to unsaved parties (id 0). A party placed on the client's side gets the
         ' case attorney selected in cmbCaseAttorney as a default.
-        If m_case.clientPosition = "Defendant" And m_currentParty.id = 0 Then
+        If optDefendant.Checked AndAlso m_case.clientPosition = "Defendant" And m_currentParty.id = 0 Then
             If TypeOf (cmbCaseAttorney.SelectedItem) Is Attorney Then
                 Dim selectedAttorney As Attorney = CType(cmbCaseAttorney.SelectedItem, Attorney)
                 m_currentParty.custom5 = selectedAttorney.bboNum
                 txtAttorney.Text = m_currentParty.AttorneyDisplayName
             End If
         ElseIf m_currentParty.id = 0 Then
+            m_currentParty.custom5 = String.Empty
             txtAttorney.Text = String.Empty
         End If
     End Sub
@@ -400,13 +403,14 @@ Partial Public Class frmMEDivorce
     Private Sub optPlaintiff_CheckedChanged(sender As Object, e As EventArgs) Handles optPlaintiff.CheckedChanged
         ' Mirrors the defendant handler for the plaintiff side. CheckedChanged fires on both
         ' checking and unchecking, so switching sides runs both handlers.
-        If m_case.clientPosition = "Plaintiff" And m_currentParty.id = 0 Then
+        If optPlaintiff.Checked AndAlso m_case.clientPosition = "Plaintiff" And m_currentParty.id = 0 Then
             If TypeOf (cmbCaseAttorney.SelectedItem) Is Attorney Then
                 Dim selectedAttorney As Attorney = CType(cmbCaseAttorney.SelectedItem, Attorney)
                 m_currentParty.custom5 = selectedAttorney.bboNum
                 txtAttorney.Text = m_currentParty.AttorneyDisplayName
             End If
         ElseIf m_currentParty.id = 0 Then
+            m_currentParty.custom5 = String.Empty
             txtAttorney.Text = String.Empty
         End If
     End Sub
