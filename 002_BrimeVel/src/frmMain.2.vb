@@ -110,8 +110,9 @@ Partial Friend Class frmMain
         End Using
 
         If dg = DialogResult.Abort Then
+            ' The report is uploaded on this thread here, so it finishes before the process ends.
             Try
-                SendErrorReport()
+                ThreadHandler()
             Catch ex As Exception
 
             End Try
