@@ -212,17 +212,17 @@ Partial Class frmMain
         For Each casesArchive As String In My.Computer.FileSystem.GetFiles(sourceFolder, FileIO.SearchOption.SearchTopLevelOnly, "TurboLaw Cases Backup*.zip")
             'Get the file date from the file's last write time, add to a list string if not already present. 
             Dim thisCasesArchive As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(casesArchive)
-            ' The listed date comes from the archive's LastWriteTime, not from its name. The file
-            ' names rebuilt below from the chosen date must match what the backup wrote, so a set
-            ' is found only when its write date equals the date in its name.
-            Dim casesArchiveDateString As String = String.Format("{0}-{1}-{2}", thisCasesArchive.LastWriteTime.Month, thisCasesArchive.LastWriteTime.Day, thisCasesArchive.LastWriteTime.Year)
+            ' The listed date is read from the archive's name, so the file names rebuilt below from
+            ' the chosen date match what the backup wrote. LastWriteTime is used only when the name
+            ' holds no date.
+            Dim casesArchiveDateString As String = GetBackupDateString(casesArchive, thisCasesArchive)
             ' Cases and database archives written on the same day give the same string, so each
             ' backup set is listed once.
             If Not backupDateStrings.Contains(casesArchiveDateString) Then backupDateStrings.Add(casesArchiveDateString)
         Next
         For Each dbArchive As String In My.Computer.FileSystem.GetFiles(sourceFolder, FileIO.SearchOption.SearchTopLevelOnly, "TurboLaw Database Backup*.zip")
             Dim thisDBArchive As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(dbArchive)
-            Dim dbArchiveDateString As String = String.Format("{0}-{1}-{2}", thisDBArchive.LastWriteTime.Month, thisDBArchive.LastWriteTime.Day, thisDBArchive.LastWriteTime.Year)
+            Dim dbArchiveDateString As String = GetBackupDateString(dbArchive, thisDBArchive)
             If Not backupDateStrings.Contains(dbArchiveDateString) Then backupDateStrings.Add(dbArchiveDateString)
         Next
 
@@ -481,6 +481,16 @@ Partial Class frmMain
 
     End Sub
 
+    Private Function GetBackupDateString(archivePath As String, archiveInfo As IO.FileInfo) As String
+        Dim archiveName As String = System.IO.Path.GetFileNameWithoutExtension(archivePath)
+        Dim openAt As Integer = archiveName.LastIndexOf("("c)
+        Dim closeAt As Integer = archiveName.LastIndexOf(")"c)
+        If openAt >= 0 AndAlso closeAt > openAt + 1 Then
+            Return archiveName.Substring(openAt + 1, closeAt - openAt - 1)
+        End If
+        Return String.Format("{0}-{1}-{2}", archiveInfo.LastWriteTime.Month, archiveInfo.LastWriteTime.Day, archiveInfo.LastWriteTime.Year)
+    End Function
+
     Private Sub ShowUpdatesAndSupportReminder()
         Using f As New dlgReminder
             f.ShowDialog(Me)
@@ -580,7 +590,15 @@ Partial Class frmMain
     ''' </summary>
     Private Sub RefreshMRUList()
         Dim newButton As DevExpress.XtraBars.BarButtonItem
+        Dim oldItems As New System.Collections.Generic.List(Of DevExpress.XtraBars.BarItem)
+        For Each oldLink As DevExpress.XtraBars.BarItemLink In Me.BarOpenRecentItem.ItemLinks
+            oldItems.Add(oldLink.Item)
+        Next
         Me.BarOpenRecentItem.ClearLinks()
+        For Each oldItem As DevExpress.XtraBars.BarItem In oldItems
+            RemoveHandler oldItem.ItemClick, AddressOf OpenRecentDatabase_ItemClick
+            oldItem.Dispose()
+        Next
         ' The setting is Nothing until a list has been saved, so an empty collection is created
         ' before Count is read.
         If My.Settings.DatabaseMRUList Is Nothing Then
