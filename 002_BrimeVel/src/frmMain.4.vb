@@ -304,6 +304,7 @@ Partial Friend Class frmMain
                 End Try
 
                 Application.Exit()
+                Exit Sub
             End If
         End If
 
