@@ -297,9 +297,10 @@ Partial Friend Class frmMain
         End If
 
         If m_updatedFiles.Count > 0 Then
-            Dim updatedDlg As New frmUpdated
-            updatedDlg.Tag = m_updatedFiles
-            updatedDlg.ShowDialog(Me)
+            Using updatedDlg As New frmUpdated
+                updatedDlg.Tag = m_updatedFiles
+                updatedDlg.ShowDialog(Me)
+            End Using
             Exit Sub
         End If
 
