@@ -99,7 +99,7 @@ Partial Public Class frmNHDivorce
                 ' No stored counsel was found and the client is the defendant, so the case's own
                 ' attorney (aReference) is shown. Writing its bbo number into custom5 lets the
                 ' next open find it as a firm attorney.
-                If (counsel.id = 0 AndAlso m_case.clientPosition = "Respondent") Then
+                If (counsel.id = 0 AndAlso m_case.clientPosition = "Respondent" AndAlso Not Attorney.IsAttorneyInMyFirm(m_defendant.custom5)) Then
                     'pro se or my attorney
                     Dim a As Attorney = Attorney.GetAttorney(m_case.aReference)
                     counsel.fullName = a.fullName
