@@ -72,12 +72,14 @@ Partial Public Class frmNHRealEstate
             End If
         End If
 
-        ' A save error is reported but not rethrown, so the folder step still runs and the wizard
-        ' still closes.
+        ' A save error is reported and the wizard stays open, so the folder step is skipped and the
+        ' user can try again.
         Try
             Me.SaveCase()
         Catch ex As Exception
             XtraMessageBox.Show("There was a problem saving your case:" + vbNewLine + vbNewLine + ex.Message + vbNewLine + vbNewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
         If (optDefaultCaseFolder.Checked And (m_case.index <> 0)) Then
             Me.CreateDefaultCaseFolder()
@@ -192,12 +194,13 @@ Partial Public Class frmNHRealEstate
                     ' date.
                     If Me.Tag Is Nothing Then m_case.cCreationDate = CDate(Date.Today.ToShortDateString)
 
-                    ' A failed save only shows a message and does not cancel the page change, so
-                    ' the wizard moves on with the case possibly unsaved.
+                    ' A failed save shows a message and cancels the page change, so the wizard
+                    ' stays on the case page until the case is saved.
                     Try
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" + vbNewLine + vbNewLine + ex.Message + vbNewLine + vbNewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
                 ' Each record has its own Try so one failing save does not stop the others. None
                 ' of them cancels the page change.
