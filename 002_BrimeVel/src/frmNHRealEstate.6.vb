@@ -20,6 +20,7 @@ Partial Public Class frmNHRealEstate
         Else
             ' Set the column number that is to be sorted; default to ascending.
             myListViewSorter.SortColumn = e.Column
+            myListViewSorter.Order = SortOrder.Ascending
         End If
         ' Perform the sort with these new sort options.
         Me.lstParties.Sort()
