@@ -279,7 +279,7 @@ Partial Friend Class frmNav
             Const EndSeparator As String = ","
             ' Append is False, so an existing file is replaced. OverwritePrompt above is the only
             ' guard against losing it.
-            Dim exportStream As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(exportFile, False)
+            Using exportStream As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(exportFile, False)
             ' The header has 16 columns. The row loop below must write the same fields in the same
             ' order, or the columns shift.
             exportStream.Write(""""c)
@@ -349,43 +349,43 @@ Partial Friend Class frmNav
 
             For Each party As BranoBexDB.TLCommon.CommonParty In Parties
                 exportStream.Write(""""c)
-                exportStream.Write(party.nameFML)
+                exportStream.Write(CsvQuoted(party.nameFML))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.firstName)
+                exportStream.Write(CsvQuoted(party.firstName))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.middleName)
+                exportStream.Write(CsvQuoted(party.middleName))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.lastName)
+                exportStream.Write(CsvQuoted(party.lastName))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.maidenName)
+                exportStream.Write(CsvQuoted(party.maidenName))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.nameLFM)
+                exportStream.Write(CsvQuoted(party.nameLFM))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.address1)
+                exportStream.Write(CsvQuoted(party.address1))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.address2)
+                exportStream.Write(CsvQuoted(party.address2))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.city)
+                exportStream.Write(CsvQuoted(party.city))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
-                exportStream.Write(party.county)
+                exportStream.Write(CsvQuoted(party.county))
                 exportStream.Write(""""c)
                 exportStream.Write(EndSeparator)
                 exportStream.Write(""""c)
@@ -422,6 +422,7 @@ Partial Friend Class frmNav
                 exportStream.WriteLine()
             Next
             exportStream.Close()
+            End Using
         Catch eX As Exception
             XtraMessageBox.Show(My.Application.Info.ProductName & " encountered a problem while exporting clients:" & vbNewLine & eX.Message & vbNewLine & "The export may not have been completed properly.", "Export Problem",
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -432,6 +433,14 @@ Partial Friend Class frmNav
         XtraMessageBox.Show("Parties sucessfully exported to:" & vbNewLine & exportFile, "Export Complete",
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
+
+    ''' <summary>
+    ''' Doubles any double quote inside a field so it stays within its quoted CSV column.
+    ''' </summary>
+    Private Shared Function CsvQuoted(value As String) As String
+        If value Is Nothing Then Return value
+        Return value.Replace("""", """""")
+    End Function
 
     ''' <summary>
     ''' Selection changes update which ribbon commands are enabled.
