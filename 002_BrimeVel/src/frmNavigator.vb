@@ -9,7 +9,7 @@ Partial Class frmNav
             Exit Sub
         End If
 
-        Dim theFrm As New frmCaseDocs
+        Dim theFrm As frmCaseDocs = Nothing
         Dim theChildren() As Form = Me.MdiParent.MdiChildren
         Dim nextChild As Form
         For Each nextChild In theChildren
@@ -22,6 +22,9 @@ Partial Class frmNav
                 End If
             End If
         Next
+        If theFrm Is Nothing Then
+            theFrm = New frmCaseDocs
+        End If
         ' The case and the MDI parent are set before SetCase runs, so the form holds both during
         ' that call.
         theFrm.Tag = lstCases.SelectedItems(0).Tag
@@ -221,23 +224,22 @@ Partial Class frmNav
 
                 If theRes = DialogResult.Yes Then
 
-                    ' The waiting flag is cleared and saved before the installer is looked for. If
-                    ' the file is missing, the flag stays cleared, nothing is started and the app
+                    ' The waiting flag is cleared and saved only once the installer is found. If
+                    ' the file is missing, the flag stays set, nothing is started and the app
                     ' keeps running.
-                    My.Settings.UpdateWaiting = False
-                    My.Settings.Save()
-
-                    My.Settings.UpdateWaiting = False
-                    My.Settings.Save()
-
                     Dim upFolder As String
                     ' This is the path of the installer file itself, not of a folder.
                     upFolder = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "branobex_update.exe")
 
                     ' The app exits only when the installer was found and started.
                     If My.Computer.FileSystem.FileExists(upFolder) Then
+                        My.Settings.UpdateWaiting = False
+                        My.Settings.Save()
+
                         Process.Start(upFolder)
                         Application.Exit()
+                    Else
+                        XtraMessageBox.Show("The downloaded update could not be found.", "Update Needed", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 ElseIf theRes = DialogResult.No Then
 
