@@ -176,22 +176,25 @@ Public Class frmParties
                                 TypeOf partyItem.Tag.SourceObject Is WorkersComp.MA.Insurer Or
                                 TypeOf partyItem.Tag.SourceObject Is WorkersComp.MA.ThirdParty Or
                                 TypeOf partyItem.Tag.SourceObject Is WorkersComp.MA.ThirdPartyInsurer Then
-                                With DirectCast(partyItem.Tag, TLCommon.CommonAttorney)
+                                With partyItem.Tag
                                     .nameFML = String.Empty
                                     .firstName = String.Empty
                                     .middleName = String.Empty
                                     .lastName = String.Empty
-                                    .firmName = String.Empty
                                     .address1 = String.Empty
                                     .address2 = String.Empty
                                     .city = String.Empty
                                     .state = String.Empty
                                     .stateFull = String.Empty
                                     .zip = String.Empty
-                                    .phone = String.Empty
-                                    .fax = String.Empty
                                     .email = String.Empty
-                                    .bbo = String.Empty
+                                    ' A party row has no firm, phone, fax or BBO; only an attorney row blanks them.
+                                    If TypeOf partyItem.Tag Is TLCommon.CommonAttorney Then
+                                        .firmName = String.Empty
+                                        .phone = String.Empty
+                                        .fax = String.Empty
+                                        .bbo = String.Empty
+                                    End If
                                     .UpdateSource()
                                     .SourceObject.Save()
                                 End With
