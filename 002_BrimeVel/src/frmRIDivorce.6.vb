@@ -48,9 +48,10 @@ Partial Public Class frmRIDivorce
                 End If
 
                 ' The counsel still has id 0 when no record was found or when it was built from a
-                ' firm Attorney above. If the firm represents the defendant, the case attorney
-                ' (m_case.aReference) replaces it, and its bboNum is written back into custom5.
-                If opposingCounsel.id = 0 AndAlso m_case.clientPosition = "Defendant" Then
+                ' firm Attorney above. If the firm represents the defendant and no firm attorney is
+                ' set, the case attorney (m_case.aReference) replaces it, and its bboNum is written
+                ' back into custom5.
+                If opposingCounsel.id = 0 AndAlso m_case.clientPosition = "Defendant" AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_defendant.custom5) Then
                     Dim anAttorney As BranoBexDB.Attorney = BranoBexDB.Attorney.GetAttorney(m_case.aReference)
                     With anAttorney
                         opposingCounsel.fullName = .fullName
@@ -159,10 +160,11 @@ Partial Public Class frmRIDivorce
                     Try
                         opposingCounsel.Save()
                     Catch ex As Exception
-                        ' After a failed save the method carries on, so custom5 and ocReference
-                        ' still receive whatever id the record holds.
+                        ' After a failed save the method stops, so custom5 and ocReference keep
+                        ' their previous values.
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message,
                                     "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_defendant.custom5 = CStr(opposingCounsel.id)
                     ' ocReference tracks only the opposing side's lawyer, so it changes only when
@@ -190,6 +192,7 @@ Partial Public Class frmRIDivorce
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message,
                                     "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_defendant.custom5 = CStr(opposingCounsel.id)
                     If m_case.nmcPosition = "Defendant" Then m_case.ocReference = CStr(opposingCounsel.id)
@@ -349,6 +352,7 @@ Partial Public Class frmRIDivorce
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, _
                                     "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_plaintiff.custom5 = CStr(opposingCounsel.id)
                     ' ocReference tracks only the opposing side's lawyer, so it changes only when
