@@ -200,7 +200,7 @@ Partial Public Class frmRIProbate
             ' that role decides whether this record is saved or deleted; any other checked role
             ' gets a new record instead.
             For Each itm As DevExpress.XtraEditors.Controls.CheckedListBoxItem In cmbPartyTypes.Properties.Items
-                If itm.Description = m_currentParty.pType Then
+                If itm.Value = m_currentParty.pType Then
                     'this is one of our unchanged roles
                     If itm.CheckState = CheckState.Checked Then
                         'the user left the role checked, so just simply save the nparty obj
