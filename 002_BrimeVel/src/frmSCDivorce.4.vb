@@ -119,6 +119,9 @@ Partial Public Class frmSCDivorce
             optChildFemale.Checked = True
         ElseIf m_currentChild.gender = "1" Then
             optChildMale.Checked = True
+        Else
+            optChildFemale.Checked = False
+            optChildMale.Checked = False
         End If
 
         'DOB
