@@ -8,6 +8,7 @@ Partial Public Class frmSCDivorce
 	Private Sub EditAttorney()
 
 		Dim l_opposingCounsel As New BranoBexDB.Divorce.Common.OpposingCounsel
+		Dim l_savedCustom5 As String = m_currentParty.custom5
 
 		Using l_dlg As New dlgPartyAttorney()
 
@@ -47,10 +48,10 @@ Partial Public Class frmSCDivorce
 
 				End If
 
-				' With no counsel found and our client as Defendant, this falls back to the case's
-				' attorney of record. custom5 is rewritten before the dialog opens, so it stays
-				' changed even if the dialog is cancelled.
-				If l_opposingCounsel.id = 0 AndAlso m_case.clientPosition = "Defendant" Then
+				' With no counsel or firm attorney found, our client as Defendant and this party on
+				' the Defendant side, this falls back to the case's attorney of record. custom5 is rewritten
+				' before the dialog opens and restored if the dialog is cancelled.
+				If l_opposingCounsel.id = 0 AndAlso m_case.clientPosition = "Defendant" AndAlso Me.optDefendant.Checked AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.custom5) Then
 					'there is no attorney, check for attorney of record
 					Dim l_aor As BranoBexDB.Attorney = BranoBexDB.Attorney.GetAttorney(m_case.aReference)
 					l_opposingCounsel.fullName = l_aor.fullName
@@ -120,8 +121,8 @@ Partial Public Class frmSCDivorce
 
 			End If
 
-			' Only OK applies changes. On Cancel the party keeps its custom5, apart from the
-			' fallback above.
+			' Only OK applies changes. On Cancel the party keeps its custom5, and the fallback
+			' above is undone.
 			If l_dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
 				If l_dlg.optMyAttorney.Checked = True Then
@@ -154,12 +155,13 @@ Partial Public Class frmSCDivorce
 					l_opposingCounsel.client_id = m_currentParty.id
 					l_opposingCounsel.case_id = m_case.index
 
-					' A failed save is reported and not rethrown, so custom5 is still assigned
-					' from id below.
+					' A failed save is reported and not rethrown, and the method returns before
+					' custom5 is assigned from id below.
 					Try
 						l_opposingCounsel.Save()
 					Catch ex As Exception
 						DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+						Exit Sub
 					End Try
 
 					' Opposing and Pro Se counsel are referenced by id, while firm attorneys are
@@ -186,6 +188,7 @@ Partial Public Class frmSCDivorce
 						l_opposingCounsel.Save()
 					Catch ex As Exception
 						DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+						Exit Sub
 					End Try
 
 					m_currentParty.custom5 = l_opposingCounsel.id
@@ -200,6 +203,8 @@ Partial Public Class frmSCDivorce
 					End If
 				End If
 
+			Else
+				m_currentParty.custom5 = l_savedCustom5
 			End If
 
 		End Using
@@ -432,7 +437,7 @@ Partial Public Class frmSCDivorce
 		' Applies only to an unsaved party (id 0). When the party's side matches our client's
 		' side, custom5 is preset to the case attorney. This handler fires on both check and
 		' uncheck.
-		If m_case.clientPosition = "Defendant" And m_currentParty.id = 0 Then
+		If m_case.clientPosition = "Defendant" And Me.optDefendant.Checked And m_currentParty.id = 0 Then
 			If TypeOf Me.cmbCaseAttorney.SelectedItem Is BranoBexDB.Attorney Then
 				Dim l_attorney As BranoBexDB.Attorney = CType(Me.cmbCaseAttorney.SelectedItem, BranoBexDB.Attorney)
 				m_currentParty.custom5 = l_attorney.bboNum
@@ -440,7 +445,7 @@ Partial Public Class frmSCDivorce
 			End If
 
 		ElseIf m_currentParty.id = 0 Then
-			' Only the display text is cleared. custom5 keeps any value set earlier.
+			m_currentParty.custom5 = String.Empty
 			Me.txtAttorney.Text = String.Empty
 
 		End If
@@ -449,13 +454,14 @@ Partial Public Class frmSCDivorce
 
 	Private Sub optPlaintiff_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optPlaintiff.CheckedChanged
 		' Mirrors the Defendant handler for a Plaintiff client.
-		If m_case.clientPosition = "Plaintiff" And m_currentParty.id = 0 Then
+		If m_case.clientPosition = "Plaintiff" And Me.optPlaintiff.Checked And m_currentParty.id = 0 Then
 			If TypeOf Me.cmbCaseAttorney.SelectedItem Is BranoBexDB.Attorney Then
 				Dim l_attorney As BranoBexDB.Attorney = CType(Me.cmbCaseAttorney.SelectedItem, BranoBexDB.Attorney)
 				m_currentParty.custom5 = l_attorney.bboNum
 				Me.txtAttorney.Text = m_currentParty.AttorneyDisplayName
 			End If
 		ElseIf m_currentParty.id = 0 Then
+			m_currentParty.custom5 = String.Empty
 			Me.txtAttorney.Text = String.Empty
 		End If
 	End Sub
