@@ -119,7 +119,9 @@ Friend Class frmUpdate
         myNewFiles.Clear()
         For i As Integer = 0 To lstUpdates.Items.Count - 1
             lstUpdates.Items(i).CheckState = CheckState.Checked
-            myNewFiles.Add(lstUpdates.Items(i).Value)
+            If Not myNewFiles.Contains(lstUpdates.Items(i).Value) Then
+                myNewFiles.Add(lstUpdates.Items(i).Value)
+            End If
         Next
 
         'Make sure the group popups are checked again because the previous code to check updates changes the group parent items check status
