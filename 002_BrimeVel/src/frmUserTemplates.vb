@@ -271,7 +271,7 @@ Public Class frmUserTemplates
             btnExportTemplate.Enabled = False
         Else
             btnEditTemplate.Enabled = True
-            btnDeleteTemplate.Enabled = True
+            btnDeleteTemplate.Enabled = Not My.Settings.WorkOffline
             btnExportTemplate.Enabled = True
         End If
     End Sub
@@ -283,6 +283,7 @@ Public Class frmUserTemplates
         If My.Settings.WorkOffline Then
             btnNewTemplate.Enabled = False
             btnDeleteTemplate.Enabled = False
+            DeleteToolStripMenuItem.Enabled = False
             btnImportTemplate.Enabled = False
         End If
     End Sub
