@@ -90,9 +90,11 @@ Partial Public Class frmVTDivorce
                         SaveCase()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Return
                     End Try
 
-                    ' Runs even if SaveCase threw. A nonzero index is the only guard that the case
+                    ' Runs only when SaveCase did not throw. A nonzero index is the only guard that the case
                     ' has a record to make a folder for.
                     If Me.optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                         CreateDefaultCaseFolder()
