@@ -359,9 +359,9 @@ Partial Public Class frmVTDivorce
         BindCaseFields()
         BindChildFields()
         BindPartyFields()
-        ShowCase()
         RefreshChildList()
         RefreshPartiesList()
+        ShowCase()
     End Sub
 
     Private Sub CaseWizard_CancelClick(sender As Object, e As CancelEventArgs) Handles CaseWizard.CancelClick
