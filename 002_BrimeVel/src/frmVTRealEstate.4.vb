@@ -47,6 +47,7 @@ Partial Public Class frmVTRealEstate
         m_currentParty.cReference = m_case.index
 
         Dim Person As RealEstate.Common.Person
+        Dim partyDeleted As Boolean = False
         ' The conflict check runs before any party record is written for this case.
         DoConflictCheck(m_currentParty.ssn, m_currentParty.fml, m_case.index)
 
@@ -85,9 +86,10 @@ Partial Public Class frmVTRealEstate
 
                     Else 'they need to delete this type of role for this case party
                         ' Unchecking the party's own role removes that record. The attorney link
-                        ' below still runs with m_currentParty.id.
+                        ' below is then skipped for it.
                         Try
                             m_currentParty.Delete()
+                            partyDeleted = True
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem updating the party: " & vbNewLine _
                                         & vbNewLine & ex.Message, "Error Updating Party", MessageBoxButtons.OK,
@@ -132,7 +134,7 @@ Partial Public Class frmVTRealEstate
 
         ' Same rule for the edited or last-saved record. An attorney save failure is shown but
         ' does not block the refresh and reset below.
-        If Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) = False Then
+        If Not partyDeleted AndAlso Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) = False Then
             Dim myAtty As RealEstate.Common.Attorney = RealEstate.Common.Attorney.GetAttorney(m_currentParty.aReference)
             myAtty.case_id = m_case.index
             myAtty.client_id = m_currentParty.id
