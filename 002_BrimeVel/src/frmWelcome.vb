@@ -202,6 +202,7 @@ Public Class frmWelcome
             txtFirmPhone.Enabled = False
             txtFirmTaxID.Enabled = False
             txtFirmZip.Enabled = False
+            cmbFirmState.Enabled = False
         End If
     End Sub
 #End Region
