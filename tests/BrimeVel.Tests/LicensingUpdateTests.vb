@@ -256,6 +256,18 @@ Public Class LicensingUpdateTests
     End Sub
 
     <Fact>
+    Public Sub InstallModule_CancelledWhileReading_KeepsTheOldDocuments()
+        AddDoc("MA", "Divorce", "Old divorce form")
+        Dim file As String = Path.Combine(m_docs, "MA/Divorce/Tools/divorce.mdb")
+        MakeModule(file, "MA Divorce Complaint", "MA Divorce Answer")
+        Using worker As New BackgroundWorker With {.WorkerSupportsCancellation = True}
+            worker.CancelAsync()
+            Utilities.InstallModule(file, worker)
+        End Using
+        Assert.Equal({"Old divorce form"}, Docs("MA", "Divorce"))
+    End Sub
+
+    <Fact>
     Public Sub DeleteDuplicates_KeepsOneOfEach()
         AddDoc("MA", "Divorce", "Complaint")
         AddDoc("MA", "Divorce", "Complaint")
