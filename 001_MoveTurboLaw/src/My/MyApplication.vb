@@ -27,6 +27,7 @@ Partial Friend Class MyApplication
 
         dialog.errorMessage = error_report
         result = dialog.ShowDialog()
+        dialog.Dispose()
 
         ' submit error report if requested
         If result = Windows.Forms.DialogResult.Retry _
