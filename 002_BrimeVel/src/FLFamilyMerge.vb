@@ -214,7 +214,7 @@ Partial Module FLFamilyMerge
 				mySBMinorCommonChildrenFullName.Append(", ")
 			End If
 			mySBMinorCommonChildrenFullName.Append(chld.fullName)
-			If mySBMinorCommonChildrenAdoptedFullName.Length > 0 Then
+			If mySBMinorCommonChildrenAdoptedFullName.Length > 0 AndAlso chld.adoptedFullName <> "" Then
 				mySBMinorCommonChildrenAdoptedFullName.Append(", ")
 			End If
 			mySBMinorCommonChildrenAdoptedFullName.Append(chld.adoptedFullName)
@@ -225,7 +225,7 @@ Partial Module FLFamilyMerge
 				mySBCommonChildrenFullName.Append(", ")
 			End If
 			mySBCommonChildrenFullName.Append(chld.fullName)
-			If mySBCommonChildrenAdoptedFullName.Length > 0 Then
+			If mySBCommonChildrenAdoptedFullName.Length > 0 AndAlso chld.adoptedFullName <> "" Then
 				mySBCommonChildrenAdoptedFullName.Append(", ")
 			End If
 			mySBCommonChildrenAdoptedFullName.Append(chld.adoptedFullName)
@@ -236,7 +236,7 @@ Partial Module FLFamilyMerge
 				mySBMinorNonCommonChildrenFullName.Append(", ")
 			End If
 			mySBMinorNonCommonChildrenFullName.Append(chld.fullName)
-			If mySBMinorNonCommonChildrenAdoptedFullName.Length > 0 Then
+			If mySBMinorNonCommonChildrenAdoptedFullName.Length > 0 AndAlso chld.adoptedFullName <> "" Then
 				mySBMinorNonCommonChildrenAdoptedFullName.Append(", ")
 			End If
 			mySBMinorNonCommonChildrenAdoptedFullName.Append(chld.adoptedFullName)
@@ -246,7 +246,7 @@ Partial Module FLFamilyMerge
 				mySBNonCommonChildrenFullName.Append(", ")
 			End If
 			mySBNonCommonChildrenFullName.Append(chld.fullName)
-			If mySBNonCommonChildrenAdoptedFullName.Length > 0 Then
+			If mySBNonCommonChildrenAdoptedFullName.Length > 0 AndAlso chld.adoptedFullName <> "" Then
 				mySBNonCommonChildrenAdoptedFullName.Append(", ")
 			End If
 			mySBNonCommonChildrenAdoptedFullName.Append(chld.adoptedFullName)
@@ -256,7 +256,7 @@ Partial Module FLFamilyMerge
 				mySBAdultDependentChildrenFullName.Append(", ")
 			End If
 			mySBAdultDependentChildrenFullName.Append(chld.fullName)
-			If mySBAdultDependentChildrenAdoptedFullName.Length > 0 Then
+			If mySBAdultDependentChildrenAdoptedFullName.Length > 0 AndAlso chld.adoptedFullName <> "" Then
 				mySBAdultDependentChildrenAdoptedFullName.Append(", ")
 			End If
 			mySBAdultDependentChildrenAdoptedFullName.Append(chld.adoptedFullName)
