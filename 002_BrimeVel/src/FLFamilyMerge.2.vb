@@ -221,7 +221,7 @@ Partial Module FLFamilyMerge
             ' adoptedFullName values are empty, the two lists can hold different numbers of
             ' entries. With full names "A", "B" and adopted names "", "Y", the lists are "A, B"
             ' and "Y", and the positions in them no longer line up.
-            If childrenAdoptedInFullList.Length > 0 Then childrenAdoptedInFullList.Append(", ")
+            If childrenAdoptedInFullList.Length > 0 AndAlso child.adoptedFullName <> "" Then childrenAdoptedInFullList.Append(", ")
             childrenAdoptedInFullList.Append(child.adoptedFullName)
         Next
 
@@ -229,7 +229,7 @@ Partial Module FLFamilyMerge
         For Each child As Child In childrenList2
             If childrenMinorCommonFullList.Length > 0 Then childrenMinorCommonFullList.Append(", ")
             childrenMinorCommonFullList.Append(child.fullName)
-            If childrenMinorCommonAdoptedInFullList.Length > 0 Then childrenMinorCommonAdoptedInFullList.Append(", ")
+            If childrenMinorCommonAdoptedInFullList.Length > 0 AndAlso child.adoptedFullName <> "" Then childrenMinorCommonAdoptedInFullList.Append(", ")
             childrenMinorCommonAdoptedInFullList.Append(child.adoptedFullName)
         Next
 
@@ -237,7 +237,7 @@ Partial Module FLFamilyMerge
         For Each child As Child In childrenList4
             If childrenCommonFullList.Length > 0 Then childrenCommonFullList.Append(", ")
             childrenCommonFullList.Append(child.fullName)
-            If childrenCommonAdoptedInFullList.Length > 0 Then childrenCommonAdoptedInFullList.Append(", ")
+            If childrenCommonAdoptedInFullList.Length > 0 AndAlso child.adoptedFullName <> "" Then childrenCommonAdoptedInFullList.Append(", ")
             childrenCommonAdoptedInFullList.Append(child.adoptedFullName)
         Next
 
@@ -245,7 +245,7 @@ Partial Module FLFamilyMerge
         For Each child As Child In childrenList3
             If childrenMinorNotCommonFullList.Length > 0 Then childrenMinorNotCommonFullList.Append(", ")
             childrenMinorNotCommonFullList.Append(child.fullName)
-            If childrenMinorNotCommonAdoptedInFullList.Length > 0 Then childrenMinorNotCommonAdoptedInFullList.Append(", ")
+            If childrenMinorNotCommonAdoptedInFullList.Length > 0 AndAlso child.adoptedFullName <> "" Then childrenMinorNotCommonAdoptedInFullList.Append(", ")
             childrenMinorNotCommonAdoptedInFullList.Append(child.adoptedFullName)
         Next
 
@@ -253,7 +253,7 @@ Partial Module FLFamilyMerge
         For Each child As Child In childrenList5
             If childrenNotCommonFullList.Length > 0 Then childrenNotCommonFullList.Append(", ")
             childrenNotCommonFullList.Append(child.fullName)
-            If childrenNotCommonAdoptedInFullList.Length > 0 Then childrenNotCommonAdoptedInFullList.Append(", ")
+            If childrenNotCommonAdoptedInFullList.Length > 0 AndAlso child.adoptedFullName <> "" Then childrenNotCommonAdoptedInFullList.Append(", ")
             childrenNotCommonAdoptedInFullList.Append(child.adoptedFullName)
         Next
 
@@ -261,7 +261,7 @@ Partial Module FLFamilyMerge
         For Each child As Child In adultList
             If childrenAdultChildrenFullList.Length > 0 Then childrenAdultChildrenFullList.Append(", ")
             childrenAdultChildrenFullList.Append(child.fullName)
-            If childrenAdultChildrenAdoptedInFullList.Length > 0 Then childrenAdultChildrenAdoptedInFullList.Append(", ")
+            If childrenAdultChildrenAdoptedInFullList.Length > 0 AndAlso child.adoptedFullName <> "" Then childrenAdultChildrenAdoptedInFullList.Append(", ")
             childrenAdultChildrenAdoptedInFullList.Append(child.adoptedFullName)
         Next
 
