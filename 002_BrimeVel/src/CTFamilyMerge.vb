@@ -222,9 +222,8 @@ Partial Module CTFamilyMerge
             End If
             massChildrenStringBuilder.Append(thisChild.fullName)
             ' The adopted builder keeps its own separator check, independent of the plain one. An
-            ' empty adoptedFullName after a non-empty one still adds a separator, so adopted names
-            ' X, empty, Z give "X, , Z".
-            If massAdoptedChildrenStringBuilder.Length > 0 Then
+            ' empty adoptedFullName adds no separator, so adopted names X, empty, Z give "X, Z".
+            If massAdoptedChildrenStringBuilder.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then
                 massAdoptedChildrenStringBuilder.Append(", ")
             End If
             massAdoptedChildrenStringBuilder.Append(thisChild.adoptedFullName)
@@ -236,7 +235,7 @@ Partial Module CTFamilyMerge
                 massMinorCommonChildrenStringBuilder.Append(", ")
             End If
             massMinorCommonChildrenStringBuilder.Append(thisChild.fullName)
-            If massMinorCommonAdoptedChildrenStringBuilder.Length > 0 Then
+            If massMinorCommonAdoptedChildrenStringBuilder.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then
                 massMinorCommonAdoptedChildrenStringBuilder.Append(", ")
             End If
             massMinorCommonAdoptedChildrenStringBuilder.Append(thisChild.adoptedFullName)
@@ -248,7 +247,7 @@ Partial Module CTFamilyMerge
                 massCommonChildrenStringBuilder.Append(", ")
             End If
             massCommonChildrenStringBuilder.Append(thisChild.fullName)
-            If massCommonAdoptedChildrenStringBuilder.Length > 0 Then
+            If massCommonAdoptedChildrenStringBuilder.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then
                 massCommonAdoptedChildrenStringBuilder.Append(", ")
             End If
             massCommonAdoptedChildrenStringBuilder.Append(thisChild.adoptedFullName)
@@ -260,7 +259,7 @@ Partial Module CTFamilyMerge
                 massMinorNonCommonChildrenStringBuilder.Append(", ")
             End If
             massMinorNonCommonChildrenStringBuilder.Append(thisChild.fullName)
-            If massMinorNonCommonAdoptedChildrenStringBuilder.Length > 0 Then
+            If massMinorNonCommonAdoptedChildrenStringBuilder.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then
                 massMinorNonCommonAdoptedChildrenStringBuilder.Append(", ")
             End If
             massMinorNonCommonAdoptedChildrenStringBuilder.Append(thisChild.adoptedFullName)
@@ -272,7 +271,7 @@ Partial Module CTFamilyMerge
                 massNonCommonChildrenStringBuilder.Append(", ")
             End If
             massNonCommonChildrenStringBuilder.Append(thisChild.fullName)
-            If massNonCommonAdoptedChildrenStringBuilder.Length > 0 Then
+            If massNonCommonAdoptedChildrenStringBuilder.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then
                 massNonCommonAdoptedChildrenStringBuilder.Append(", ")
             End If
             massNonCommonAdoptedChildrenStringBuilder.Append(thisChild.adoptedFullName)
@@ -284,7 +283,7 @@ Partial Module CTFamilyMerge
                 massAdultDependentChildrenStringBuilder.Append(", ")
             End If
             massAdultDependentChildrenStringBuilder.Append(thisChild.fullName)
-            If massAdultDependentAdoptedChildrenStringBuilder.Length > 0 Then
+            If massAdultDependentAdoptedChildrenStringBuilder.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then
                 massAdultDependentAdoptedChildrenStringBuilder.Append(", ")
             End If
             massAdultDependentAdoptedChildrenStringBuilder.Append(thisChild.adoptedFullName)
