@@ -183,37 +183,37 @@ Partial Module CTFamilyMerge
 		For Each thisChild As BranoBexDB.Divorce.Common.Child In BothKid
 			If ChildListString.Length > 0 Then ChildListString.Append(", ")
 			ChildListString.Append(thisChild.fullName)
-			If adoptedChildListString.Length > 0 Then adoptedChildListString.Append(", ")
+			If adoptedChildListString.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then adoptedChildListString.Append(", ")
 			adoptedChildListString.Append(thisChild.adoptedFullName)
 		Next   '   child
 		For Each thisChild As BranoBexDB.Divorce.Common.Child In CBK
 			If ChildCBKListString.Length > 0 Then ChildCBKListString.Append(", ")
 			ChildCBKListString.Append(thisChild.fullName)
-			If adoptedChildCBKListString.Length > 0 Then adoptedChildCBKListString.Append(", ")
+			If adoptedChildCBKListString.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then adoptedChildCBKListString.Append(", ")
 			adoptedChildCBKListString.Append(thisChild.adoptedFullName)
 		Next   '   child common
 		For Each thisChild As BranoBexDB.Divorce.Common.Child In NCK
 			If ChildNCKListString.Length > 0 Then ChildNCKListString.Append(", ")
 			ChildNCKListString.Append(thisChild.fullName)
-			If adoptedChildNCKListString.Length > 0 Then adoptedChildNCKListString.Append(", ")
+			If adoptedChildNCKListString.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then adoptedChildNCKListString.Append(", ")
 			adoptedChildNCKListString.Append(thisChild.adoptedFullName)
 		Next   '   child not common
 		For Each thisChild As BranoBexDB.Divorce.Common.Child In DepC
 			If DepCString.Length > 0 Then DepCString.Append(", ")
 			DepCString.Append(thisChild.fullName)
-			If adoptedDepCString.Length > 0 Then adoptedDepCString.Append(", ")
+			If adoptedDepCString.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then adoptedDepCString.Append(", ")
 			adoptedDepCString.Append(thisChild.adoptedFullName)
 		Next   '   child
 		For Each thisChild As BranoBexDB.Divorce.Common.Child In DepN
 			If DepNString.Length > 0 Then DepNString.Append(", ")
 			DepNString.Append(thisChild.fullName)
-			If adoptedDepNString.Length > 0 Then adoptedDepNString.Append(", ")
+			If adoptedDepNString.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then adoptedDepNString.Append(", ")
 			adoptedDepNString.Append(thisChild.adoptedFullName)
 		Next   '   child
 		For Each thisChild As BranoBexDB.Divorce.Common.Child In JKid
 			If JKidString.Length > 0 Then JKidString.Append(", ")
 			JKidString.Append(thisChild.fullName)
-			If adoptedJKidString.Length > 0 Then adoptedJKidString.Append(", ")
+			If adoptedJKidString.Length > 0 AndAlso thisChild.adoptedFullName <> "" Then adoptedJKidString.Append(", ")
 			adoptedJKidString.Append(thisChild.adoptedFullName)
 		Next   '   adult dependent child
 
