@@ -19,10 +19,10 @@ Partial Module FLFamilyMerge
                     Call MergeUtils.FillCell(thisCellName, .nameLFM)
 
                 Case "FMIL" 'First Middle Initial Last name for Children
-                    Call MergeUtils.FillField(thisCellName, .nameFMIL)
+                    Call MergeUtils.FillCell(thisCellName, .nameFMIL)
 
                 Case "NLFI" 'Last name, First Middle Initial for Children
-                    Call MergeUtils.FillField(thisCellName, .nameLFMI)
+                    Call MergeUtils.FillCell(thisCellName, .nameLFMI)
 
                 Case "FINM"
                     Call MergeUtils.FillCell(thisCellName, .firstName)
@@ -82,13 +82,13 @@ Partial Module FLFamilyMerge
                     Call MergeUtils.FillCell(thisCellName, .dob)
 
                 Case "DOBD"
-                    Call MergeUtils.FillField(thisCellName, .dob_day)
+                    Call MergeUtils.FillCell(thisCellName, .dob_day)
 
                 Case "DOBM"
-                    Call MergeUtils.FillField(thisCellName, .dob_month)
+                    Call MergeUtils.FillCell(thisCellName, .dob_month)
 
                 Case "DOBY"
-                    Call MergeUtils.FillField(thisCellName, .dob_year)
+                    Call MergeUtils.FillCell(thisCellName, .dob_year)
 
                 Case "AGE"
                     Call MergeUtils.FillCell(thisCellName, .age)
