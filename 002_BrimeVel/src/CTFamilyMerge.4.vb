@@ -69,8 +69,7 @@ Partial Module CTFamilyMerge
         With thisChild
             Select Case field_code
                 Case "NAME" : MergeUtils.FillField(thisField.FormData.Name, .fullName)
-                ' Writes the same value as NAME, so both codes produce identical text.
-                Case "NLFM" : MergeUtils.FillField(thisField.FormData.Name, .fullName)
+                Case "NLFM" : MergeUtils.FillField(thisField.FormData.Name, .nameLFM)
                 Case "FMIL" : MergeUtils.FillField(thisField.FormData.Name, .nameFMIL)
                 Case "NLFI" : MergeUtils.FillField(thisField.FormData.Name, .nameLFMI)
                 Case "FINM" : MergeUtils.FillField(thisField.FormData.Name, .firstName)
