@@ -9,11 +9,10 @@ Partial Module CTFamilyMerge
     Private Sub FillChildExcel(ByRef thisCellName As String, ByVal field_code As String, ByRef thisChild As BranoBexDB.Divorce.Common.Child)
         With thisChild
             Select Case field_code
-                ' NAME and NLFM both write fullName, so the two codes give the same output.
                 Case "NAME"
                     FillCell(thisCellName, .fullName)
                 Case "NLFM"
-                    FillCell(thisCellName, .fullName)
+                    FillCell(thisCellName, .nameLFM)
                 Case "FMIL"
                     FillCell(thisCellName, .nameFMIL)
                 Case "NLFI"
