@@ -249,7 +249,7 @@ Public Class MergeTests
             child.Save()
         Next
         Dim target As String = Path.Combine(Folder, "out.docx")
-        ' CT checks for a Plaintiffs range but merges "Petitioners", a range this template lacks
+        ' the Plaintiffs range is merged with the case's plaintiffs: none, so it leaves nothing
         Dim row As String = "<w:tr><w:tc>" & P(MF("RangeStart:Children") & MF("firstName")) & "</w:tc><w:tc>" & P(MF("lastName") & MF("RangeEnd:Children")) & "</w:tc></w:tr>"
         Merge(theCase, Make(Path.Combine(Folder, "t.docx"),
             P(FT("CASE1_DOCK_1", "<w:format w:val=""UPPERCASE""/>")) &
@@ -259,11 +259,11 @@ Public Class MergeTests
             "<w:tbl>" & row & "</w:tbl><w:p/>"), target)
 
         Dim blank As String = StrDup(5, ChrW(&H2002))
-        Assert.Equal("D-17|January 2, 2020 January 2, 2020|Superior " & blank & "|" & blank & "|Ann|Alpha|Bob|Beta|", DocText(target))
+        Assert.Equal("D-17|January 2, 2020 January 2, 2020|Superior " & blank & "||Ann|Alpha|Bob|Beta|", DocText(target))
         Dim docXml As String = Xml(target)
         Assert.DoesNotContain("MERGEFIELD", docXml)
         Assert.DoesNotContain("DOCVARIABLE", docXml)
-        Assert.Equal(6, (docXml.Length - docXml.Replace("FORMTEXT", "").Length) \ 8)
+        Assert.Equal(5, (docXml.Length - docXml.Replace("FORMTEXT", "").Length) \ 8)
     End Sub
 
     <Fact>
