@@ -296,6 +296,34 @@ Public Class MergeTests
         Assert.Equal({"A1=2", "A2=t:2"}, Cells())
     End Sub
 
+    ''' <summary>A family case's child cells: the name forms and the birth year are written into the workbook.</summary>
+    <Theory>
+    <InlineData("CT")>
+    <InlineData("FL")>
+    Public Sub Spreadsheet_FamilyChildCells_NameFormsAndBirthYear(state As String)
+        Dim theCase As TLCase = NewCase(state, "Family Law")
+        Call New Divorce.Common.Child With {.caseReference = theCase.index, .flagSpecial = True, .firstName = "Ann", .middleName = "Bea", .lastName = "Alpha", .dob = "2010-03-04"}.Save()
+        Merge(theCase, Workbook("CH1_FMIL_1", "CH1_NLFM_1", "CH1_DOBY_1"), Path.Combine(Folder, "out.xls"))
+        Assert.Equal({"A1=t:Ann B. Alpha", "A2=t:Alpha, Ann Bea", "A3=2010"}, Cells())
+    End Sub
+
+    ''' <summary>A plaintiff (petitioner) who is the parent of two children is numbered once among the parents.</summary>
+    <Theory>
+    <InlineData("CT", "Plaintiff")>
+    <InlineData("FL", "Petitioner")>
+    Public Sub Spreadsheet_FamilyParentOfTwoChildren_NumberedOnce(state As String, position As String)
+        Dim theCase As TLCase = NewCase(state, "Family Law")
+        Dim mother As New Divorce.Common.Party With {.caseReference = theCase.index, .positionInCase = position, .firstName = "Ann", .lastName = "Alpha"}
+        Dim father As New Divorce.Common.Party With {.caseReference = theCase.index, .positionInCase = position, .firstName = "Bob", .lastName = "Beta"}
+        mother.Save()
+        father.Save()
+        For Each name As String In {"Cy", "Di"}
+            Call New Divorce.Common.Child With {.caseReference = theCase.index, .flagSpecial = True, .firstName = name, .mRef = mother.id, .bfRef = father.id}.Save()
+        Next
+        Merge(theCase, Workbook("PPE1_NAME_1", "PPE2_NAME_1"), Path.Combine(Folder, "out.xls"))
+        Assert.Equal({"A1=t:Ann Alpha", "A2=t:Bob Beta"}, Cells())
+    End Sub
+
     ''' <summary>A macro workbook t.xls whose names stand for A1, A2, ... in turn.</summary>
     Private Function Workbook(ByVal ParamArray names As String()) As String
         Dim template As String = Path.Combine(Folder, "t.xls")
