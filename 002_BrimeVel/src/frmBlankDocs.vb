@@ -197,11 +197,11 @@ Public Class frmBlankDocs
                     Else
                         fileExt = ".docx"
                     End If
-                    destPath = destPath.Replace(".doc", fileExt)
+                    destPath = IO.Path.ChangeExtension(destPath, fileExt)
                 Else
                     If destPath.EndsWith(".xls") Then
                         fileExt = ".xlsm"
-                        destPath = destPath.Replace(".xls", fileExt)
+                        destPath = IO.Path.ChangeExtension(destPath, fileExt)
                     End If
                 End If
                 ' The first clash gets " (2)" and later ones count upward, for example "Motion
