@@ -738,15 +738,15 @@ Module MARealEstateMerge
 		DoField(field_prefix & "Age", thisParty.age)
 
 		' Gender is the string code "0" or "1". Any other value, including empty, gets no title
-		' and the GN checkbox. The title is joined directly to the name with no added space.
+		' and the GN checkbox. The title and the name are joined with a space.
 		Select Case thisParty.gender
 			Case "0"
-				DoField(field_prefix & "NameFMLSalut", "Ms." & thisParty.fml)
-				DoField(field_prefix & "NameLSalut", "Ms." & thisParty.lastName)
+				DoField(field_prefix & "NameFMLSalut", "Ms. " & thisParty.fml)
+				DoField(field_prefix & "NameLSalut", "Ms. " & thisParty.lastName)
 				MergeUtils.FillCheckbox(field_prefix & "GF", True)
 			Case "1"
-				DoField(field_prefix & "NameFMLSalut", "Mr." & thisParty.fml)
-				DoField(field_prefix & "NameLSalut", "Mr." & thisParty.lastName)
+				DoField(field_prefix & "NameFMLSalut", "Mr. " & thisParty.fml)
+				DoField(field_prefix & "NameLSalut", "Mr. " & thisParty.lastName)
 				MergeUtils.FillCheckbox(field_prefix & "GM", True)
 			Case Else
 				DoField(field_prefix & "NameFMLSalut", thisParty.fml)
@@ -800,11 +800,11 @@ Module MARealEstateMerge
 
 		Select Case thisParty.gender
 			Case "0"
-				MergeUtils.FillCell(field_prefix & "NameFMLSalut", "Ms." & thisParty.fml)
-				MergeUtils.FillCell(field_prefix & "NameLSalut", "Ms." & thisParty.lastName)
+				MergeUtils.FillCell(field_prefix & "NameFMLSalut", "Ms. " & thisParty.fml)
+				MergeUtils.FillCell(field_prefix & "NameLSalut", "Ms. " & thisParty.lastName)
 			Case "1"
-				MergeUtils.FillCell(field_prefix & "NameFMLSalut", "Mr." & thisParty.fml)
-				MergeUtils.FillCell(field_prefix & "NameLSalut", "Mr." & thisParty.lastName)
+				MergeUtils.FillCell(field_prefix & "NameFMLSalut", "Mr. " & thisParty.fml)
+				MergeUtils.FillCell(field_prefix & "NameLSalut", "Mr. " & thisParty.lastName)
 			Case Else
 				MergeUtils.FillCell(field_prefix & "NameFMLSalut", thisParty.fml)
 				MergeUtils.FillCell(field_prefix & "NameLSalut", thisParty.lastName)
