@@ -240,6 +240,38 @@ Public Class MergeTests
         Assert.Equal(expected, DocText(target))
     End Sub
 
+    ''' <summary>Each group's numbered fields start at 1, every executor stands in for the missing personal representatives, a title is spaced from the name, a name list holds its own group, and the physician's city line is the physician's.</summary>
+    <Theory>
+    <InlineData("MA", "Personal Injury", "D1FullName PI1FullName", "Dan Delta|Ian Insurer")>
+    <InlineData("MA", "Probate Law", "PR1FullName PR2FullName", "Ann Alpha|Bob Beta")>
+    <InlineData("MA", "General Litigation", "P1NameFMLSalut", "Ms. Ann Alpha")>
+    <InlineData("RI", "Probate Law", "PRNames", "Rob Roe")>
+    <InlineData("MA", "Workers Compensation", "MTPCityStateZ", "Salem, MA 01970")>
+    Public Sub Merge_NumberedListedAndTitledFieldsTakeTheRightParty(state As String, aop As String, fields As String, expected As String)
+        Dim theCase As TLCase = NewCase(state, aop)
+        Dim i As Integer = theCase.index
+        Select Case aop
+            Case "Personal Injury"
+                For Each p As String() In {({"Plaintiff", "Ann"}), ({"Defendant", "Dan"}), ({"Plaintiff Insurer", "Ian"})}
+                    Call New PersonalInjury.MA.Person With {.cReference = i, .pType = p(0), .pSelected = True, .firstName = p(1), .lastName = If(p(1) = "Ian", "Insurer", "Delta")}.Save()
+                Next
+            Case "General Litigation" : Call New GenLit.MA.Person With {.cReference = CStr(i), .glType = "Plaintiff", .glSelected = True, .gender = "0", .firstName = "Ann", .lastName = "Alpha"}.Save()
+            Case "Workers Compensation"
+                AddPeople(theCase)
+                Dim mt As New WorkersComp.MA.MedicalTreatment With {.name = "Clinic", .city = "Boston", .state = "MA", .zip = "02108", .Pcity = "Salem", .Pstate = "MA", .Pzip = "01970"}
+                mt.Save()
+                theCase.mReference = CStr(mt.id)
+                theCase.Save()
+            Case Else
+                For Each p As String() In If(state = "MA", {({"Executor", "P", "Ann Alpha"}), ({"Executor", "P", "Bob Beta"})}, {({"Heir", "P", "Pat Poe"}), ({"Heir", "R", "Rob Roe"})})
+                    Call New Probate.Common.Person With {.cReference = i, .pType = p(0), .pPosition = p(1), .firstName = p(2).Split(" "c)(0), .lastName = p(2).Split(" "c)(1)}.Save()
+                Next
+        End Select
+        Dim target As String = Path.Combine(Folder, "out.docx")
+        Merge(theCase, Make(Path.Combine(Folder, "t.docx"), String.Concat(fields.Split(" "c).Select(Function(f) P(FT(f))))), target)
+        Assert.Equal(expected, DocText(target))
+    End Sub
+
     <Fact>
     Public Sub Merge_RangesFormatsDocVariablesAndCleanup()
         Dim theCase As TLCase = NewCase("CT", "Family Law")
