@@ -222,6 +222,26 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub Restore_ListsASetByTheDateInItsNames_NotByTheFilesWriteDate()
+        Dim bk As String = Path.Combine(m_folder, "bk")
+        Directory.CreateDirectory(bk)
+        For Each kind As String In {"Cases", "Database"}
+            File.WriteAllText(Path.Combine(bk, "TurboLaw " & kind & " Backup (3-1-2020).zip"), "zip") ' copied today
+        Next
+        BrimeVel.My.Settings.lastBUFolder = bk
+        Dim listed As String() = Nothing
+        Using main As frmMain = NewMain()
+            AcceptFolderDialog()
+            WhenShown(Of dlgSelectBackup)(Sub(d)
+                                              listed = d.lstBackupDates.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray
+                                              d.btnCancel.PerformClick()
+                                          End Sub)
+            main.btnRestoreBranoBex.PerformClick()
+        End Using
+        Assert.Equal({"3-1-2020"}, listed)
+    End Sub
+
+    <Fact>
     Public Sub RestoreProgress_Cancel_ClosesTheDialogAtOnce()
         Dim notAZip As String = Path.Combine(m_folder, "cases.zip")
         File.WriteAllText(notAZip, "no zip")
