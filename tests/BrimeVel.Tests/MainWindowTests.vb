@@ -465,6 +465,24 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ManageParties_DeletingAWorkersCompParty_BlanksItAndKeepsItsAttorney()
+        Dim employee As New WorkersComp.MA.Employee With {.firstName = "Eve", .lastName = "Stone", .aFullName = "Carl Counsel", .case_id = 2}
+        employee.Save()
+        Using main As frmMain = NewMain()
+            main.btnManageParties.PerformClick()
+            Settle()
+            Dim parties As frmParties = main.MdiChildren.OfType(Of frmParties).Single
+            SelectItem(parties.lstParties, "Stone, Eve")
+            WhenShown(Of dlgConfirmDelete)(Sub(d) d.btnDelete.PerformClick())
+            parties.btnDeleteParty.PerformClick()
+            Assert.Equal({"Carl Counsel"}, Names(parties.lstParties))
+        End Using
+        Assert.Empty(m_messages)
+        Dim stored As WorkersComp.MA.Employee = WorkersComp.MA.Employee.GetPerson(employee.id)
+        Assert.Equal({"", "", "Carl Counsel"}, {stored.firstName, stored.lastName, stored.aFullName})
+    End Sub
+
+    <Fact>
     Public Sub ConsultationList_AddsWithNameAndSsnOnly_AndRemoves()
         Using main As frmMain = NewMain()
             WhenShown(Of dlgConsultationList)(Sub(d)
