@@ -644,6 +644,19 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub CaseNavigator_ExportsANameWithQuotesAsOneCsvField()
+        Call New GenLit.MA.Person With {.firstName = "John ""Jack""", .lastName = "Smith", .glType = "Plaintiff", .cReference = "1"}.Save()
+        Dim csv As String = Path.Combine(m_folder, "parties.csv")
+        Using main As frmMain = NewMain()
+            main.btnCases.PerformClick()
+            Dim cases As frmNav = Nav(main)
+            AnswerFileDialog(csv)
+            cases.btnExportParties.PerformClick()
+        End Using
+        Assert.StartsWith("""John """"Jack"""" Smith"",""John """"Jack"""""",""""", File.ReadAllLines(csv)(1))
+    End Sub
+
+    <Fact>
     Public Sub CaseNavigator_ExportsPartiesToCsv_AndDeletesOnlyAConfirmedCase()
         Call New GenLit.MA.Person With {.firstName = "John", .lastName = "Smith", .glType = "Plaintiff", .cReference = "1", .gender = "1"}.Save()
         Dim csv As String = Path.Combine(m_folder, "parties.csv")
