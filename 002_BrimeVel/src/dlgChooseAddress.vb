@@ -139,8 +139,9 @@ Public Class dlgChooseAddress
                 If btn.Kind = ButtonPredefines.Combo Then btn.Visible = False
             Next
 
-            ' Only the name column is searched. This removes rows that do not match, so the list
-            ' narrows as the user types. The full list comes back only when the text is cleared.
+            ' Only the name column is searched. The list is reloaded and the rows that do not match
+            ' are removed, so a shorter text brings back the rows it matches.
+            RefreshPartyList()
             For Each itm As ListViewItem In lstParties.Items
                 If itm.Text.IndexOf(txtSearch.Text, StringComparison.CurrentCultureIgnoreCase) < 0 Then itm.Remove()
             Next
