@@ -125,8 +125,8 @@ Public Class dlgChooseAttorney
 	End Sub
 
 	Private Sub txtSearch_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSearch.EditValueChanged
-		' Filtering removes items from the current list, so it only narrows; removed items return
-		' only when the box is emptied or cleared and the list reloads.
+		' Filtering reloads the list and removes the items that do not match, so a shorter text
+		' brings back the items it matches.
 		If Me.txtSearch.Text.Length > 0 Then
 			For Each button As DevExpress.XtraEditors.Controls.EditorButton In txtSearch.Properties.Buttons
 				'Show the clear button
@@ -136,6 +136,7 @@ Public Class dlgChooseAttorney
 			Next
 
 			'Simple iteration through the listview - not the greatest search, but will show users results as they type
+			RefreshPartyList()
 			For Each listElement As ListViewItem In Me.lstParties.Items
 				' The match is a case-insensitive substring test in the current culture.
 				If listElement.Text.IndexOf(Me.txtSearch.Text, StringComparison.CurrentCultureIgnoreCase) < 0 Then
