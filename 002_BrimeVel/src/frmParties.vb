@@ -278,6 +278,8 @@ Public Class frmParties
                     btn.Visible = False
                 End If
             Next
+            ' The list is reloaded first, so a shorter text brings back the rows it matches.
+            RefreshParties()
             For Each tempItem As ListViewItem In lstParties.Items
                 ' Matches only the Name column, ignoring case in the current culture. For example,
                 ' "smi" keeps "Smith, John".
