@@ -126,22 +126,20 @@ Partial Class frmNav
                                                                                   "An update has been downloaded and is ready to be installed. Do" & vbNewLine & _
                                                                                   "you want to install this update now?", "Update Needed", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                                     If ans = DialogResult.Yes Then
-                                        ' UpdateWaiting is cleared and saved before the installer
-                                        ' file is checked, so if the file is missing nothing runs
-                                        ' and the next unsupported pick goes to the
-                                        ' check-for-updates prompt instead.
-                                        My.Settings.UpdateWaiting = False
-                                        My.Settings.Save()
-                                        My.Settings.UpdateWaiting = False
-                                        My.Settings.Save()
+                                        ' UpdateWaiting is cleared and saved only once the installer
+                                        ' file is found; if it is missing the user is told so.
                                         ' The installer is expected in the current user's
                                         ' application data folder.
                                         Dim updFile As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "turbolaw_update.exe")
                                         If My.Computer.FileSystem.FileExists(updFile) Then
+                                            My.Settings.UpdateWaiting = False
+                                            My.Settings.Save()
                                             Process.Start(updFile)
                                             ' The program exits only when the installer file was
                                             ' found and started.
                                             Application.Exit()
+                                        Else
+                                            XtraMessageBox.Show("The downloaded update could not be found.", "Update Needed", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                         End If
                                     ElseIf ans = DialogResult.No Then
                                         XtraMessageBox.Show("You will not be able to use the area of law '" & cmbState.SelectedItem & "/" & cmbAOP.SelectedItem & "'" & vbNewLine & _
