@@ -310,6 +310,7 @@ Partial Public Class frmMADivorce
                             attorney.Save()
                         Catch ex As Exception
                             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
                         m_defendant.custom5 = attorney.id
                         If m_case.nmcPosition = "Defendant" Then m_case.ocReference = attorney.id
@@ -488,6 +489,7 @@ Partial Public Class frmMADivorce
                             attorney.Save()
                         Catch ex As Exception
                             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
 
                         m_plaintiff.custom5 = attorney.id
