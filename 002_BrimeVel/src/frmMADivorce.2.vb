@@ -345,8 +345,9 @@ Partial Public Class frmMADivorce
             Dim oc As New BranoBexDB.Divorce.Common.OpposingCounsel
             oc = BranoBexDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_defendant.custom5)
             ' When the defendant's own attorney reference finds no counsel (id 0), the case-level
-            ' counsel is tried. custom5 is rewritten only when that fallback finds a record.
-            If oc.id = 0 And m_case.ocReference.Length > 0 Then
+            ' counsel is tried when the client is the plaintiff. custom5 is rewritten only when that
+            ' fallback finds a record.
+            If oc.id = 0 And m_case.clientPosition = "Plaintiff" And m_case.ocReference.Length > 0 Then
                 oc = BranoBexDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_case.ocReference)
                 If oc.id <> 0 Then m_defendant.custom5 = m_case.ocReference
             End If
