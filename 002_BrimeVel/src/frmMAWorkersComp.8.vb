@@ -157,11 +157,9 @@ Partial Public Class frmMAWorkersComp
                     ' from the text boxes, so edits made there in the dialog are kept.
                     With m_thirdParty
                         .aFullName = C.txtOtherName.Text
-                        .aBBONum = C.txtOtherBBO.Text
+                        .aBBONum = String.Empty
                         .aEmail = C.txtOtherEmail.Text
-                        ' Whatever is in the firm box is stored. A non-empty firm makes the next
-                        ' open classify this entry as another attorney rather than pro se.
-                        .aFirm = C.txtOtherFirm.Text
+                        .aFirm = String.Empty
 
                         .aAddress1 = C.m_ProSeInfo.address1
                         .aAddress2 = C.m_ProSeInfo.address2
@@ -333,9 +331,9 @@ Partial Public Class frmMAWorkersComp
                 ElseIf C.optProSe.Checked Then
                     With m_thirdPartyInsurer
                         .aFullName = C.txtOtherName.Text
-                        .aBBONum = C.txtOtherBBO.Text
+                        .aBBONum = String.Empty
                         .aEmail = C.txtOtherEmail.Text
-                        .aFirm = C.txtOtherFirm.Text
+                        .aFirm = String.Empty
 
                         .aAddress1 = C.m_ProSeInfo.address1
                         .aAddress2 = C.m_ProSeInfo.address2
