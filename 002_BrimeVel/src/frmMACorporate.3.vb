@@ -291,21 +291,22 @@ Partial Public Class frmMACorporate
             End If
         End If
 
-        ' Save errors are shown but do not cancel the finish. The form still ends with
-        ' m_cancelClicked set.
+        ' A save error is shown and cancels the finish, so the wizard stays open.
         Try
             ' always save the case changes when finishing
             SaveCase()
         Catch ex As Exception
             XtraMessageBox.Show("There was a problem saving your case:" + ControlChars.NewLine + ControlChars.NewLine + ex.Message + ControlChars.NewLine + ControlChars.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
 
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
             CreateDefaultCaseFolder()
         End If
 
-        ' This is set on every finish that was not cancelled at the party prompt, even when the
-        ' case save failed.
+        ' This is set on every finish that was not cancelled at the party prompt or by a failed
+        ' case save.
         m_cancelClicked = True
 
     End Sub
