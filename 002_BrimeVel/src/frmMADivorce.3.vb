@@ -328,11 +328,13 @@ Partial Public Class frmMADivorce
                 SaveChild()
             End If
         End If
-        ' A failed save is reported, but Finish still proceeds and the wizard closes.
+        ' A failed save is reported and cancels Finish, so the wizard stays open.
         Try
             m_case.Save()
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" + vbNewLine + vbNewLine + ex.Message + vbNewLine + vbNewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
         m_cancelClicked = True
