@@ -518,6 +518,8 @@ Public Class frmMAGenLit
             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & _
                     errx.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", _
                     "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
 
         End Try
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
