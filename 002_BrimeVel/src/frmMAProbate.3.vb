@@ -204,6 +204,8 @@ Partial Public Class frmMAProbate
             SaveCase()
         Catch ex As Exception
             XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Return
         End Try
         ' The folder path ends with the case index, so a zero index skips folder creation.
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
