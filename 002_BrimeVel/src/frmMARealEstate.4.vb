@@ -89,11 +89,13 @@ Partial Public Class frmMARealEstate
             End If
         End If
 
-        ' A save error is reported but does not stop the finish; the wizard still closes.
+        ' A save error is reported and cancels the finish, so the wizard stays open.
         Try
             SaveCase()
         Catch ex As Exception
             XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
 
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
