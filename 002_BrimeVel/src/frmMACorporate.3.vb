@@ -663,7 +663,7 @@ Partial Public Class frmMACorporate
     Private Sub lstParties_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lstParties.ColumnClick
         Utilities.LogUXEvent(Reflection.MethodBase.GetCurrentMethod.Name, MyBase.Name)
 
-        ' Clicking the current sort column flips the order. A new column keeps the current order.
+        ' Clicking the current sort column flips the order. A new column sorts ascending.
         If myListViewSorter.SortColumn = e.Column Then
             If myListViewSorter.Order = SortOrder.Ascending Then
                 myListViewSorter.Order = SortOrder.Descending
@@ -672,6 +672,7 @@ Partial Public Class frmMACorporate
             End If
         Else
             myListViewSorter.SortColumn = e.Column
+            myListViewSorter.Order = SortOrder.Ascending
         End If
 
         lstParties.Sort()
