@@ -919,8 +919,8 @@ Public Class frmMAGenLit
     End Sub
 
     ''' <summary>
-    ''' Clicking the current sort column flips the direction. Clicking a new column keeps the
-    ''' current direction.
+    ''' Clicking the current sort column flips the direction. Clicking a new column sorts
+    ''' ascending.
     ''' </summary>
     Private Sub lstParties_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lstParties.ColumnClick
         Utilities.LogUXEvent(System.Reflection.MethodBase.GetCurrentMethod.Name, Me.Name)
@@ -935,6 +935,7 @@ Public Class frmMAGenLit
         Else
             ' Set the column number that is to be sorted.
             Me.myListViewSorter.SortColumn = e.Column
+            Me.myListViewSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
