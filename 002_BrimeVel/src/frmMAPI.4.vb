@@ -522,8 +522,9 @@ Partial Class frmMAPI
                 myListViewSorter.Order = SortOrder.Ascending
             End If
         Else
-            ' .. if it's different column, set it to be sorted on this column, the setter handles the rest.
+            ' .. if it's different column, set it to be sorted on this column, ascending.
             myListViewSorter.SortColumn = e.Column
+            myListViewSorter.Order = SortOrder.Ascending
         End If
         ' Sort the ListView using the ListViewColumnSorter.
         lstParties.Sort()
