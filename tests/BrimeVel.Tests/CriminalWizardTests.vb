@@ -149,6 +149,28 @@ Public Class CriminalWizardTests
     End Sub
 
     <Fact>
+    Public Sub DefendantInfo_ClosedWithYes_SavesTheEdits()
+        Using w As New frmMACriminal
+            w.Show()
+            w.txtCaseName.Text = "Commonwealth v. Roe"
+            w.CaseWizard.SetNextPage()
+            Named(CType(Priv(w, "m_currentDefendant"), Person), "Rita", "Roe", w.txtDefName)
+            WhenShown(Of dlgMACriminal_DefendantInfo)(
+                Sub(dlg)
+                    dlg.txtPlaceOfBirth.Text = "Salem"
+                    Named(CType(Priv(dlg, "m_mother"), Person), "Mary", "Roe", dlg.txtMotherName)
+                    DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i) DialogResult.Yes   ' "Save changes before closing?"
+                    dlg.Close()
+                End Sub)
+            w.btnDefendantInfo.PerformClick()
+
+            Dim rita As Person = Person.GetPeople(CType(Priv(w, "m_case"), TLCase).index).Cast(Of Person).Single(Function(p) p.pType = "Defendant")
+            Assert.Equal("Salem", rita.pob)
+            Assert.Equal("Mary Roe", Person.GetPerson(rita.mRef).nameFML)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CriminalDocument_MergesTheCaseAndTheChosenDefendant()
         Dim theCase As New TLCase With {.caseName = "Commonwealth v. Roe", .state = "MA", .aop = "Criminal Law", .docketNo = "24-77", .custom4 = "District", .division = "Ayer"}
         theCase.Save()
