@@ -175,11 +175,9 @@ Partial Module VTFamilyMerge
 
         'Sort the parties by whether they are a parent of a special child
         For Each party As BranoBexDB.Divorce.Common.Party In pArrayList
-            ' The inner loop runs once per special child, and the party is added once for each
-            ' child that names it. A plaintiff who is mRef or bfRef of two special children
-            ' appears twice in ppCArrayList, so PPE and PRE numbering counts every match. Children
-            ' without flagSpecial are never looked at here, so a party who parents only such
-            ' children goes to the NPP or NPR list.
+            ' The inner loop stops at the first special child that names the party, so the party
+            ' is added once. Children without flagSpecial are never looked at here, so a party who
+            ' parents only such children goes to the NPP or NPR list.
             For Each child As BranoBexDB.Divorce.Common.Child In uchArrayList
                 ' Either parent reference counts as a match.
                 If party.id = child.mRef Or party.id = child.bfRef Then
@@ -188,11 +186,11 @@ Partial Module VTFamilyMerge
                     ElseIf party.positionInCase = "Defendant" Then
                         dpCArrayList.Add(party)
                     End If
+                    Exit For
                 End If
             Next
             ' A party who matched any special child is in one of the C lists, so it skips the A
-            ' lists. Each party on a side therefore lands in at most one of the two kinds, though
-            ' it may appear several times in the C list.
+            ' lists. Each party on a side therefore lands in at most one of the two kinds.
             If ppCArrayList.Contains(party) = False And dpCArrayList.Contains(party) = False Then
                 If party.positionInCase = "Plaintiff" Then
                     ppAArrayList.Add(party)
