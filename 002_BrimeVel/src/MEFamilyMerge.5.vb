@@ -14,8 +14,8 @@ Partial Module MEFamilyMerge
                 Case "NAME" : FillCell(thisCellName, .fullName)
                 ' NLFM gives the same full name as NAME.
                 Case "NLFM" : FillCell(thisCellName, .fullName)
-                Case "FMIL" : FillField(thisCellName, .nameFMIL)
-                Case "NLFI" : FillField(thisCellName, .nameLFMI)
+                Case "FMIL" : FillCell(thisCellName, .nameFMIL)
+                Case "NLFI" : FillCell(thisCellName, .nameLFMI)
                 Case "FINM" : FillCell(thisCellName, .firstName)
                 Case "MINM" : FillCell(thisCellName, .middleName)
                 Case "LANM" : FillCell(thisCellName, .lastName)
@@ -39,9 +39,9 @@ Partial Module MEFamilyMerge
                 ''SSN / DOB / AGE /GENDER
                 Case "SSN" : FillCell(thisCellName, .ssn)
                 Case "DOB" : FillCell(thisCellName, .dob)
-                Case "DOBD" : FillField(thisCellName, .dob_day)
-                Case "DOBM" : FillField(thisCellName, .dob_month)
-                Case "DOBY" : FillField(thisCellName, .dob_year)
+                Case "DOBD" : FillCell(thisCellName, .dob_day)
+                Case "DOBM" : FillCell(thisCellName, .dob_month)
+                Case "DOBY" : FillCell(thisCellName, .dob_year)
                 Case "AGE" : FillCell(thisCellName, .age)
                 Case "GEND" : FillCell(thisCellName, .GenderString)
                 ' Gender is compared as a string. "1" marks only this box and "0" marks only the
