@@ -18,8 +18,8 @@ Partial Module VTFamilyMerge
                 Case "NAME" : MergeUtils.FillCell(thisCellName, .fullName)
                 ' NLFM fills the name in last, first, middle order.
                 Case "NLFM" : MergeUtils.FillCell(thisCellName, .nameLFM)
-                Case "FMIL" : MergeUtils.FillField(thisCellName, .nameFMIL)
-                Case "NLFI" : MergeUtils.FillField(thisCellName, .nameLFMI)
+                Case "FMIL" : MergeUtils.FillCell(thisCellName, .nameFMIL)
+                Case "NLFI" : MergeUtils.FillCell(thisCellName, .nameLFMI)
                 Case "FINM" : MergeUtils.FillCell(thisCellName, .firstName)
                 Case "MINM" : MergeUtils.FillCell(thisCellName, .middleName)
                 Case "LANM" : MergeUtils.FillCell(thisCellName, .lastName)
@@ -39,9 +39,9 @@ Partial Module VTFamilyMerge
                 Case "ZIP" : MergeUtils.FillCell(thisCellName, .zip)
                 Case "SSN" : MergeUtils.FillCell(thisCellName, .ssn)
                 Case "DOB" : MergeUtils.FillCell(thisCellName, .dob)
-                Case "DOBD" : MergeUtils.FillField(thisCellName, .dob_day)
-                Case "DOBM" : MergeUtils.FillField(thisCellName, .dob_month)
-                Case "DOBY" : MergeUtils.FillField(thisCellName, .dob_year)
+                Case "DOBD" : MergeUtils.FillCell(thisCellName, .dob_day)
+                Case "DOBM" : MergeUtils.FillCell(thisCellName, .dob_month)
+                Case "DOBY" : MergeUtils.FillCell(thisCellName, .dob_year)
                 Case "AGE" : MergeUtils.FillCell(thisCellName, .age)
                 Case "GEND" : MergeUtils.FillCell(thisCellName, .GenderString)
                 ' Gender is compared as text. Only "1" marks this box and only "0" marks the next
