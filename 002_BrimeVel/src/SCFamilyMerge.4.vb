@@ -9,7 +9,7 @@ Module SCFamilyMerge
         With thisChild
             Select Case field_code
                 Case "NAME" : FillCell(thisCellName, .fullName)
-                Case "NLFM" : FillCell(thisCellName, .fullName)
+                Case "NLFM" : FillCell(thisCellName, .nameLFM)
                 Case "FMIL" : FillCell(thisCellName, .nameFMIL)
                 Case "NLFI" : FillCell(thisCellName, .nameLFMI)
                 Case "FINM" : FillCell(thisCellName, .firstName)
