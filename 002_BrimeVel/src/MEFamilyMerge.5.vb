@@ -12,8 +12,8 @@ Partial Module MEFamilyMerge
             Select Case field_code
                 ''NAME
                 Case "NAME" : FillCell(thisCellName, .fullName)
-                ' NLFM gives the same full name as NAME.
-                Case "NLFM" : FillCell(thisCellName, .fullName)
+                ' NLFM fills the name in last, first, middle order.
+                Case "NLFM" : FillCell(thisCellName, .nameLFM)
                 Case "FMIL" : FillCell(thisCellName, .nameFMIL)
                 Case "NLFI" : FillCell(thisCellName, .nameLFMI)
                 Case "FINM" : FillCell(thisCellName, .firstName)
