@@ -69,7 +69,7 @@ Partial Module MEFamilyMerge
         With thisChild
             Select Case field_code
                 Case "NAME" : MergeUtils.FillField(thisField.FormData.Name, .fullName)
-                Case "NLFM" : MergeUtils.FillField(thisField.FormData.Name, .fullName)
+                Case "NLFM" : MergeUtils.FillField(thisField.FormData.Name, .nameLFM)
                 Case "FMIL" : MergeUtils.FillField(thisField.FormData.Name, .nameFMIL)
                 Case "NLFI" : MergeUtils.FillField(thisField.FormData.Name, .nameLFMI)
                 Case "FINM" : MergeUtils.FillField(thisField.FormData.Name, .firstName)
