@@ -76,8 +76,8 @@ Partial Module SCFamilyMerge
         With thisChild
             Select Case field_code
                 Case "NAME" : FillField(thisField.FormData.Name, .fullName)
-                ' Writes the same fullName as NAME.
-                Case "NLFM" : FillField(thisField.FormData.Name, .fullName)
+                ' NLFM fills the name in last, first, middle order.
+                Case "NLFM" : FillField(thisField.FormData.Name, .nameLFM)
                 Case "FMIL" : FillField(thisField.FormData.Name, .nameFMIL)
                 Case "NLFI" : FillField(thisField.FormData.Name, .nameLFMI)
                 Case "FINM" : FillField(thisField.FormData.Name, .firstName)
