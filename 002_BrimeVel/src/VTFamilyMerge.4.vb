@@ -116,11 +116,10 @@ Partial Module VTFamilyMerge
 
             Select Case field_code
 
-                ' NAME and NLFM both write fullName.
                 Case "NAME"
                     MergeUtils.FillField(thisField.FormData.Name, .fullName)
                 Case "NLFM"
-                    MergeUtils.FillField(thisField.FormData.Name, .fullName)
+                    MergeUtils.FillField(thisField.FormData.Name, .nameLFM)
                 Case "FMIL"
                     MergeUtils.FillField(thisField.FormData.Name, .nameFMIL)
                 Case "NLFI"
