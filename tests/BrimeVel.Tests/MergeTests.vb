@@ -356,6 +356,48 @@ Public Class MergeTests
         Assert.Equal({"A1=t:Ann Alpha", "A2=t:Bob Beta"}, Cells())
     End Sub
 
+    ''' <summary>A family merge's ranges: the plaintiffs, a parent of two children once, and the common children of any age.</summary>
+    <Theory>
+    <InlineData("ME", "Family Matters")>
+    <InlineData("SC", "Family Court")>
+    <InlineData("VT", "Family Law")>
+    Public Sub FamilyMerge_PlaintiffParentAndCommonChildRanges(state As String, aop As String)
+        Dim theCase As TLCase = NewCase(state, aop)
+        Dim parent As New Divorce.Common.Party With {.caseReference = theCase.index, .positionInCase = "Plaintiff", .firstName = "Ann", .lastName = "Alpha"}
+        parent.Save()
+        For Each dob As String In {"2015-03-04", "1995-03-04"}   ' a minor and an adult
+            Call New Divorce.Common.Child With {.caseReference = theCase.index, .flagSpecial = True, .CommonBirth = True, .mRef = parent.id, .firstName = "Kid", .lastName = dob.Substring(0, 4), .dob = dob}.Save()
+        Next
+        Dim target As String = Path.Combine(Folder, "out.docx")
+        Merge(theCase, Make(Path.Combine(Folder, "t.docx"), Block("Plaintiffs", "fullName") & Block("ParentPlaintiffs", "fullName") & Block("CommonChildren", "fullName")), target)
+        Assert.Equal("Name: Ann Alpha;|Name: Ann Alpha;|Name: Kid 2015;Name: Kid 1995;", DocText(target))
+    End Sub
+
+    ''' <summary>A family spreadsheet: the second parent cell (PPE2) holds the second parent, a child's cells its last-first-middle name and birth year.</summary>
+    <Theory>
+    <InlineData("ME", "Family Matters")>
+    <InlineData("SC", "Family Court")>
+    <InlineData("VT", "Family Law")>
+    Public Sub FamilySpreadsheet_ParentAndChildCells(state As String, aop As String)
+        Dim theCase As TLCase = NewCase(state, aop)
+        Dim parents = {"Ann", "Bea"}.Select(Function(n) New Divorce.Common.Party With {.caseReference = theCase.index, .positionInCase = "Plaintiff", .firstName = n, .lastName = "Alpha"}).ToList()
+        parents.ForEach(Sub(p) p.Save())
+        Call New Divorce.Common.Child With {.caseReference = theCase.index, .flagSpecial = True, .mRef = parents(0).id, .firstName = "Kid", .middleName = "Max", .lastName = "Cole", .dob = "2015-03-04"}.Save()
+        Call New Divorce.Common.Child With {.caseReference = theCase.index, .flagSpecial = True, .mRef = parents(0).id, .bfRef = parents(1).id, .firstName = "Lu", .lastName = "Cole", .dob = "2012-03-04"}.Save()
+        Merge(theCase, Workbook("PPE2_NAME_1", "CH1_NLFM_1", "CH1_DOBY_1"), Path.Combine(Folder, "out.xls"))
+        Assert.Equal({"A1=t:Bea Alpha", "A2=t:Cole, Kid Max", "A3=2015"}, Cells())
+    End Sub
+
+    <Fact>
+    Public Sub NHDomestic_MarriageLengthInWholeYears()
+        Dim theCase As TLCase = NewCase("NH", "Domestic Relations")
+        theCase.dateOfMarriage = Date.Today.AddMonths(-30).ToString("yyyy-MM-dd")
+        theCase.Save()
+        Dim target As String = Path.Combine(Folder, "out.docx")
+        Merge(theCase, Make(Path.Combine(Folder, "t.docx"), P(FT("MRLengthYears"))), target)
+        Assert.Equal("2", DocText(target))
+    End Sub
+
     ''' <summary>A macro workbook t.xls whose names stand for A1, A2, ... in turn.</summary>
     Private Function Workbook(ByVal ParamArray names As String()) As String
         Dim template As String = Path.Combine(Folder, "t.xls")
