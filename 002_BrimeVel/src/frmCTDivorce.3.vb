@@ -107,6 +107,9 @@ Partial Public Class frmCTDivorce
             optChildFemale.Checked = True
         ElseIf m_currentChild.gender = "1" Then
             optChildMale.Checked = True
+        Else
+            optChildFemale.Checked = False
+            optChildMale.Checked = False
         End If
         If IsDate(m_currentChild.dob) Then
             dtChildDOB.EditValue = m_currentChild.dob
