@@ -34,11 +34,14 @@ Partial Public Class frmVTDivorce
         Next
 
         ' Gender "0" is female and "1" is male, the same codes RefreshPartiesList uses. Any other
-        ' value leaves both option buttons as they were.
+        ' value clears both option buttons.
         If Me.m_currentChild.gender = "0" Then
             optChildFemale.Checked = True
         ElseIf Me.m_currentChild.gender = "1" Then
             optChildMale.Checked = True
+        Else
+            optChildFemale.Checked = False
+            optChildMale.Checked = False
         End If
 
         ' A stored date that IsDate rejects shows as an empty editor instead of failing the
