@@ -23,12 +23,14 @@ Partial Public Class frmMEDivorce
             End If
         Next
 
-        ' Gender codes are "0" for female and "1" for male. Any other value leaves both options as
-        ' they were.
+        ' Gender codes are "0" for female and "1" for male. Any other value clears both options.
         If m_currentChild.gender = "0" Then
             optChildFemale.Checked = True
         ElseIf m_currentChild.gender = "1" Then
             optChildMale.Checked = True
+        Else
+            optChildFemale.Checked = False
+            optChildMale.Checked = False
         End If
 
         ' A missing or unparseable date shows a blank editor instead of raising an error.
