@@ -93,11 +93,14 @@ Partial Public Class frmFLDivorce
             End If
         Next
 
-        ' Any code other than "0" or "1" leaves both gender options as they were.
+        ' Any code other than "0" or "1" clears both gender options.
         If m_currentChild.gender = "0" Then
             optChildFemale.Checked = True
         ElseIf m_currentChild.gender = "1" Then
             optChildMale.Checked = True
+        Else
+            optChildFemale.Checked = False
+            optChildMale.Checked = False
         End If
 
         If IsDate(m_currentChild.dob) Then
