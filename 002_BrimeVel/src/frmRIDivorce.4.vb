@@ -63,8 +63,7 @@ Partial Public Class frmRIDivorce
         End If
 
 
-        ' Gender is stored as "0" female, "1" male and "-1" when neither option is checked. The
-        ' Show methods test only "0" and "1", so for "-1" the options are left as they were.
+        ' Gender is stored as "0" female, "1" male and "-1" when neither option is checked.
         If optChildFemale.Checked = True Then
             m_currentChild.gender = "0"
         ElseIf optChildMale.Checked = True Then
@@ -296,6 +295,9 @@ Partial Public Class frmRIDivorce
             optChildFemale.Checked = True
         ElseIf m_currentChild.gender = "1" Then
             optChildMale.Checked = True
+        Else
+            optChildFemale.Checked = False
+            optChildMale.Checked = False
         End If
 
 
