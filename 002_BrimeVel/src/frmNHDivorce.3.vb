@@ -343,6 +343,9 @@ Partial Public Class frmNHDivorce
             optChildFemale.Checked = True
         ElseIf m_currentChild.gender = "1" Then
             optChildMale.Checked = True
+        Else
+            optChildFemale.Checked = False
+            optChildMale.Checked = False
         End If
 
         ' dob is stored as text. A value that IsDate rejects clears the date editor instead of
