@@ -380,9 +380,9 @@ Partial Public Class frmCTDivorce
         BindCaseFields()
         BindChildFields()
         BindPartyFields()
-        ShowCase()
         RefreshChildList()
         RefreshPartiesList()
+        ShowCase()
     End Sub
 
     Private Sub CaseWizard_CancelClick(sender As Object, e As CancelEventArgs) Handles CaseWizard.CancelClick
