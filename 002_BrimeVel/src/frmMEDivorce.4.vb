@@ -328,9 +328,9 @@ Partial Public Class frmMEDivorce
         BindChildFields()
         BindPartyFields()
 
-        ShowCase()
         RefreshChildList()
         RefreshPartiesList()
+        ShowCase()
     End Sub
 
     Private Sub CaseWizard_CancelClick(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles CaseWizard.CancelClick
