@@ -462,9 +462,9 @@ Partial Public Class frmSCDivorce
         BindChildFields()
         BindPartyFields()
 
-        ShowCase()
         RefreshChildList()
         RefreshPartiesList()
+        ShowCase()
     End Sub
 
     Private Sub CaseWizard_CancelClick(sender As Object, e As CancelEventArgs) Handles CaseWizard.CancelClick
