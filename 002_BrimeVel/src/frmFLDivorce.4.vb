@@ -395,9 +395,9 @@ Partial Public Class frmFLDivorce
         BindCaseFields()
         BindChildFields()
         BindPartyFields()
-        ShowCase()
         RefreshChildList()
         RefreshPartiesList()
+        ShowCase()
 
     End Sub
 
