@@ -378,6 +378,7 @@ Partial Public Class frmRIDivorce
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, _
                                     "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_plaintiff.custom5 = CStr(opposingCounsel.id)
                     If m_case.nmcPosition = "Plaintiff" Then m_case.ocReference = CStr(opposingCounsel.id)
