@@ -153,7 +153,7 @@ Partial Public Class frmRIProbate
                         partyAttorney.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
-
+                        Exit Sub
                     End Try
                     m_currentParty.aRef = partyAttorney.id
 
@@ -182,6 +182,7 @@ Partial Public Class frmRIProbate
                         partyAttorney.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_currentParty.aRef = partyAttorney.id
                 ElseIf dlgAttorney.optNone.Checked Then
