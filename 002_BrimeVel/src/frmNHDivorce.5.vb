@@ -192,12 +192,12 @@ Partial Public Class frmNHDivorce
                     counsel.fax = dlg.txtOtherFax.Text
                     counsel.client_id = m_defendant.id
                     counsel.case_id = m_case.index
-                    ' A failed save is only reported. The lines below still run and store whatever
-                    ' id counsel holds.
+                    ' A failed save is reported and the edit ends there.
                     Try
                         counsel.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     ' custom5 holds two kinds of key: a firm attorney's bbo number, or an
                     ' OpposingCounsel id for outside and pro se counsel. The lookup at the top
@@ -229,6 +229,7 @@ Partial Public Class frmNHDivorce
                         counsel.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_defendant.custom5 = counsel.id
                     If (m_case.nmcPosition = "Respondent") Then
@@ -377,6 +378,7 @@ Partial Public Class frmNHDivorce
                         counsel.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_plaintiff.custom5 = counsel.id
                     ' ocReference is only set when the plaintiff is the non-client party.
@@ -402,6 +404,7 @@ Partial Public Class frmNHDivorce
                         counsel.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_plaintiff.custom5 = counsel.id
                     If (m_case.nmcPosition = "Petitioner") Then
