@@ -141,6 +141,7 @@ Partial Public Class frmFLDivorce
                         opposingAttorney.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
 
                     ' custom5 is set from opposingAttorney.id even when Save raised, so it then
@@ -164,11 +165,11 @@ Partial Public Class frmFLDivorce
                     opposingAttorney.case_id = m_case.index
 
                     Try
-                        ' A failed save only shows a message. The party's custom5 is still updated
-                        ' below.
+                        ' A failed save shows a message and leaves the party's custom5 as it was.
                         opposingAttorney.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
 
                     m_currentParty.custom5 = opposingAttorney.id
