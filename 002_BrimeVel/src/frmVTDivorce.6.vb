@@ -147,10 +147,10 @@ Partial Public Class frmVTDivorce
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" + vbCrLf + vbCrLf + ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+                        Exit Sub
                     End Try
 
-                    ' custom5 takes the counsel id after the save attempt even when Save raised an
-                    ' error, because the catch only shows a message and falls through.
+                    ' custom5 takes the counsel id only after a successful save.
                     m_currentParty.custom5 = theOppCounsel.id
                 ElseIf dataDlg.optProSe.Checked Then
                     theOppCounsel.fullName = dataDlg.txtOtherName.Text
@@ -173,6 +173,7 @@ Partial Public Class frmVTDivorce
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" + vbCrLf + vbCrLf + ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+                        Exit Sub
                     End Try
 
                     m_currentParty.custom5 = theOppCounsel.id
