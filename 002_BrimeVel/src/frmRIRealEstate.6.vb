@@ -27,6 +27,7 @@ Partial Public Class frmRIRealEstate
         Else
             ' Set the column number that is to be sorted; default to ascending.
             myListViewSorter.SortColumn = e.Column
+            myListViewSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
