@@ -252,6 +252,7 @@ Partial Public Class frmSCDivorce
             ' Set the column number that is to be sorted; default 
             ' to ascending.
             childListViewSorter.SortColumn = e.Column
+            childListViewSorter.Order = SortOrder.Ascending
         End If
         ' Perform the sort with these new sort options.
         lstChildren.Sort()
