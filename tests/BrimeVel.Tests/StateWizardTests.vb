@@ -316,6 +316,71 @@ Public Class StateWizardTests
         End Using
     End Sub
 
+    ''' <summary>CT, ME and SC: a firm attorney chosen for a party on the client's side stays when the attorney
+    ''' dialog is reopened and cancelled, and moving a new party to the other side drops the case attorney.</summary>
+    <Theory>
+    <InlineData(GetType(frmCTDivorce))>
+    <InlineData(GetType(frmMEDivorce))>
+    <InlineData(GetType(frmSCDivorce))>
+    Public Sub FamilyCase_PartyAttorney_StaysOnCancel_AndIsDroppedOnTheOtherSide(ByVal wizardType As Type)
+        Call New BranoBexDB.Attorney With {.fullName = "Cy Park", .bboNum = "777"}.Save()
+        Dim index As Integer
+        Using w As Form = CType(Activator.CreateInstance(wizardType), Form)
+            Dim wizard As DevExpress.XtraWizard.WizardControl = Ctl(w, "CaseWizard")
+            w.Show()
+            Ctl(w, "txtCaseName").Text = "Doe v. Doe"
+            Ctl(w, "optCaseDefendant").Checked = True
+            Dim cmb As DevExpress.XtraEditors.ComboBoxEdit = Ctl(w, "cmbCaseAttorney")
+            cmb.SelectedItem = cmb.Properties.Items.Cast(Of Object).Single(Function(a) CType(a, BranoBexDB.Attorney).bboNum = "555")
+            wizard.SetNextPage()
+            Ctl(w, "optDefendant").Checked = True
+            WhenShown(Of dlgPartyAttorney)(Sub(d)
+                                               d.optMyAttorney.Checked = True
+                                               d.cmbMyAttorneys.SelectedItem = d.cmbMyAttorneys.Properties.Items.Cast(Of Object).Single(Function(a) CType(a, BranoBexDB.Attorney).bboNum = "777")
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+            Run(w, "EditAttorney")
+            WhenShown(Of dlgPartyAttorney)(Sub(d) d.btnCancel.PerformClick())
+            Run(w, "EditAttorney")
+            Assert.Equal({"777", "Cy Park"}, {CType(Priv(w, "m_currentParty"), Party).custom5, CStr(Ctl(w, "txtAttorney").Text)})
+            Ctl(w, "optPlaintiff").Checked = True
+            EnterName(w, "EditName", "Joe", "Doe")
+            Ctl(w, "btnSaveParty").PerformClick()
+            Click(wizard, wizard.FinishText)
+            index = CType(Priv(w, "m_case"), TLCase).index
+        End Using
+        Assert.Equal("Joe Doe Plaintiff ", Party.GetParties(index).Cast(Of Party).Select(Function(p) p.fullName & " " & p.positionInCase & " " & p.custom5).Single)
+    End Sub
+
+    ''' <summary>SC, CT, VT, ME and FL: a child entered after a girl, with no gender chosen, is not saved as a girl.</summary>
+    <Theory>
+    <InlineData(GetType(frmSCDivorce))>
+    <InlineData(GetType(frmCTDivorce))>
+    <InlineData(GetType(frmVTDivorce))>
+    <InlineData(GetType(frmMEDivorce))>
+    <InlineData(GetType(frmFLDivorce))>
+    Public Sub FamilyCase_AChildAfterAGirl_KeepsNoGender(ByVal wizardType As Type)
+        Dim index As Integer
+        Using w As Form = CType(Activator.CreateInstance(wizardType), Form)
+            Dim wizard As DevExpress.XtraWizard.WizardControl = Ctl(w, "CaseWizard")
+            w.Show()
+            Ctl(w, "txtCaseName").Text = "Doe v. Doe"
+            wizard.SetNextPage()
+            wizard.SelectedPage = Ctl(w, "WizardPageChildren")
+            EnterName(w, "EditChildName", "Ann", "Doe")
+            Ctl(w, "optChildFemale").Checked = True
+            Ctl(w, "btnSaveChild").PerformClick()
+            EnterName(w, "EditChildName", "Bo", "Doe")
+            Ctl(w, "btnSaveChild").PerformClick()
+            Click(wizard, wizard.FinishText)
+            index = CType(Priv(w, "m_case"), TLCase).index
+        End Using
+        Dim children As List(Of Child) = Child.GetChildren(index).Cast(Of Child).ToList
+        Assert.Equal({"Ann Doe", "Bo Doe"}, children.Select(Function(c) c.fullName))
+        Assert.Equal("0", children(0).gender)
+        Assert.NotEqual("0", children(1).gender)
+    End Sub
+
     ''' <summary>RI, NH and VT real estate: the property, deed and mortgage, then the parties by role.</summary>
     <Theory>
     <InlineData(GetType(frmRIRealEstate))>
@@ -358,6 +423,25 @@ Public Class StateWizardTests
             Assert.Equal(2, Ctl(w, "lstParties").Items.Count)
             DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i) DialogResult.Yes
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RIProbate_ResavingAFather_KeepsOneRecord()
+        Dim index As Integer
+        Using w As New frmRIProbate
+            w.Show()
+            w.txtCaseName.Text = "Estate of Ada Poe"
+            w.CaseWizard.SetNextPage()
+            w.CaseWizard.SetNextPage()
+            w.cmbPartyTypes.Properties.Items.Cast(Of DevExpress.XtraEditors.Controls.CheckedListBoxItem).Single(Function(i) i.Value = "Father").CheckState = CheckState.Checked
+            EnterName(w, "EditName", "Abe", "Poe")
+            w.btnSaveParty.PerformClick()
+            w.lstParties.Items(0).Selected = True
+            w.btnSaveParty.PerformClick()
+            Click(w.CaseWizard, w.CaseWizard.FinishText)
+            index = CType(Priv(w, "m_case"), TLCase).index
+        End Using
+        Assert.Equal("Abe Poe Father", Probate.Common.Person.GetPeople(index).Cast(Of Probate.Common.Person).Select(Function(p) p.fml & " " & p.pType).Single)
     End Sub
 
     <Fact>
