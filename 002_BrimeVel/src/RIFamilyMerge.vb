@@ -133,8 +133,8 @@ Module RIFamilyMerge
             DoField("MRLengthMonths", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), Date.Today))
             ' DateDiff with DateInterval.Month counts month boundaries crossed, not whole months:
             ' married on 31 January and run on 1 February gives 1. The years value is that count
-            ' divided by 12 as a Double, so 30 months gives 2.5.
-            DoField("MRLengthYears", (DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), Date.Today) / 12))
+            ' divided by 12 with integer division, so 30 months gives 2.
+            DoField("MRLengthYears", (DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), Date.Today) \ 12))
         End If
 
         DoField("MLAddress1", theCase.marriedAddress1)
@@ -517,7 +517,7 @@ Module RIFamilyMerge
 
         If IsDate(theCase.dateOfMarriage) Then
             FillCell("MRLengthMonths", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), Date.Today))
-            FillCell("MRLengthYears", (DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), Date.Today) / 12))
+            FillCell("MRLengthYears", (DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), Date.Today) \ 12))
         End If
 
         FillCell("MLAddress1", theCase.marriedAddress1)
