@@ -822,9 +822,8 @@ Module MADivorceMerge
             ' DateDiff by month counts calendar-month boundaries crossed, not full months. For
             ' example, 31 January to 1 February gives 1.
             FillCell("CaseMarriageLengthMonths", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), CDate(theCase.service_date)))
-            ' Years are months divided by 12 as a fraction. For example, 30 months gives 2.5, not
-            ' 2.
-            FillCell("CaseMarriageLengthYears", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), CDate(theCase.service_date)) / 12)
+            ' Years are months divided by 12 with integer division. For example, 30 months gives 2.
+            FillCell("CaseMarriageLengthYears", DateDiff(DateInterval.Month, CDate(theCase.dateOfMarriage), CDate(theCase.service_date)) \ 12)
         End If
 
         FillCell("CaseMarriedAddress1", theCase.marriedAddress1)
