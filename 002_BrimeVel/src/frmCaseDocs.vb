@@ -182,7 +182,7 @@ Public Class frmCaseDocs
             Else
                 fileExt = ".docx"
             End If
-            theTargetPath = theTargetPath.Replace(".doc", fileExt)
+            theTargetPath = System.IO.Path.ChangeExtension(theTargetPath, fileExt)
         End If
 
         ' Suffixes run from (2) to (100). Counting the unnumbered name, 100 names are tried before
@@ -198,7 +198,7 @@ Public Class frmCaseDocs
             theTargetPath = System.IO.Path.Combine(Me.m_currentFolder, theDoc.documentFileName & String.Format(" ({0}-{1}-{2}) ({3})", Date.Today.Month, Date.Today.Day, Date.Today.Year, counter) & "." & theDoc.fileType)
             If theTargetPath.EndsWith(".doc") Then
                 ' replace with docx/docm
-                theTargetPath = theTargetPath.Replace(".doc", fileExt)
+                theTargetPath = System.IO.Path.ChangeExtension(theTargetPath, fileExt)
 
             End If
             counter = counter + 1
