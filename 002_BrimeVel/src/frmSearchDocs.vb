@@ -154,10 +154,10 @@ Public Class frmSearchDocs
                     Else
                         fileExtension = ".docx"
                     End If
-                    CasePath = CasePath.Replace(".doc", fileExtension)
+                    CasePath = IO.Path.ChangeExtension(CasePath, fileExtension)
                 ElseIf CasePath.EndsWith(".xls") Then 'Calculators created from the calculator templates will always be xlsm
                     fileExtension = ".xlsm"
-                    CasePath = CasePath.Replace(".xls", fileExtension)
+                    CasePath = IO.Path.ChangeExtension(CasePath, fileExtension)
                 End If
                 ' Suffixes start at (2), for example "Petition (M-D-YYYY) (2).docx". They run up
                 ' to (100) before giving up.
