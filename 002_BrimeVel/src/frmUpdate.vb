@@ -171,9 +171,10 @@ Friend Class frmUpdate
     Private Sub lnkViewUpdated_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lnkViewUpdated.Click
         If myNewFiles.Count > 0 Then
             'We are supposed to show the files we just updated
-            Dim frm As New frmUpdated()
-            frm.Tag = myNewFiles
-            frm.ShowDialog(Me)
+            Using frm As New frmUpdated()
+                frm.Tag = myNewFiles
+                frm.ShowDialog(Me)
+            End Using
         Else
             'We should only show the complete history of all updates
             Dim appHistoryPath As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, My.Settings.UpdateHistoryFileName)
