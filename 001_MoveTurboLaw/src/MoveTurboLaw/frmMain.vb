@@ -14,8 +14,9 @@ Public Class frmMain
     ''' </summary>
     Private Sub frmMain_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.F1 Then
-            Dim aboutForm As New frmAbout
-            aboutForm.ShowDialog()
+            Using aboutForm As New frmAbout
+                aboutForm.ShowDialog()
+            End Using
         End If
     End Sub
 
