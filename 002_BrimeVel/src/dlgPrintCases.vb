@@ -115,8 +115,10 @@ Public Class dlgPrintCases
             End If
             ' If no Include option is selected, the preview is built from an empty list.
             myReport = Me.PrepareCasesReport(arrCases)
-            printPreviewDialog.MyPrintControl.PrintingSystem = myReport.PrintingSystem
-            printPreviewDialog.ShowDialog()
+            Using myReport
+                printPreviewDialog.MyPrintControl.PrintingSystem = myReport.PrintingSystem
+                printPreviewDialog.ShowDialog()
+            End Using
         End Using
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
