@@ -130,7 +130,7 @@ Partial Class frmNav
                                         ' file is found; if it is missing the user is told so.
                                         ' The installer is expected in the current user's
                                         ' application data folder.
-                                        Dim updFile As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "turbolaw_update.exe")
+                                        Dim updFile As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "branobex_update.exe")
                                         If My.Computer.FileSystem.FileExists(updFile) Then
                                             My.Settings.UpdateWaiting = False
                                             My.Settings.Save()
