@@ -388,9 +388,11 @@ Public Class MergeTests
         Assert.Equal({"A1=t:Bea Alpha", "A2=t:Cole, Kid Max", "A3=2015"}, Cells())
     End Sub
 
-    <Fact>
-    Public Sub NHDomestic_MarriageLengthInWholeYears()
-        Dim theCase As TLCase = NewCase("NH", "Domestic Relations")
+    <Theory>
+    <InlineData("NH", "Domestic Relations")>
+    <InlineData("RI", "Family Law")>
+    Public Sub NHDomestic_MarriageLengthInWholeYears(state As String, aop As String)
+        Dim theCase As TLCase = NewCase(state, aop)
         theCase.dateOfMarriage = Date.Today.AddMonths(-30).ToString("yyyy-MM-dd")
         theCase.Save()
         Dim target As String = Path.Combine(Folder, "out.docx")
