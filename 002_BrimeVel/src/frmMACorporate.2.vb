@@ -98,9 +98,10 @@ Partial Public Class frmMACorporate
 						Catch ex As Exception
 							XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine &
 												"Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+							e.Cancel = True
+							Exit Sub
 						End Try
-						' The folder is created only when the case has a nonzero index. That holds
-						' even if SaveCase threw and its error was shown.
+						' The folder is created only when the case has a nonzero index.
 						If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
 							CreateDefaultCaseFolder()
 						End If
