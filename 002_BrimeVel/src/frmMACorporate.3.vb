@@ -231,11 +231,12 @@ Partial Public Class frmMACorporate
             ElseIf result = Windows.Forms.DialogResult.Yes Then
                 ' user chooses to save the case
                 Try
-                    ' A failed save is reported but does not stop the close. The folder step below
-                    ' still runs if the case has an index.
+                    ' A failed save is reported and keeps the wizard open.
                     SaveCase()
                 Catch ex As Exception
                     XtraMessageBox.Show("There was a problem saving your case:" + ControlChars.NewLine + ControlChars.NewLine + ex.Message + ControlChars.NewLine + ControlChars.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
 
                 ' The default folder path is built from the case index, so a zero index means the
@@ -424,11 +425,12 @@ Partial Public Class frmMACorporate
 
                     Try
                         ' This is where a new case is first stored and given the index that
-                        ' parties and the default folder rely on. A failed save is shown, but the
-                        ' page still advances.
+                        ' parties and the default folder rely on. A failed save is shown, and the
+                        ' page does not advance.
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" + ControlChars.NewLine + ControlChars.NewLine + ex.Message + ControlChars.NewLine + ControlChars.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 Case "WizardPageCorporation"
