@@ -218,6 +218,7 @@ Public Class frmMACriminal
                 DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & _
                         errx.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", _
                         "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                e.Cancel = True
             End Try
         End If
     End Sub
@@ -278,6 +279,7 @@ Public Class frmMACriminal
                     DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & _
                                         errx.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", _
                                         "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
                 End Try
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
@@ -612,6 +614,7 @@ Public Class frmMACriminal
         Catch attSaveError As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & _
                             attSaveError.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return Criminal.MA.Attorney.GetAttorney(thePerson.aRef).nameFML
         End Try
         thePerson.aRef = CStr(att.id)
         Return att.nameFML
