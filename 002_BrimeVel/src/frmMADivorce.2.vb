@@ -81,14 +81,16 @@ Partial Public Class frmMADivorce
                     m_cancelClicked = True
                     Exit Sub
                 End If
-                ' Yes keeps the case. The form still closes when the save throws; the user is only
-                ' told it may be incomplete.
+                ' Yes keeps the case. When the save throws, the user is told and the form stays
+                ' open.
                 If result = System.Windows.Forms.DialogResult.Yes Then
                     'the temporary record must be saved
                     Try
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & ControlChars.NewLine & ControlChars.NewLine & ex.Message & ControlChars.NewLine & ControlChars.NewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
                     ' The default folder is made only when the case has a nonzero index, meaning
                     ' it got a record. A failed save that left the index at zero creates no
