@@ -299,6 +299,8 @@ Partial Public Class frmMADivorce
                     SaveCase()
                 Catch exQ As Exception
                     DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" + vbNewLine + vbNewLine + exQ.Message + vbNewLine + vbNewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
                 ' Index 0 means the case row was never saved, so no folder is created for it.
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
@@ -412,12 +414,12 @@ Partial Public Class frmMADivorce
                     ' This runs on every forward move from the case page, so the creation date
                     ' becomes today each time for a new case.
                     If Me.Tag Is Nothing Then m_case.cCreationDate = Date.Today.ToShortDateString
-                    ' Save failures are reported but the page change is not cancelled, so the user
-                    ' moves on with a possibly unsaved case.
+                    ' Save failures are reported and cancel the page change.
                     Try
                         m_case.Save()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" + vbNewLine + vbNewLine + ex.Message + vbNewLine + vbNewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
                 ' SavePlaintiff and SaveDefendant run first so custom5 is current. ocReference
                 ' takes the attorney of the party who is not the client. A Defendant client takes
