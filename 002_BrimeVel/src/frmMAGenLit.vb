@@ -122,6 +122,8 @@ Public Class frmMAGenLit
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & _
                                             errx.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", _
                                             "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
 
                     ' An index of 0 is taken to mean the case never got an ID, so no folder is
@@ -479,6 +481,8 @@ Public Class frmMAGenLit
                                         errx.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", _
                                         "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+                    e.Cancel = True
+                    Exit Sub
                 End Try
 
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
@@ -668,6 +672,7 @@ Public Class frmMAGenLit
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & _
                                 errx.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", _
                                 "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
             End Select
         End If
@@ -829,9 +834,9 @@ Public Class frmMAGenLit
                             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & _
                                             attSaveError.Message, "Error Saving Attorney", MessageBoxButtons.OK, _
                                             MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
-                        ' This reads att.id after Save, so the party points to whatever id the
-                        ' save left on the attorney object.
+                        ' This runs only after Save succeeded, so the party points to the saved id.
                         m_currentParty.aReference = CStr(att.id)
                     Else
                         att = New BranoBexDB.GenLit.MA.Attorney
@@ -858,6 +863,7 @@ Public Class frmMAGenLit
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & _
                                         attSaveError.Message, "Error Saving Attorney", MessageBoxButtons.OK, _
                                         MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_currentParty.aReference = CStr(att.id)
                 ElseIf dlg.optProSe.Checked Then
@@ -881,6 +887,7 @@ Public Class frmMAGenLit
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & _
                                         attSaveError.Message, "Error Saving Attorney", MessageBoxButtons.OK, _
                                         MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_currentParty.aReference = CStr(att.id)
                 ElseIf dlg.optNone.Checked Then
