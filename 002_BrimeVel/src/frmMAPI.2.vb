@@ -111,11 +111,12 @@ Partial Public Class frmMAPI
                 ElseIf result = System.Windows.Forms.DialogResult.Yes Then
                     'save everything and exit
                     Try
-                        ' A save failure is reported, but e.Cancel is not set, so the form still
-                        ' closes after the message.
+                        ' A save failure is reported, and e.Cancel keeps the form open.
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
 
                     ' The default folder is created only when the case has an index, so no folder
