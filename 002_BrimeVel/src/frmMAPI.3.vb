@@ -394,6 +394,8 @@ Partial Public Class frmMAPI
                     DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf &
                                               "Your case may not have been fully saved.",
                                               "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
                 'Only save a default case if we're saving the case
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
