@@ -203,8 +203,7 @@ Partial Class frmMAPI
                     End If
 
                     ' The case is saved on every forward move from this page, including after
-                    ' coming back to it. A failed save is reported but does not cancel the page
-                    ' change.
+                    ' coming back to it. A failed save is reported and cancels the page change.
                     Try
                         m_case.Save()
                     Catch ex As Exception
@@ -214,6 +213,7 @@ Partial Class frmMAPI
                                             "Error Saving Case",
                                             MessageBoxButtons.OK,
                                             MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
             End Select
@@ -399,9 +399,10 @@ Partial Class frmMAPI
                                             "Error Saving Attorney",
                                             MessageBoxButtons.OK,
                                             MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
 
-                        ' aReference is set from id even when Save threw above.
+                        ' aReference is set from id only when Save succeeded above.
                         m_currentParty.aReference = CStr(currentAttorney.id)
                     Else
                         ' Choosing "my attorney" without a selection clears the party's attorney,
@@ -435,6 +436,7 @@ Partial Class frmMAPI
                                             "Error Saving Attorney",
                                             MessageBoxButtons.OK,
                                             MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_currentParty.aReference = CStr(currentAttorney.id)
 
@@ -465,6 +467,7 @@ Partial Class frmMAPI
                                             "Error Saving Attorney",
                                             MessageBoxButtons.OK,
                                             MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
 
                     m_currentParty.aReference = CStr(currentAttorney.id)
