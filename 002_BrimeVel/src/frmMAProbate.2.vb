@@ -113,8 +113,7 @@ Partial Public Class frmMAProbate
                 ElseIf returnValue = DialogResult.Yes Then
                     'save data entered
                     Try
-                        ' A failed save is reported but does not stop the close, and the folder
-                        ' step below still runs.
+                        ' A failed save is reported and keeps the wizard open.
                         Me.SaveCase()
                     Catch ex As Exception
                         'report error to user
@@ -122,6 +121,8 @@ Partial Public Class frmMAProbate
                                             ex.Message & vbNewLine & vbNewLine & _
                                             "Your case may not have been fully saved.", "Error Saving Case", _
                                             MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
                     'create a care dir for it
                     If Me.optDefaultCaseFolder.Checked And Me.m_case.index <> 0 Then
