@@ -169,6 +169,8 @@ Partial Public Class frmMAProbate
                     SaveCase()
                 Catch ex As Exception
                     XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Return
                 End Try
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
@@ -308,6 +310,7 @@ Partial Public Class frmMAProbate
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
             End Select
         End If
