@@ -126,6 +126,7 @@ Partial Public Class frmMAProbate
                             attorney.Save()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
                         m_currentParty.aRef = attorney.id
                     Else
@@ -155,6 +156,7 @@ Partial Public Class frmMAProbate
                         attorney.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_currentParty.aRef = attorney.id
 
@@ -180,6 +182,7 @@ Partial Public Class frmMAProbate
                         attorney.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
                     m_currentParty.aRef = attorney.id
 
