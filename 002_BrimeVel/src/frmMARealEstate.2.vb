@@ -101,6 +101,8 @@ Partial Public Class frmMARealEstate
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
                     ' A case index of 0 skips folder creation, so a case without an index gets no
                     ' default folder.
