@@ -46,10 +46,11 @@ Partial Public Class frmMARealEstate
                     SaveCase()
                 Catch ex As Exception
                     XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
 
-                ' An index of 0 means the case has no saved number, so no folder is created. A
-                ' failed SaveCase above is only reported, and the folder check still runs.
+                ' An index of 0 means the case has no saved number, so no folder is created.
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
                 End If
@@ -194,11 +195,12 @@ Partial Public Class frmMARealEstate
 
                     Try
                         ' This runs on every forward move off the case page, so going back and
-                        ' forward again saves the case again. A failed save is only reported; the
-                        ' page change still goes ahead.
+                        ' forward again saves the case again. A failed save is reported and cancels
+                        ' the page change.
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
                 Case "WizardPageProperty"
                     ' Each save has its own Try, so a failure in one still lets the later ones
@@ -498,10 +500,10 @@ Partial Public Class frmMARealEstate
                             partyAttorney.Save()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
 
-                        ' aReference takes partyAttorney.id whatever Save did. If Save threw, this
-                        ' is the id the object held before the call.
+                        ' aReference takes partyAttorney.id only after Save succeeded.
                         m_currentParty.aReference = CStr(partyAttorney.id)
                     Else
                         ' No valid attorney in the combo is treated like None: the reference is
@@ -533,6 +535,7 @@ Partial Public Class frmMARealEstate
                         partyAttorney.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
 
                     m_currentParty.aReference = CStr(partyAttorney.id)
@@ -561,6 +564,7 @@ Partial Public Class frmMARealEstate
                         partyAttorney.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbNewLine & vbNewLine & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
 
                     m_currentParty.aReference = CStr(partyAttorney.id)
