@@ -118,9 +118,11 @@ Partial Public Class frmMAWorkersComp
                     Try
                         Me.SaveCase()
                     Catch ex As Exception
-                        ' The form still closes after a failed save, since e.Cancel is not set.
+                        ' A failed save keeps the form open.
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf &
                                             ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
 
                     ' VB's And evaluates both sides. No default folder is made while the case
