@@ -214,6 +214,8 @@ Partial Public Class frmMAWorkersComp
 
                 Catch ex As Exception
                     XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Return
                 End Try
 
                 ' Create a default case folder, if requested and possible.
@@ -516,6 +518,7 @@ Partial Public Class frmMAWorkersComp
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 ' Each party is saved in its own Try, so a failure in one shows a message and the
