@@ -495,4 +495,50 @@ Public Class MAWizardTests
         Next
     End Sub
 
+    ''' <summary>Makes every save of a case row fail (as a full disk does), or lets them through again.</summary>
+    Private Sub FailCaseSaves(ByVal fail As Boolean)
+        Using conn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(m_folder, "branobex.mdb")),
+              cmd As New Mono.Data.Sqlite.SqliteCommand(If(fail, "CREATE TRIGGER failcase BEFORE INSERT ON CaseInfo BEGIN SELECT RAISE(ABORT, 'disk full'); END", "DROP TRIGGER failcase"), conn)
+            conn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewCase_FailedCaseSave_KeepsTheCasePageAndTheWizardOpen()
+        Dim errors As Integer
+        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(text, caption, buttons, icon)
+                                                             If caption = "Error Saving Case" Then errors += 1
+                                                             Return DialogResult.OK
+                                                         End Function
+        Using tmr As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     Dim d As dlgConfirmExit = Application.OpenForms.OfType(Of dlgConfirmExit).FirstOrDefault(Function(x) x.Visible)
+                                     If d IsNot Nothing Then d.btnSaveAndExit.PerformClick()
+                                 End Sub
+            tmr.Start()
+            For Each t As Type In {GetType(frmMADivorce), GetType(frmMAProbate), GetType(frmMARealEstate), GetType(frmMAWorkersComp), GetType(frmMAGenLit), GetType(frmMAPI), GetType(frmMACorporate)}
+                Using w As Form = CType(Activator.CreateInstance(t), Form)
+                    w.Show()
+                    Dim wizard As DevExpress.XtraWizard.WizardControl = CType(Ctl(w, "CaseWizard"), DevExpress.XtraWizard.WizardControl)
+                    CType(Ctl(w, "txtCaseName"), Control).Text = t.Name
+                    If TypeOf w Is frmMAWorkersComp Then CType(w, frmMAWorkersComp).optEmployee.Checked = True
+                    FailCaseSaves(True)
+                    wizard.SetNextPage()   ' the case is not saved: the wizard keeps its case page
+                    Assert.Equal(0, wizard.SelectedPageIndex)
+                    FailCaseSaves(False)
+                    wizard.SetNextPage()
+                    FailCaseSaves(True)
+                    ClickWizardButton(wizard, wizard.CancelText)   ' Save and Exit fails: the wizard stays open
+                    Assert.True(w.Visible, t.Name)
+                    FailCaseSaves(False)
+                    ClickWizardButton(wizard, wizard.CancelText)
+                    Assert.True(w.IsDisposed, t.Name)
+                End Using
+            Next
+        End Using
+        Assert.Equal(14, errors)
+        Assert.Equal(7, TLCase.GetCases(True, "").Count)
+    End Sub
+
 End Class
