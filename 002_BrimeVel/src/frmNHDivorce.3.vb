@@ -382,10 +382,10 @@ Partial Public Class frmNHDivorce
             Dim o As New OpposingCounsel
             o = OpposingCounsel.GetOpposingCounsel(m_defendant.custom5)
 
-            ' If the party's attorney reference does not resolve (id 0), the case's opposing
-            ' counsel reference is tried. When that one resolves, it becomes the party's custom5
+            ' If the party's attorney reference does not resolve (id 0) and the client is the
+            ' petitioner, the case's opposing counsel reference is tried. When that one resolves, it becomes the party's custom5
             ' in memory and is saved with the party's next save.
-            If o.id = 0 And m_case.ocReference.Length > 0 Then
+            If o.id = 0 And m_case.clientPosition = "Petitioner" And m_case.ocReference.Length > 0 Then
                 o = OpposingCounsel.GetOpposingCounsel(m_case.ocReference)
                 If o.id <> 0 Then
                     m_defendant.custom5 = m_case.ocReference
@@ -420,8 +420,8 @@ Partial Public Class frmNHDivorce
             Dim o As New OpposingCounsel
             o = OpposingCounsel.GetOpposingCounsel(m_plaintiff.custom5)
 
-            ' Same fallback as for the respondent.
-            If o.id = 0 And m_case.ocReference.Length > 0 Then
+            ' Same fallback as for the respondent, when the client is the respondent.
+            If o.id = 0 And m_case.clientPosition = "Respondent" And m_case.ocReference.Length > 0 Then
                 o = OpposingCounsel.GetOpposingCounsel(m_case.ocReference)
                 If o.id <> 0 Then
                     m_plaintiff.custom5 = m_case.ocReference
