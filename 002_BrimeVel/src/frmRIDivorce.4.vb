@@ -353,9 +353,9 @@ Partial Public Class frmRIDivorce
             Dim ocA As New OpposingCounsel()
             ocA = OpposingCounsel.GetOpposingCounsel(m_defendant.custom5)
 
-            ' Same fallback as for the plaintiff. When neither lookup finds counsel, the name
+            ' Same fallback as for the plaintiff, when the client is the plaintiff. When neither lookup finds counsel, the name
             ' shown is whatever fullName the empty OpposingCounsel holds.
-            If ocA.id = 0 And m_case.ocReference.Length > 0 Then
+            If ocA.id = 0 And m_case.clientPosition = "Plaintiff" And m_case.ocReference.Length > 0 Then
                 ' try to repair a break of the opposing counsel
                 ocA = OpposingCounsel.GetOpposingCounsel(m_case.ocReference)
                 If ocA.id <> 0 Then
@@ -394,9 +394,9 @@ Partial Public Class frmRIDivorce
             ocA = OpposingCounsel.GetOpposingCounsel(m_plaintiff.custom5)
 
             ' The party's custom5 matched neither a firm attorney nor opposing counsel (id 0), so
-            ' the case's ocReference is tried instead. When that is found, custom5 is changed only
+            ' the case's ocReference is tried instead when the client is the defendant. When that is found, custom5 is changed only
             ' in memory and reaches the database on the next SavePlaintiff.
-            If ocA.id = 0 And m_case.ocReference.Length > 0 Then
+            If ocA.id = 0 And m_case.clientPosition = "Defendant" And m_case.ocReference.Length > 0 Then
                 ' try to repair a break of the opposing counsel
                 ocA = OpposingCounsel.GetOpposingCounsel(m_case.ocReference)
                 If ocA.id <> 0 Then
