@@ -57,6 +57,7 @@ Partial Public Class frmNHRealEstate
 
         ' now, iterate through the checked and unchecked items in the party type
         ' listbox to add or remove checked and unchecked items
+        Dim partyDeleted As Boolean = False
         If lngTest = 0 Then
 
             Dim liPartyType As CheckedListBoxItem
@@ -99,6 +100,7 @@ Partial Public Class frmNHRealEstate
                         ' if not checked then delete
                         Try
                             m_currentParty.Delete()
+                            partyDeleted = True
                         Catch ex As Exception
 
                             XtraMessageBox.Show("There was a problem updating the party: " & vbCrLf & vbCrLf &
@@ -142,7 +144,7 @@ Partial Public Class frmNHRealEstate
         End If
 
 
-        If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) Then
+        If Not partyDeleted AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) Then
             Dim a As Common.Attorney
             a = Common.Attorney.GetAttorney(m_currentParty.aReference)
             a.case_id = m_case.index
