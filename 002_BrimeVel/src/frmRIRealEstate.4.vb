@@ -56,6 +56,7 @@ Partial Public Class frmRIRealEstate
         ' here, so the save always goes on afterwards.
         DoConflictCheck(m_currentParty.ssn, m_currentParty.fml, m_case.index)
 
+        Dim partyDeleted As Boolean = False
         If m_currentParty.id = 0 Then  'Save new party
             ' A new party becomes one record per checked role, reusing the same object with reType
             ' changed each time. A failure exits at once, so roles saved before it stay saved.
@@ -87,6 +88,7 @@ Partial Public Class frmRIRealEstate
                     Else
                         Try
                             m_currentParty.Delete()
+                            partyDeleted = True
                         Catch exp As Exception
                             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem updating the party: " & vbNewLine & vbNewLine & exp.Message, "Error Updating Party", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Sub
@@ -125,7 +127,7 @@ Partial Public Class frmRIRealEstate
         End If
 
         'Save the attorney record for this party if they are not in my firm
-        If Not Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) Then
+        If Not partyDeleted AndAlso Not Attorney.IsAttorneyInMyFirm(m_currentParty.aReference) Then
             Dim tempAttorney = Common.Attorney.GetAttorney(m_currentParty.aReference)
             tempAttorney.case_id = m_case.index
             tempAttorney.client_id = m_currentParty.id
