@@ -180,6 +180,7 @@ Partial Public Class frmRIProbate
         ' An id of 0 marks a party not yet in the database. One record is written per checked
         ' role, each time with that role's pType. For example, two checked roles give two
         ' SaveAsNew calls.
+        Dim partyDeleted As Boolean = False
         If m_currentParty.id = 0 Then
             For Each itm As DevExpress.XtraEditors.Controls.CheckedListBoxItem In cmbPartyTypes.Properties.Items
                 If itm.CheckState = CheckState.Checked Then
@@ -215,6 +216,7 @@ Partial Public Class frmRIProbate
                         'try to delete this party
                         Try
                             m_currentParty.Delete()
+                            partyDeleted = True
                         Catch ex As Exception
                             DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem updating the party: " & vbNewLine & vbNewLine & ex.Message, "Error Updating Party", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Sub
@@ -259,7 +261,7 @@ Partial Public Class frmRIProbate
         End If
         ' This also runs for a new party, so it uses whatever id m_currentParty holds after the
         ' saves above.
-        If Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.aRef) Then
+        If Not partyDeleted AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.aRef) Then
             Dim thisAtt = BranoBexDB.Probate.Common.Attorney.GetAttorney(m_currentParty.aRef)
             thisAtt.case_id = m_case.index
             thisAtt.client_id = m_currentParty.id
