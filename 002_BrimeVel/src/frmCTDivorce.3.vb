@@ -465,6 +465,8 @@ Partial Public Class frmCTDivorce
                                                        ex.Message & ControlChars.NewLine & _
                                                        ControlChars.NewLine & "Your case may not have been fully saved.", _
                                                        "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
 
         If optDefaultCaseFolder.Checked And (m_case.index <> 0) Then
