@@ -401,10 +401,12 @@ Partial Public Class frmMEDivorce
         End If
 
         Try
-            ' A save error is reported but does not stop the wizard from finishing.
+            ' A save error is reported and cancels Finish, so the wizard stays open.
             SaveCase()
         Catch ex As Exception
             XtraMessageBox.Show("There was a problem saving your case:" & ControlChars.CrLf & ControlChars.CrLf & ex.Message & ControlChars.CrLf & ControlChars.CrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
 
 
