@@ -322,8 +322,8 @@ Partial Public Class frmNHDivorce
     End Sub
 
     ''' <summary>
-    ''' Finish saves any pending child edits, then saves the case. A failed case save is reported,
-    ''' but the wizard still finishes.
+    ''' Finish saves any pending child edits, then saves the case. A failed case save is reported
+    ''' and cancels Finish.
     ''' </summary>
     Private Sub CaseWizard_FinishClick(ByVal sender As System.Object, ByVal e As CancelEventArgs) Handles CaseWizard.FinishClick
 
@@ -356,6 +356,8 @@ Partial Public Class frmNHDivorce
         Catch ex As Exception
             'nothing can be done at this point!
             XtraMessageBox.Show("There was a problem saving your case:" + ControlChars.NewLine + ControlChars.NewLine + ex.Message + ControlChars.NewLine + ControlChars.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Return
         End Try
 
         'create the default case folder if selected and granted an index
