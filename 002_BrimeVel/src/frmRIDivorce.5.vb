@@ -153,9 +153,10 @@ Partial Public Class frmRIDivorce
         Try
             m_case.Save()
         Catch ex As Exception
-            ' A failed save is reported but does not cancel Finish. The folder check below still
-            ' runs.
+            ' A failed save is reported and cancels Finish, so the folder check below is skipped.
             XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
 
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
