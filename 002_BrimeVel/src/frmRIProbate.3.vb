@@ -283,6 +283,8 @@ Partial Public Class frmRIProbate
             SaveCase()
         Catch ex As Exception
             XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
         If optDefaultCaseFolder.Checked And Not m_case.index = Nothing Then
             'create a default folder for the case
