@@ -77,9 +77,11 @@ Partial Public Class frmRIRealEstate
             SaveCase()
         Catch ex As System.Exception
             XtraMessageBox.Show(("There was a problem saving your case:" + vbCrLf & vbCrLf) & ex.Message + vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
-        ' A save error is only reported, and the folder step and close still follow. The folder is
-        ' skipped while m_case.index is 0.
+        ' A save error cancels Finish above, so the folder step and close follow only a
+        ' successful save. The folder is skipped while m_case.index is 0.
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
         m_cancelClicked = True
     End Sub
