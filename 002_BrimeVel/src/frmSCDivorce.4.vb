@@ -543,14 +543,15 @@ Partial Public Class frmSCDivorce
             SaveCase()
         Catch ex As Exception
             XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
 
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
             CreateDefaultCaseFolder()
         End If
 
-        ' The flag is set even if the case save failed, so the wizard still closes after the
-        ' warning.
+        ' The flag is set only after the case saved; a failed save keeps the wizard open.
         m_cancelClicked = True
 
     End Sub
