@@ -448,6 +448,8 @@ Partial Public Class frmVTDivorce
             XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine _
                                      & ex.Message & vbNewLine & vbNewLine _
                                      & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
 
         End Try
 
