@@ -82,6 +82,8 @@ Partial Public Class frmVTRealEstate
 			SaveCase()
 		Catch ex As Exception
 			XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+			e.Cancel = True
+			Return
 		End Try
 
 		'Then create the default case folder (if applicable)
@@ -89,7 +91,7 @@ Partial Public Class frmVTRealEstate
 			CreateDefaultCaseFolder()
 		End If
 
-		' Finish sets the same flag as a confirmed Cancel, even when SaveCase failed.
+		' Finish sets the same flag as a confirmed Cancel, once SaveCase succeeded.
 		m_cancelClicked = True
 	End Sub
 	''' <summary>
