@@ -99,8 +99,10 @@ Partial Public Class frmCTDivorce
                                          & ex.Message & vbNewLine _
                                          & vbNewLine _
                                          & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
-                    ' The close continues even when SaveCase throws. The default folder is made
+                    ' A failed save keeps the wizard open. The default folder is made
                     ' only when the case has a nonzero index.
                     If (optDefaultCaseFolder.Checked = True) And (m_case.index <> 0) Then
                         CreateDefaultCaseFolder()
