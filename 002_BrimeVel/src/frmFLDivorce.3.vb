@@ -96,8 +96,10 @@ Partial Public Class frmFLDivorce
                         Me.SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
-                    ' Runs even if saving threw; a nonzero index is taken to mean the case has a
+                    ' Runs only after a successful save; a nonzero index is taken to mean the case has a
                     ' stored record to build the default folder for.
                     If Me.optDefaultCaseFolder.Checked And Me.m_case.index <> 0 Then
                         Me.CreateDefaultCaseFolder()
