@@ -118,9 +118,11 @@ Partial Public Class frmMEDivorce
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & _
                                             "Your case may not have been fully saved.", _
                                             "Error Saving Case", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
 
-                    ' Runs even when SaveCase threw. The nonzero index check stops a folder being
+                    ' Runs only when SaveCase did not throw. The nonzero index check stops a folder being
                     ' made for a case that never got a record, and it only applies when the
                     ' default folder option is chosen.
                     If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
