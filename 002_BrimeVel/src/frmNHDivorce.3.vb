@@ -92,15 +92,17 @@ Partial Public Class frmNHDivorce
                     Exit Sub
                 ElseIf dr = Windows.Forms.DialogResult.Yes Then
                     Try
-                        ' SaveCase does not catch its own database errors. They land here, and the
-                        ' close still goes ahead.
+                        ' SaveCase does not catch its own database errors. They land here and
+                        ' cancel the close.
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
 
                     ' The folder is made only for a case with a non-zero index. It is attempted
-                    ' after the save above, whether or not that save succeeded.
+                    ' only after the save above succeeded.
                     If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                         CreateDefaultCaseFolder()
                     End If
