@@ -112,12 +112,13 @@ Partial Public Class frmNHRealEstate
                     m_cancelClicked = True
                     Exit Sub
                 ElseIf dlgResult = Windows.Forms.DialogResult.Yes Then
-                    ' A save failure is reported but does not stop the close, so the case may be
-                    ' left partly saved.
+                    ' A save failure is reported and keeps the wizard open.
                     Try
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
 
                     ' The default folder is created only when that option is chosen and the case
