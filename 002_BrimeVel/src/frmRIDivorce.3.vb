@@ -97,11 +97,13 @@ Partial Public Class frmRIDivorce
                 ElseIf result = Windows.Forms.DialogResult.Yes Then
                     'keep things.
                     Try
-                        ' A failed save is only reported. It does not cancel the close, and the
-                        ' folder step below still runs.
+                        ' A failed save is reported and cancels the close, so the folder step
+                        ' below is skipped.
                         SaveCase()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
                     ' The default folder is created only when the default option is checked and
                     ' the case index is non-zero. A case whose index is still 0 gets no folder.
