@@ -87,8 +87,10 @@ Partial Public Class frmRIProbate
                         SaveCase()
                     Catch ex As Exception
                         DevExpress.XtraEditors.XtraMessageBox.Show("There was a problem saving your case:" & ControlChars.NewLine & ControlChars.NewLine & ex.Message & ControlChars.NewLine & ControlChars.NewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
-                    ' Runs even if SaveCase threw. A nonzero index is taken to mean the case
+                    ' Runs only if SaveCase did not throw. A nonzero index is taken to mean the case
                     ' reached the database, so the folder is only created for a saved case.
                     If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
                         CreateDefaultCaseFolder()
