@@ -93,11 +93,13 @@ Partial Public Class frmRIRealEstate
                     m_cancelClicked = True
                 ElseIf result = DialogResult.Yes Then
                     Try
-                        ' A failed save is reported but does not cancel the close. The folder step
-                        ' below still runs if the case has an index.
+                        ' A failed save is reported and cancels the close. The folder step
+                        ' below runs only after a save, if the case has an index.
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End Try
                     ' An index of 0 means the case never got a database index, so no default
                     ' folder is made for it. Nothing is created when a custom folder is chosen.
