@@ -90,8 +90,10 @@ Partial Public Class frmSCDivorce
 					Catch ex As Exception
 						XtraMessageBox.Show("There was a problem saving your case:" & ControlChars.NewLine & ControlChars.NewLine & ex.Message & ControlChars.NewLine & ControlChars.NewLine & "Your case may not have been fully saved.", "Error Saving Case",
 							 MessageBoxButtons.OK, MessageBoxIcon.Error)
+						e.Cancel = True
+						Exit Sub
 					End Try
-					' This still runs when SaveCase threw, because the error is caught above; the
+					' This runs only when SaveCase did not throw; the
 					' folder is created only once the case has a nonzero index.
 					If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
 						CreateDefaultCaseFolder()
