@@ -149,13 +149,15 @@ Partial Public Class frmVTRealEstate
                     Exit Sub
                 ElseIf resp = Windows.Forms.DialogResult.Yes Then
                     Try
-                        ' A failed save is reported, but the form still closes.
+                        ' A failed save is reported and keeps the form open.
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & _
                                             ex.Message & vbNewLine & vbNewLine & _
                                             "Your case may not have been fully saved.", _
                                             "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
 
                     End Try
                     ' The default folder is created only when the case has a nonzero index, so a
