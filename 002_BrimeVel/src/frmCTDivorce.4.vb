@@ -105,12 +105,12 @@ Partial Public Class frmCTDivorce
                         m_case.cCreationDate = Date.Today.ToShortDateString
                     End If
 
-                    ' A failed save is only reported. e.Cancel stays False, so the wizard still
-                    ' moves to the next page.
+                    ' A failed save is reported and cancels the page change.
                     Try
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" + System.Environment.NewLine + System.Environment.NewLine + ex.Message + System.Environment.NewLine + System.Environment.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 ' The party is saved only if it was edited.
@@ -126,6 +126,7 @@ Partial Public Class frmCTDivorce
 
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" + System.Environment.NewLine + System.Environment.NewLine + ex.Message + System.Environment.NewLine + System.Environment.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 Case Else
