@@ -134,13 +134,13 @@ Partial Public Class frmFLDivorce
                         m_case.cCreationDate = Date.Today.ToShortDateString
                     End If
 
-                    ' A failed save only shows a message. e.Cancel is not set, so the wizard still
-                    ' moves to the next page.
+                    ' A failed save shows a message and cancels the page change.
                     Try
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine &
                             ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 ' Nothing on this page blocks leaving it. The current party is saved only when
@@ -152,14 +152,14 @@ Partial Public Class frmFLDivorce
                         SaveParty()
 
                     End If
-                ' As with the case page, a save error is reported but the page change still goes
-                ' ahead.
+                ' As with the case page, a save error is reported and cancels the page change.
                 Case "WizardPageMarriage"
                     Try
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine &
                             ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
                 ' Leaving the Children or Financials page does no checks and no save here.
                 Case "WizardPageChildren"
