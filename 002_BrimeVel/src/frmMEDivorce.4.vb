@@ -502,10 +502,11 @@ Partial Public Class frmMEDivorce
                         ' condition that lets Cancel delete the case.
                         If Me.Tag Is Nothing Then m_case.cCreationDate = Date.Today.ToShortDateString
                         Try
-                            ' Save errors are reported, but the page change still goes ahead.
+                            ' Save errors are reported and cancel the page change.
                             m_case.Save()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem saving your case:" & ControlChars.CrLf & ControlChars.CrLf & ex.Message & ControlChars.CrLf & ControlChars.CrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            e.Cancel = True
                         End Try
                     Case Is = "WizardPageParties"
 
@@ -520,6 +521,7 @@ Partial Public Class frmMEDivorce
                             SaveCase()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem saving your case:" & ControlChars.CrLf & ControlChars.CrLf & ex.Message & ControlChars.CrLf & ControlChars.CrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            e.Cancel = True
                         End Try
                     Case Else
 
