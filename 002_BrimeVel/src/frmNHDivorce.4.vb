@@ -492,10 +492,11 @@ Partial Public Class frmNHDivorce
 
                     'save
                     Try
-                        ' A save failure is reported, but the page change still goes ahead.
+                        ' A save failure is reported and cancels the page change.
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" + ControlChars.NewLine + ControlChars.NewLine + ex.Message + ControlChars.NewLine + ControlChars.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 ' Both parties are saved before their custom5 values are read for ocReference.
@@ -530,6 +531,7 @@ Partial Public Class frmNHDivorce
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" + ControlChars.NewLine + ControlChars.NewLine + ex.Message + ControlChars.NewLine + ControlChars.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 Case "WizardPageMarriage"
@@ -539,6 +541,7 @@ Partial Public Class frmNHDivorce
                         Me.SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" + ControlChars.NewLine + ControlChars.NewLine + ex.Message + ControlChars.NewLine + ControlChars.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
             End Select
 
