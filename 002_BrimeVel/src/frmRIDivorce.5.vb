@@ -258,8 +258,9 @@ Partial Public Class frmRIDivorce
                     Try
                         m_case.Save()
                     Catch ex As Exception
-                        ' A failed save is reported but the page change goes ahead.
+                        ' A failed save is reported and cancels the page change.
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
                 Case "WizardPageParties"
                     ' All three parties are saved before their custom5 values are read and the
@@ -283,6 +284,7 @@ Partial Public Class frmRIDivorce
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
                 Case "WizardPageMarriage"
                     'save case
@@ -290,6 +292,7 @@ Partial Public Class frmRIDivorce
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
             End Select
         ElseIf e.Direction = DevExpress.XtraWizard.Direction.Backward Then
