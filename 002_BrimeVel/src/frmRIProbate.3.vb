@@ -376,10 +376,11 @@ Partial Public Class frmRIProbate
                     End If
 
                     Try
-                        ' A failed save is reported but does not stop the page change.
+                        ' A failed save is reported and cancels the page change.
                         m_case.Save()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 Case "WizardPageOtherInfo"
@@ -390,6 +391,7 @@ Partial Public Class frmRIProbate
                         SaveCase()
                     Catch ex As Exception
                         XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
             End Select
