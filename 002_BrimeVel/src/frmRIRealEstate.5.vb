@@ -187,11 +187,11 @@ Partial Public Class frmRIRealEstate
 
                     'Save the Case object.
                     Try
-                        ' A failed save is only reported. e.Cancel is not set, so the wizard still
-                        ' moves to the next page.
+                        ' A failed save is reported and cancels the page change.
                         m_case.Save()
                     Catch ex As System.Exception
                         XtraMessageBox.Show(("There was a problem saving your case:" + vbCrLf & vbCrLf) & ex.Message + vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 ' Each record is saved in its own Try, so one failure does not stop the others.
