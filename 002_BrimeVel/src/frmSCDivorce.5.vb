@@ -81,12 +81,12 @@ Partial Public Class frmSCDivorce
                         ' Tag set, the stored date is kept. The text follows the current culture's
                         ' short date format.
                         If Tag Is Nothing Then m_case.cCreationDate = Date.Today.ToShortDateString
-                        ' A failed save only shows a message. e.Cancel stays False, so the wizard
-                        ' still moves to the next page.
+                        ' A failed save shows a message and cancels the page change.
                         Try
                             m_case.Save()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem saving your case:" + vbCrLf + vbCrLf + ex.Message + vbCrLf + vbCrLf + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            e.Cancel = True
                         End Try
                     Case "WizardPageParties"
                         ' The user is leaving the parties page.
@@ -94,10 +94,11 @@ Partial Public Class frmSCDivorce
                     Case "WizardPageMarriage"
                         ' The user is leaving the divorce data page.
                         Try
-                            ' As above, a failed save does not stop the page change.
+                            ' As above, a failed save cancels the page change.
                             SaveCase()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem saving your case:" + vbCrLf + vbCrLf + ex.Message + vbCrLf + vbCrLf + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            e.Cancel = True
                         End Try
                 End Select
             Case DevExpress.XtraWizard.Direction.Backward
