@@ -572,6 +572,7 @@ Partial Public Class frmVTDivorce
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine _
                                               & ex.Message & vbNewLine & vbNewLine _
                                               & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
                 Case "WizardPageParties"
@@ -587,6 +588,7 @@ Partial Public Class frmVTDivorce
                         XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine _
                                                   & ex.Message & vbNewLine & vbNewLine _
                                                   & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                     End Try
 
             End Select
