@@ -182,12 +182,12 @@ Partial Public Class frmVTRealEstate
 							m_case.cCreationDate = DateTime.Today.ToShortDateString
 						End If
 
-						' A failed save is reported, but e.Cancel is not set, so the wizard still
-						' moves forward.
+						' A failed save is reported and cancels the page change.
 						Try
 							m_case.Save()
 						Catch ex As Exception
 							XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+							e.Cancel = True
 						End Try
 					End If
 				' Each save has its own Try so one failure does not stop the others. None of them
