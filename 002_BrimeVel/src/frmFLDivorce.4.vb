@@ -475,7 +475,7 @@ Partial Public Class frmFLDivorce
             End If
         End If
 
-        ' A failed case save is only reported. The folder step and closing still follow.
+        ' A failed case save is reported and cancels Finish, so the folder step and closing are skipped.
         Try
             SaveCase()
         Catch ex As Exception
@@ -483,6 +483,8 @@ Partial Public Class frmFLDivorce
                                   "Error Saving Case",
                                   MessageBoxButtons.OK,
                                   MessageBoxIcon.Error)
+            e.Cancel = True
+            Exit Sub
         End Try
         ' The folder path ends in the case index, so no folder is made while the index is 0.
         If optDefaultCaseFolder.Checked And m_case.index <> 0 Then
