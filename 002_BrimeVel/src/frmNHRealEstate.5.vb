@@ -467,9 +467,10 @@ Partial Public Class frmNHRealEstate
                                 .Save()
                             Catch ex As Exception
                                 XtraMessageBox.Show("There was a problem saving the selected attorney:" + vbNewLine + vbNewLine + ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                Exit Sub
                             End Try
-                            ' aReference takes whatever id att holds after Save, even when Save
-                            ' threw.
+                            ' aReference takes the id att holds after a successful Save; a failed
+                            ' Save stops the method first.
                             m_currentParty.aReference = CStr(.id)
                         End With
                     Else
@@ -497,6 +498,7 @@ Partial Public Class frmNHRealEstate
                             .Save()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem saving the selected attorney:" + vbNewLine + vbNewLine + ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
                         m_currentParty.aReference = CStr(.id)
                     End With
@@ -522,6 +524,7 @@ Partial Public Class frmNHRealEstate
                             .Save()
                         Catch ex As Exception
                             XtraMessageBox.Show("There was a problem saving the selected attorney:" + vbNewLine + vbNewLine + ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
                         m_currentParty.aReference = CStr(.id)
                     End With
