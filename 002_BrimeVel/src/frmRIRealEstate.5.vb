@@ -471,9 +471,10 @@ Partial Public Class frmRIRealEstate
                             m_atty.Save()
                         Catch ex As System.Exception
                             XtraMessageBox.Show(("There was a problem saving the selected attorney:" + vbCrLf & vbCrLf) & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End Try
-                        ' This is assigned even when Save threw, so the reference then holds
-                        ' whatever id m_atty has.
+                        ' This is assigned only after Save succeeded; a failed Save stops the
+                        ' method first.
                         m_currentParty.aReference = m_atty.id
                     End If
                 ElseIf editor.optOtherAttorney.Checked Then
@@ -496,8 +497,9 @@ Partial Public Class frmRIRealEstate
                         m_atty.Save()
                     Catch ex As System.Exception
                         XtraMessageBox.Show(("There was a problem saving the selected attorney:" + vbCrLf & vbCrLf) & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
-                    ' As above, the id is assigned even when Save failed.
+                    ' As above, the id is assigned only after Save succeeded.
                     m_currentParty.aReference = m_atty.id
                 ElseIf editor.optProSe.Checked Then
                     m_atty.fullName = editor.txtOtherName.Text
@@ -523,8 +525,9 @@ Partial Public Class frmRIRealEstate
                         m_atty.Save()
                     Catch ex As System.Exception
                         XtraMessageBox.Show(("There was a problem saving the selected attorney:" + vbCrLf & vbCrLf) & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     End Try
-                    ' As above, the id is assigned even when Save failed.
+                    ' As above, the id is assigned only after Save succeeded.
                     m_currentParty.aReference = m_atty.id
                 ElseIf editor.optNone.Checked Then
                     ' Replacing m_atty with a blank record clears the attorney text box below.
