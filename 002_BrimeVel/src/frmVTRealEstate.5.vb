@@ -467,6 +467,7 @@ Partial Public Class frmVTRealEstate
 							att.Save()
 						Catch ex As Exception
 							XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+							Exit Sub
 						End Try
 
 						m_currentParty.aReference = att.id
@@ -497,6 +498,7 @@ Partial Public Class frmVTRealEstate
 						att.Save()
 					Catch ex As Exception
 						XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+						Exit Sub
 					End Try
 
 					m_currentParty.aReference = att.id
@@ -519,6 +521,7 @@ Partial Public Class frmVTRealEstate
 						att.Save()
 					Catch ex As Exception
 						XtraMessageBox.Show("There was a problem saving the selected attorney:" & vbCrLf & vbCrLf & ex.Message, "Error Saving Attorney", MessageBoxButtons.OK, MessageBoxIcon.Error)
+						Exit Sub
 					End Try
 					m_currentParty.aReference = att.id
 				ElseIf dlg.optNone.Checked Then
