@@ -425,6 +425,40 @@ Public Class StateWizardTests
         End Using
     End Sub
 
+    ''' <summary>RI and NH real estate: a party with an outside attorney moved to another role keeps the attorney on its new record.</summary>
+    <Theory>
+    <InlineData(GetType(frmRIRealEstate))>
+    <InlineData(GetType(frmNHRealEstate))>
+    Public Sub RealEstate_APartyMovedToAnotherRole_KeepsItsAttorney(ByVal wizardType As Type)
+        Dim index As Integer
+        Using w As Form = CType(Activator.CreateInstance(wizardType), Form)
+            Dim wizard As DevExpress.XtraWizard.WizardControl = Ctl(w, "CaseWizard")
+            w.Show()
+            Ctl(w, "txtCaseName").Text = "12 Bay Rd"
+            wizard.SetNextPage()
+            wizard.SetNextPage()
+            Dim role As Func(Of String, DevExpress.XtraEditors.Controls.CheckedListBoxItem) = Function(r) CType(Ctl(w, "cmbPartyTypes"), DevExpress.XtraEditors.CheckedComboBoxEdit).Properties.Items.Cast(Of DevExpress.XtraEditors.Controls.CheckedListBoxItem).Single(Function(i) i.Value = r)
+            role("Seller").CheckState = CheckState.Checked
+            EnterName(w, "EditName", "Sal", "Smith")
+            WhenShown(Of dlgPartyAttorney)(Sub(d)
+                                               d.optOtherAttorney.Checked = True
+                                               d.txtOtherName.Text = "Bob Law"
+                                               d.btnSave.PerformClick()
+                                           End Sub)
+            Run(w, "EditAttorney")
+            Ctl(w, "btnSaveParty").PerformClick()
+            Ctl(w, "lstParties").Items(0).Selected = True
+            role("Seller").CheckState = CheckState.Unchecked
+            role("Purchaser").CheckState = CheckState.Checked
+            Ctl(w, "btnSaveParty").PerformClick()
+            Click(wizard, wizard.FinishText)
+            index = CType(Priv(w, "m_case"), TLCase).index
+        End Using
+        Dim moved As RealEstate.Common.Person = RealEstate.Common.Person.GetPeople(index).Cast(Of RealEstate.Common.Person).Single
+        Dim atty As RealEstate.Common.Attorney = RealEstate.Common.Attorney.GetAttorney(moved.aReference)
+        Assert.Equal({"Sal Smith Purchaser", "Bob Law", CStr(moved.id)}, {moved.fml & " " & moved.reType, atty.fullName, CStr(atty.client_id)})
+    End Sub
+
     <Fact>
     Public Sub RIProbate_ResavingAFather_KeepsOneRecord()
         Dim index As Integer
