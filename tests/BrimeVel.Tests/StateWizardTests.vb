@@ -1,3 +1,4 @@
+Imports System.Data
 Imports System.IO
 Imports System.Reflection
 Imports BranoBexDB
@@ -379,6 +380,44 @@ Public Class StateWizardTests
         Assert.Equal({"Ann Doe", "Bo Doe"}, children.Select(Function(c) c.fullName))
         Assert.Equal("0", children(0).gender)
         Assert.NotEqual("0", children(1).gender)
+    End Sub
+
+    ''' <summary>Family cases: a case save that fails on Finish keeps the wizard open, so Finish can be clicked again.</summary>
+    <Theory>
+    <InlineData(GetType(frmCTDivorce))>
+    <InlineData(GetType(frmFLDivorce))>
+    <InlineData(GetType(frmMEDivorce))>
+    <InlineData(GetType(frmNHDivorce))>
+    <InlineData(GetType(frmRIDivorce))>
+    <InlineData(GetType(frmSCDivorce))>
+    <InlineData(GetType(frmVTDivorce))>
+    Public Sub FamilyCase_AFailedSaveOnFinish_KeepsTheWizardOpen(ByVal wizardType As Type)
+        Dim db As IDbConnection = CType(GetType(TLCase).Assembly.GetTypes().Select(Function(t) t.GetField("Connection", BindingFlags.NonPublic Or BindingFlags.Static)).Single(Function(f) f IsNot Nothing).GetValue(Nothing), IDbConnection)
+        Dim readOnlyDb = Sub(value As Integer)
+                             Using cmd As IDbCommand = db.CreateCommand()
+                                 cmd.CommandText = "PRAGMA query_only=" & value
+                                 cmd.ExecuteNonQuery()
+                             End Using
+                         End Sub
+        Dim errors As Integer
+        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i)
+                                                             If c = "Error Saving Case" Then errors += 1
+                                                             Return DialogResult.OK
+                                                         End Function
+        Using w As Form = CType(Activator.CreateInstance(wizardType), Form)
+            Dim wizard As DevExpress.XtraWizard.WizardControl = Ctl(w, "CaseWizard")
+            w.Show()
+            Ctl(w, "txtCaseName").Text = "Doe v. Doe"
+            wizard.SelectedPageIndex = wizard.Pages.Count - 1
+            readOnlyDb(1)
+            Click(wizard, wizard.FinishText)
+            readOnlyDb(0)
+            Assert.Equal(1, errors)
+            Assert.False(w.IsDisposed)
+            Click(wizard, wizard.FinishText)
+            Assert.True(w.IsDisposed)
+        End Using
+        Assert.Equal(1, errors)
     End Sub
 
     ''' <summary>RI, NH and VT real estate: the property, deed and mortgage, then the parties by role.</summary>
