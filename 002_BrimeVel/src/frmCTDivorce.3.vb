@@ -419,6 +419,8 @@ Partial Public Class frmCTDivorce
                                                        ex.Message & ControlChars.NewLine & _
                                                        ControlChars.NewLine & "Your case may not have been fully saved.", _
                                                        "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
 
                 ' The default folder is made only for a case with a nonzero index. For example,
