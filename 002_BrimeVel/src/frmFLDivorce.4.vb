@@ -434,6 +434,8 @@ Partial Public Class frmFLDivorce
                                           "Error Saving Case",
                                           MessageBoxButtons.OK,
                                           MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
                 ' The folder path ends in the case index, so no folder is made while the index is
                 ' 0.
