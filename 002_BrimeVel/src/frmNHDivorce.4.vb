@@ -288,6 +288,8 @@ Partial Public Class frmNHDivorce
                 Catch ex As Exception
                     'nothing more can be done!
                     XtraMessageBox.Show("There was a problem saving your case:" + ControlChars.NewLine + ControlChars.NewLine + ex.Message + ControlChars.NewLine + ControlChars.NewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
 
                 'create the default case folder if selected and granted an index
