@@ -38,6 +38,8 @@ Partial Public Class frmNHRealEstate
                     Me.SaveCase()
                 Catch ex As Exception
                     XtraMessageBox.Show("There was a problem saving your case:" + vbNewLine + vbNewLine + ex.Message + vbNewLine + vbNewLine + "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
                 ' Uses And rather than AndAlso, so m_case.index is read even when the default
                 ' folder option is unchecked. The index is part of the folder path, so a zero
