@@ -109,6 +109,8 @@ Partial Public Class frmRIDivorce
                     SaveCase()
                 Catch ex As Exception
                     XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine & ex.Message & vbNewLine & vbNewLine & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
                 ' A zero index is never used as a folder name, so no default folder is made for
                 ' it. And evaluates both sides, unlike AndAlso.
