@@ -251,9 +251,11 @@ Partial Public Class frmRIProbate
                 SaveCase()
             Catch ex As Exception
                 XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                e.Cancel = True
+                Exit Sub
             End Try
             ' The case index names the last folder level, so no folder is made until the case has
-            ' one. A save failure above is shown but does not stop the folder step or the closing.
+            ' one. A save failure above is shown and keeps the wizard open.
             If optDefaultCaseFolder.Checked And Not m_case.index = Nothing Then
                 'create a default folder for the case
                 CreateDefaultCaseFolder()
