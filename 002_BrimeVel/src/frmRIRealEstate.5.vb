@@ -44,9 +44,11 @@ Partial Public Class frmRIRealEstate
                     SaveCase()
                 Catch ex As System.Exception
                     XtraMessageBox.Show(("There was a problem saving your case:" + vbCrLf & vbCrLf) & ex.Message + vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
                 ' The index is the last segment of the default folder path, so no folder is made
-                ' while it is 0. This check runs even if SaveCase threw.
+                ' while it is 0.
                 If optDefaultCaseFolder.Checked And m_case.index <> 0 Then CreateDefaultCaseFolder()
                 m_cancelClicked = True
             Else
