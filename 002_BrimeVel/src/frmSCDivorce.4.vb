@@ -498,6 +498,8 @@ Partial Public Class frmSCDivorce
                     SaveCase()
                 Catch ex As Exception
                     XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
                 End Try
 
                 ' A folder is created only for a case that has an index, because the index is the
