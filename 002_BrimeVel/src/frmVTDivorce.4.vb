@@ -399,12 +399,14 @@ Partial Public Class frmVTDivorce
                     XtraMessageBox.Show("There was a problem saving your case:" & vbNewLine & vbNewLine _
                                              & ex.Message & vbNewLine & vbNewLine _
                                              & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                    Exit Sub
 
                 End Try
 
 
                 ' The default folder is named after the case index, so it is skipped while the
-                ' index is 0. It is still attempted when SaveCase failed but an index exists.
+                ' index is 0.
                 If Me.optDefaultCaseFolder.Checked And Me.m_case.index <> 0 Then
                     CreateDefaultCaseFolder()
                 End If
