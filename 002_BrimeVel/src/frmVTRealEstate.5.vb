@@ -41,12 +41,12 @@ Partial Public Class frmVTRealEstate
 					SaveCase()
 				Catch ex As Exception
 					XtraMessageBox.Show("There was a problem saving your case:" & vbCrLf & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Your case may not have been fully saved.", "Error Saving Case", MessageBoxButtons.OK, MessageBoxIcon.Error)
+					e.Cancel = True
+					Exit Sub
 				End Try
 
 				'Then create the default case folder (if applicable)
 				If optDefaultCaseFolder.Checked And m_case.index <> Nothing Then
-					' This runs even if SaveCase failed above, because that error was only shown
-					' and not rethrown.
 					CreateDefaultCaseFolder()
 				End If
 				m_cancelClicked = True
