@@ -382,7 +382,7 @@ Public Class StateWizardTests
         Assert.NotEqual("0", children(1).gender)
     End Sub
 
-    ''' <summary>Family cases: a case save that fails on Finish keeps the wizard open, so Finish can be clicked again.</summary>
+    ''' <summary>Family cases: a case save that fails on Finish or on Save and Exit keeps the wizard open, so Finish can be clicked again.</summary>
     <Theory>
     <InlineData(GetType(frmCTDivorce))>
     <InlineData(GetType(frmFLDivorce))>
@@ -391,7 +391,7 @@ Public Class StateWizardTests
     <InlineData(GetType(frmRIDivorce))>
     <InlineData(GetType(frmSCDivorce))>
     <InlineData(GetType(frmVTDivorce))>
-    Public Sub FamilyCase_AFailedSaveOnFinish_KeepsTheWizardOpen(ByVal wizardType As Type)
+    Public Sub FamilyCase_AFailedSaveOnFinishOrExit_KeepsTheWizardOpen(ByVal wizardType As Type)
         Dim db As IDbConnection = CType(GetType(TLCase).Assembly.GetTypes().Select(Function(t) t.GetField("Connection", BindingFlags.NonPublic Or BindingFlags.Static)).Single(Function(f) f IsNot Nothing).GetValue(Nothing), IDbConnection)
         Dim readOnlyDb = Sub(value As Integer)
                              Using cmd As IDbCommand = db.CreateCommand()
@@ -411,13 +411,17 @@ Public Class StateWizardTests
             wizard.SelectedPageIndex = wizard.Pages.Count - 1
             readOnlyDb(1)
             Click(wizard, wizard.FinishText)
-            readOnlyDb(0)
             Assert.Equal(1, errors)
+            Assert.False(w.IsDisposed)
+            WhenShown(Of dlgConfirmExit)(Sub(d) d.btnSaveAndExit.PerformClick())
+            Click(wizard, wizard.CancelText)   ' Save and Exit fails too: the wizard stays open
+            readOnlyDb(0)
+            Assert.Equal(2, errors)
             Assert.False(w.IsDisposed)
             Click(wizard, wizard.FinishText)
             Assert.True(w.IsDisposed)
         End Using
-        Assert.Equal(1, errors)
+        Assert.Equal(2, errors)
     End Sub
 
     ''' <summary>RI, NH and VT real estate: the property, deed and mortgage, then the parties by role.</summary>
