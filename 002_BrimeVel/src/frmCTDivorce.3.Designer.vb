@@ -1,4 +1,0 @@
-Partial Class frmCTDivorce
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
