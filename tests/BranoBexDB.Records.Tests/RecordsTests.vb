@@ -70,7 +70,7 @@ Public Class RecordsTests
         wife.Save()
         Dim husband As New DV.Party With {.firstName = "Dan", .lastName = "Cole", .gender = "1", .positionInCase = "Defendant", .caseReference = c.index}
         husband.Save()
-        ' frmCTDivorce.5: counsel is saved, then the party keeps its id in custom5
+        ' frmCTDivorce.AttorneyAndParties: counsel is saved, then the party keeps its id in custom5
         Dim oc As New DV.OpposingCounsel With {.fullName = "Eve Fox", .firm = "Fox LLP", .address1 = "1 Main St", .city = "Boston", .state = "MA", .zip = "02110", .client_id = husband.id, .case_id = c.index}
         oc.Save()
         husband.custom5 = CStr(oc.id)
@@ -104,7 +104,7 @@ Public Class RecordsTests
         Dim c = NewCase("Probate Law")
         Dim att As New PB.Attorney With {.fullName = "Ida Jones", .firmName = "Jones PC", .address1 = "2 Elm St", .city = "Salem", .state = "MA", .zip = "01970", .case_id = c.index}
         att.Save()
-        ' frmRIProbate.2: the same person saved once per checked role
+        ' frmRIProbate.LoadAndClosing: the same person saved once per checked role
         Dim p As New PB.Person With {.firstName = "Kay", .lastName = "Lee", .cReference = c.index, .aRef = att.id, .dob = "1/15/1930", .dod = "1/14/2010", .domAddress1 = "3 Oak St", .domCity = "Lynn", .domState = "MA", .domZip = "01901"}
         For Each role In {"Decedent", "Petitioner"}
             p.pType = role
@@ -133,7 +133,7 @@ Public Class RecordsTests
         Dim c = NewCase("Real Estate")
         Dim buyer As New RE.Person With {.firstName = "Max", .lastName = "Neal", .reType = "Buyer", .cReference = CStr(c.index)}
         buyer.SaveAsNew()
-        ' frmMARealEstate.3: another role is a shallow copy saved as new
+        ' frmMARealEstate.SaveShowBind: another role is a shallow copy saved as new
         Dim borrower = buyer.ShallowCopy()
         borrower.reType = "Borrower"
         borrower.SaveAsNew()
@@ -168,12 +168,12 @@ Public Class RecordsTests
         insurer.Save()
         Dim injury As New WC.Injury With {.type = "Strain", .occurrenceDate = "3/1/2020"}
         injury.Save()
-        ' frmMAWorkersComp.5: the ids go into the case's references as text
+        ' frmMAWorkersComp.CodesAndWizard: the ids go into the case's references as text
         c.eReference = CStr(employee.id)
         c.cReference = CStr(insurer.id)
         c.jReference = CStr(injury.id)
         c.Save()
-        ' frmMAWorkersComp.8: a listed insurer is copied with id 0 for the next case
+        ' frmMAWorkersComp.ThirdPartyAttorneysAndCombos: a listed insurer is copied with id 0 for the next case
         Dim copy = insurer.ShallowCopy()
         copy.id = 0
         copy.report = String.Empty

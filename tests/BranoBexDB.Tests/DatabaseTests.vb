@@ -38,7 +38,7 @@ Public Class DatabaseTests
         TL2Database.CloseDatabase()
         TL2Database.OpenDatabase(m_file)
 
-        ' frmNav.3 CaseListRefresh with an AOP filter, inactive cases hidden
+        ' frmNav.NewCaseAndList CaseListRefresh with an AOP filter, inactive cases hidden
         Dim found As ArrayList = TLCase.GetCases(False, "AOP=" & TL2Database.QuoteStringSQL("Divorce"))
         Assert.Equal("Cole v. Cole", Assert.Single(found).caseName)
         Assert.Equal(Date.Today, DirectCast(found(0), TLCase).cCreationDate)
@@ -200,7 +200,7 @@ Public Class DatabaseTests
         Dim doc As New Document With {.state = "MA", .aop = "Divorce", .formType = "Letters", .documentFileName = "Retainer", .fileType = "docx"}
         FavoriteDocs.SaveToFavorites(doc)
         Call New UserTemplate With {.state = "MA", .aop = "Divorce", .formType = "Mine", .documentFileName = "My Letter", .fileType = "docx"}.Save()
-        ' the backup (frmMain.3) reads templates, then closes the database
+        ' the backup (frmMain.BackupRestoreAndStatus) reads templates, then closes the database
         TL2Database.ForceCloseDatabase()
 
         Assert.Equal("Retainer", DirectCast(Assert.Single(FavoriteDocs.GetFavorites("MA", "Divorce")), Document).documentFileName)
