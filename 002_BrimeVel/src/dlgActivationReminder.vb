@@ -22,7 +22,7 @@ Public Class dlgActivationReminder
     Me.Close()
   End Sub
 
-  Private Sub dlgRegisterReminder_Load(ByVal sender As System.Object, ByVal e As EventArgs) Handles MyBase.Load
+  Private Sub dlgActivationReminder_Load(ByVal sender As System.Object, ByVal e As EventArgs) Handles MyBase.Load
     ' Replaces the designer's help file path when the form loads, so F1 help opens the file in the
     ' program folder.
     Me.myHelpProvider.HelpNamespace = IO.Path.Combine(My.Settings.ProgramPath, "TurboLaw.chm")
@@ -33,7 +33,7 @@ Public Class dlgActivationReminder
         " right now."
   End Sub
 
-  Private Sub dlgRegisterReminder_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+  Private Sub dlgActivationReminder_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
     Me.Icon = System.Drawing.SystemIcons.Question
   End Sub
 End Class

@@ -18,7 +18,7 @@ Public Class dlgChooseAttorney
 		Me.Close()
 	End Sub
 
-	Private Sub dlgChooseParty_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+	Private Sub dlgChooseAttorney_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 		' The sorter is attached before the first fill, so the list opens sorted by name,
 		' ascending.
 		myListViewSorter.SortColumn = 0

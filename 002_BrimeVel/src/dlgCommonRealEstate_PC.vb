@@ -10,7 +10,7 @@ Public Class dlgCommonRealEstate_PC
     Dim m_docPartiesListSorter As New ListViewColumnSorter
     Dim m_casePartiesListSorter As New ListViewColumnSorter
 
-    Private Sub dlgMARealEstate_PC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub dlgCommonRealEstate_PC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Without a case in Tag the dialog closes with OK rather than Cancel, so the caller goes
         ' on as if no choice were needed.

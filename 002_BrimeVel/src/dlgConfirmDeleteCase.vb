@@ -34,7 +34,7 @@ Public Class dlgConfirmDeleteCase
         End If
     End Sub
 
-    Private Sub dlgConfirmDelete_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub dlgConfirmDeleteCase_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Me.Icon = SystemIcons.Question
         ' With Cancel focused, pressing Enter or Space cancels instead of deleting.
         Me.btnCancel.Focus()

@@ -3,7 +3,7 @@ Imports BranoBexDB
 Public Class dlgEditAttorney
     Dim myAttorney As TLCommon.CommonAttorney = New TLCommon.CommonAttorney
 
-    Private Sub dlgEditParty_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub dlgEditAttorney_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         If TypeOf Me.Tag Is TLCommon.CommonAttorney Then
             ' Edits go to the object returned by Clone, not to the Tag object. If Tag holds no
             ' attorney, the blank default record is edited.

@@ -186,7 +186,7 @@ Public Class dlgImportUserTemplate
 
 #Region "Event Handlers"
 
-    Private Sub dlgNewUserTemplate_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub dlgImportUserTemplate_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         'Requires: Nothing
         'Modifies: Adds values to the cmbState combobox, set to the first value if there's only one entry
         'Effects: Adds installed states to cmbStates when the dialog is shown

@@ -44,7 +44,7 @@ Public Class dlgOfflineProgress
         End Get
     End Property
 
-    Private Sub dlgSyncProgress_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub dlgOfflineProgress_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
 
         If My.Settings.WorkOffline = True Then
             lblStatus.Text = "Preparing BranoBex to work online..."

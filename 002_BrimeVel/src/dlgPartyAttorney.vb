@@ -284,7 +284,7 @@ Public Class dlgPartyAttorney
     ''' Typing a name switches from None or My Attorney to Other Attorney, but never away from Pro
     ''' Se, whose own name fill would otherwise flip the option.
     ''' </summary>
-    Private Sub cmbOtherName_TextChanged(sender As Object, e As EventArgs) Handles txtOtherName.TextChanged
+    Private Sub txtOtherName_TextChanged(sender As Object, e As EventArgs) Handles txtOtherName.TextChanged
         If txtOtherName.Text.Length > 0 Then
             If optOtherAttorney.Checked = False And optProSe.Checked = False Then
                 optOtherAttorney.Checked = True

@@ -7,7 +7,7 @@ Friend Class dlgPastDueWarning
         Me.Close()
     End Sub
 
-    Private Sub dlgError_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub dlgPastDueWarning_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Me.Icon = SystemIcons.Exclamation
     End Sub
 

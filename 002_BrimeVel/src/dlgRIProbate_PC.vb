@@ -16,7 +16,7 @@ Public Class dlgRIProbate_PC
     ''' The caller must put the TLCase in Tag before showing the dialog. Without one, or when the
     ''' case has no people, the dialog closes with OK, so drafting goes on with no parties chosen.
     ''' </summary>
-    Private Sub dlgCommonProbate_PC_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub dlgRIProbate_PC_Load(sender As Object, e As EventArgs) Handles Me.Load
         If Not TypeOf Me.Tag Is BranoBexDB.TLCase Then
             Me.DialogResult = DialogResult.OK
             Me.Close()

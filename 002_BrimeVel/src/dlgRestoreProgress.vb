@@ -21,7 +21,7 @@ Public Class dlgRestoreProgress
         End If
     End Sub
 
-    Private Sub dlgBackupProgress_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub dlgRestoreProgress_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' RunWorkerAsync throws while the worker is busy, so it is only started when idle.
         If (Not Me.RestoreWorker.IsBusy) And (Not Me.RestoreWorker.CancellationPending) Then
             RestoreWorker.RunWorkerAsync()

@@ -112,7 +112,7 @@ Public Class dlgUserTemplateUpdate
         Me.Close()
     End Sub
 
-    Private Sub dlgDatabaseUpdate_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub dlgUserTemplateUpdate_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' This blocks closing while the copy runs. RunWorkerCompleted closes the form once IsBusy
         ' is false.
@@ -122,7 +122,7 @@ Public Class dlgUserTemplateUpdate
         End If
     End Sub
 
-    Private Sub dlgDatabaseUpdate_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub dlgUserTemplateUpdate_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         ' RunWorkerAsync throws if the worker is already running.
         If Not TemplateUpdateWorker.IsBusy Then
             TemplateUpdateWorker.RunWorkerAsync()

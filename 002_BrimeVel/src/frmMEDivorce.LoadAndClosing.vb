@@ -40,7 +40,7 @@ Partial Public Class frmMEDivorce
         End If
     End Sub
 
-    Private Sub frmFLDivorce_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMEDivorce_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         childListViewSorter.SortColumn = 0
         lstChildren.ListViewItemSorter = childListViewSorter
         partyListViewSorter.SortColumn = 0
@@ -88,7 +88,7 @@ Partial Public Class frmMEDivorce
         End Using
     End Sub
 
-    Private Sub frmFLDivorce_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmMEDivorce_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Only user-initiated closes are intercepted. Closes from code, the owner or Windows
         ' shutdown pass straight through.
         If e.CloseReason = CloseReason.UserClosing And Not m_cancelClicked Then

@@ -323,7 +323,7 @@ Partial Public Class frmMEDivorce
     ''' Bindings are set up before ShowCase and the list refreshes so the controls show the loaded
     ''' case.
     ''' </summary>
-    Private Sub frmFLDivorce_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub frmMEDivorce_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         BindCaseFields()
         BindChildFields()
         BindPartyFields()

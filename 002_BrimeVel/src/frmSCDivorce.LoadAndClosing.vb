@@ -62,7 +62,7 @@ Partial Public Class frmSCDivorce
 	''' Prompts only when the user closes the form and the wizard has not already been cancelled;
 	''' closes from code or Windows pass straight through.
 	''' </summary>
-	Private Sub frmFLDivorce_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+	Private Sub frmSCDivorce_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 		If e.CloseReason = CloseReason.UserClosing And Not m_cancelClicked Then
 			' A Nothing Tag means a new case from the wizard, which offers save, discard or stay;
 			' a Tag means an existing case, which only asks for confirmation.
@@ -110,7 +110,7 @@ Partial Public Class frmSCDivorce
 		End If
 	End Sub
 
-	Private Sub frmFLDivorce_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+	Private Sub frmSCDivorce_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		' Both sorters must already be created, or setting SortColumn fails.
 		childListViewSorter.SortColumn = 0
 		lstChildren.ListViewItemSorter = childListViewSorter

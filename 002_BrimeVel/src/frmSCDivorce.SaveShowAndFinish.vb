@@ -456,7 +456,7 @@ Partial Public Class frmSCDivorce
         cmbCaseMarriageState.Properties.Items.AddRange(TL2Database.GetStateAbbreviations)
     End Sub
 
-    Private Sub frmFLDivorce_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub frmSCDivorce_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         'Bind the case variables
         BindCaseFields()
         BindChildFields()

@@ -211,7 +211,7 @@ Public Class frmUserTemplates
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub dlgUserTemplates_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmUserTemplates_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' A minimized state is never stored, so the dialog does not reopen minimized.
         If Me.WindowState <> FormWindowState.Minimized Then My.Settings.UserTemplateWindowState = Me.WindowState
         ' The size is stored only in the normal state, so a maximized size does not overwrite the
@@ -220,7 +220,7 @@ Public Class frmUserTemplates
         My.Settings.Save()
     End Sub
 
-    Private Sub dlgUserTemplates_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmUserTemplates_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' This sets the help file used by the F1 keyword that the designer assigns to this form.
         myHelpProvider.HelpNamespace = Path.Combine(My.Settings.ProgramPath, "BranoBex.chm")
 
@@ -276,7 +276,7 @@ Public Class frmUserTemplates
         End If
     End Sub
 
-    Private Sub dlgUserTemplates_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmUserTemplates_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         RefreshUserTemplates()
         ' In offline mode, New, Delete and Import are turned off. Edit and Export still follow the
         ' selection.
