@@ -1478,7 +1478,7 @@ Partial Module FLFamilyMerge
 		' Reached only when the loop finishes without cancellation.
 		myBackgroundWorker.ReportProgress(100)
 		stpWtch.Stop()
-		Dim foo As TimeSpan = stpWtch.Elapsed
+		Dim elapsedTime As TimeSpan = stpWtch.Elapsed
 	End Sub
 
 

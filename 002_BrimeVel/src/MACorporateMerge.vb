@@ -17,7 +17,7 @@ Module MACorporateMerge
                          ByRef myBackgroundWorker As System.ComponentModel.BackgroundWorker,
                          ByVal e As System.ComponentModel.DoWorkEventArgs)
         'create objects
-        Dim stoppy As New Stopwatch
+        Dim stopWatch As New Stopwatch
         myBackgroundWorker.ReportProgress(0)
         'arraylists
         Dim thePresidents As New ArrayList
@@ -63,7 +63,7 @@ Module MACorporateMerge
         theCorporation = Corporate.MA.Corporation.GetCorporation(theCase.cReference)
 
         'start repeating data
-        stoppy.Start()
+        stopWatch.Start()
         ' Repeating ranges are merged before any single fields are filled. Each range is skipped
         ' when the template lacks it. An empty list is still passed to Execute when the range
         ' exists.
@@ -220,8 +220,8 @@ Module MACorporateMerge
         ' Sends a final 100 even when the loops stopped lower, for example after the applicant
         ' pass or when some parties matched no role.
         myBackgroundWorker.ReportProgress(100)
-        stoppy.Stop()
-        Dim elapsedTime As TimeSpan = stoppy.Elapsed
+        stopWatch.Stop()
+        Dim elapsedTime As TimeSpan = stopWatch.Elapsed
     End Sub
 
     ''' <summary>
@@ -232,7 +232,7 @@ Module MACorporateMerge
                          ByRef myBackgroundWorker As System.ComponentModel.BackgroundWorker,
                          ByVal e As System.ComponentModel.DoWorkEventArgs)
         'create objects
-        Dim stoppy As New Stopwatch
+        Dim stopWatch As New Stopwatch
         myBackgroundWorker.ReportProgress(0)
         'arraylists
         Dim thePresidents As New ArrayList
@@ -271,7 +271,7 @@ Module MACorporateMerge
         theCorporation = Corporate.MA.Corporation.GetCorporation(theCase.cReference)
 
         'fill returning parties first
-        stoppy.Start()
+        stopWatch.Start()
 
         ' Checked before any cell is written, so a cancel here leaves the spreadsheet untouched by
         ' this merge.
@@ -398,8 +398,8 @@ Module MACorporateMerge
         FillCorporationExcel("COR", theCorporation)
 
         myBackgroundWorker.ReportProgress(100)
-        stoppy.Stop()
-        Dim elapsedTime As TimeSpan = stoppy.Elapsed
+        stopWatch.Stop()
+        Dim elapsedTime As TimeSpan = stopWatch.Elapsed
     End Sub
 
     ''' <summary>

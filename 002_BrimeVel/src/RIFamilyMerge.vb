@@ -34,7 +34,7 @@ Module RIFamilyMerge
         Dim cNonclient As New Party
         Dim theAttorney As New Attorney
         Dim theFirm As FirmInfo = BranoBexDB.FirmInfo.GetFirm()
-        Dim notheAttorney As New OpposingCounsel
+        Dim theOpposingCounsel As New OpposingCounsel
 
         Dim childrenList As New ArrayList
         Dim partiesList As New ArrayList
@@ -75,7 +75,7 @@ Module RIFamilyMerge
         'get case party attorney object
         theAttorney = Attorney.GetAttorney(theCase.aReference)
         ' The case's opposing counsel fills OPA and any role holding the nmc position.
-        notheAttorney = Divorce.Common.OpposingCounsel.GetOpposingCounsel(theCase.ocReference)
+        theOpposingCounsel = Divorce.Common.OpposingCounsel.GetOpposingCounsel(theCase.ocReference)
 
 #End Region
 
@@ -236,7 +236,7 @@ Module RIFamilyMerge
         myBackgroundWorker.ReportProgress(uCount)
 
         FillParty("OP", theNonclient)
-        FillAttorney("OPA", notheAttorney)
+        FillAttorney("OPA", theOpposingCounsel)
 
 
         i = i + 1
@@ -250,7 +250,7 @@ Module RIFamilyMerge
         If thePlaintiff.positionInCase = theCase.clientPosition Then
             FillAttorney("PA", theAttorney)
         ElseIf thePlaintiff.positionInCase = theCase.nmcPosition Then
-            FillAttorney("PA", notheAttorney)
+            FillAttorney("PA", theOpposingCounsel)
         Else
             FillAttorney("PA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(thePlaintiff.custom5))
         End If
@@ -263,7 +263,7 @@ Module RIFamilyMerge
         If theDefendant.positionInCase = theCase.clientPosition Then
             FillAttorney("DA", theAttorney)
         ElseIf theDefendant.positionInCase = theCase.nmcPosition Then
-            FillAttorney("DA", notheAttorney)
+            FillAttorney("DA", theOpposingCounsel)
         Else
             FillAttorney("DA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(theDefendant.custom5))
         End If
@@ -276,7 +276,7 @@ Module RIFamilyMerge
         If theChildTail.positionInCase = theCase.clientPosition Then
             FillAttorney("CTA", theAttorney)
         ElseIf theChildTail.positionInCase = theCase.nmcPosition Then
-            FillAttorney("CTA", notheAttorney)
+            FillAttorney("CTA", theOpposingCounsel)
         Else
             FillAttorney("CTA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(theChildTail.custom5))
         End If
@@ -289,7 +289,7 @@ Module RIFamilyMerge
         If thePetitioner.positionInCase = theCase.clientPosition Then
             FillAttorney("FA", theAttorney)
         ElseIf thePetitioner.positionInCase = theCase.nmcPosition Then
-            FillAttorney("FA", notheAttorney)
+            FillAttorney("FA", theOpposingCounsel)
         Else
             FillAttorney("FA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(thePetitioner.custom5))
         End If
@@ -302,7 +302,7 @@ Module RIFamilyMerge
         If theNominee.positionInCase = theCase.clientPosition Then
             FillAttorney("MA", theAttorney)
         ElseIf theNominee.positionInCase = theCase.nmcPosition Then
-            FillAttorney("MA", notheAttorney)
+            FillAttorney("MA", theOpposingCounsel)
         Else
             FillAttorney("MA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(theNominee.custom5))
         End If
@@ -315,7 +315,7 @@ Module RIFamilyMerge
         If cClient.positionInCase = theCase.clientPosition Then
             FillAttorney("HA", theAttorney)
         ElseIf cClient.positionInCase = theCase.nmcPosition Then
-            FillAttorney("HA", notheAttorney)
+            FillAttorney("HA", theOpposingCounsel)
         Else
             FillAttorney("HA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(cClient.custom5))
         End If
@@ -328,7 +328,7 @@ Module RIFamilyMerge
         If cNonclient.positionInCase = theCase.clientPosition Then
             FillAttorney("WA", theAttorney)
         ElseIf cNonclient.positionInCase = theCase.nmcPosition Then
-            FillAttorney("WA", notheAttorney)
+            FillAttorney("WA", theOpposingCounsel)
         Else
             FillAttorney("WA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(cNonclient.custom5))
         End If
@@ -440,7 +440,7 @@ Module RIFamilyMerge
         Dim cNonclient As New Party
         Dim theAttorney As New Attorney
         Dim theFirm As FirmInfo = BranoBexDB.FirmInfo.GetFirm()
-        Dim notheAttorney As New OpposingCounsel
+        Dim theOpposingCounsel As New OpposingCounsel
 
         Dim childrenList As New ArrayList
         Dim partiesList As New ArrayList
@@ -473,7 +473,7 @@ Module RIFamilyMerge
         Next
         'get case party attorney object
         theAttorney = BranoBexDB.Attorney.GetAttorney(theCase.aReference)
-        notheAttorney = Divorce.Common.OpposingCounsel.GetOpposingCounsel(theCase.ocReference)
+        theOpposingCounsel = Divorce.Common.OpposingCounsel.GetOpposingCounsel(theCase.ocReference)
 
 #End Region
 
@@ -600,7 +600,7 @@ Module RIFamilyMerge
         myBackgroundWorker.ReportProgress(uCount)
 
         FillPartyExcel("OP", theNonclient)
-        FillAttorneyExcel("OPA", notheAttorney)
+        FillAttorneyExcel("OPA", theOpposingCounsel)
 
 
         i = i + 1
@@ -611,7 +611,7 @@ Module RIFamilyMerge
         If thePlaintiff.positionInCase = theCase.clientPosition Then
             FillAttorneyExcel("PA", theAttorney)
         ElseIf thePlaintiff.positionInCase = theCase.nmcPosition Then
-            FillAttorneyExcel("PA", notheAttorney)
+            FillAttorneyExcel("PA", theOpposingCounsel)
         Else
             FillAttorneyExcel("PA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(thePlaintiff.custom5))
         End If
@@ -624,7 +624,7 @@ Module RIFamilyMerge
         If theDefendant.positionInCase = theCase.clientPosition Then
             FillAttorneyExcel("DA", theAttorney)
         ElseIf theDefendant.positionInCase = theCase.nmcPosition Then
-            FillAttorneyExcel("DA", notheAttorney)
+            FillAttorneyExcel("DA", theOpposingCounsel)
         Else
             FillAttorneyExcel("DA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(theDefendant.custom5))
         End If
@@ -637,7 +637,7 @@ Module RIFamilyMerge
         If theChildTail.positionInCase = theCase.clientPosition Then
             FillAttorneyExcel("CTA", theAttorney)
         ElseIf theChildTail.positionInCase = theCase.nmcPosition Then
-            FillAttorneyExcel("CTA", notheAttorney)
+            FillAttorneyExcel("CTA", theOpposingCounsel)
         Else
             FillAttorneyExcel("CTA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(theChildTail.custom5))
         End If
@@ -650,7 +650,7 @@ Module RIFamilyMerge
         If thePetitioner.positionInCase = theCase.clientPosition Then
             FillAttorneyExcel("FA", theAttorney)
         ElseIf thePetitioner.positionInCase = theCase.nmcPosition Then
-            FillAttorneyExcel("FA", notheAttorney)
+            FillAttorneyExcel("FA", theOpposingCounsel)
         Else
             FillAttorneyExcel("FA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(thePetitioner.custom5))
         End If
@@ -663,7 +663,7 @@ Module RIFamilyMerge
         If theNominee.positionInCase = theCase.clientPosition Then
             FillAttorneyExcel("MA", theAttorney)
         ElseIf theNominee.positionInCase = theCase.nmcPosition Then
-            FillAttorneyExcel("MA", notheAttorney)
+            FillAttorneyExcel("MA", theOpposingCounsel)
         Else
             FillAttorneyExcel("MA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(theNominee.custom5))
         End If
@@ -676,7 +676,7 @@ Module RIFamilyMerge
         If cClient.positionInCase = theCase.clientPosition Then
             FillAttorneyExcel("HA", theAttorney)
         ElseIf cClient.positionInCase = theCase.nmcPosition Then
-            FillAttorneyExcel("HA", notheAttorney)
+            FillAttorneyExcel("HA", theOpposingCounsel)
         Else
             FillAttorneyExcel("HA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(cClient.custom5))
         End If
@@ -689,7 +689,7 @@ Module RIFamilyMerge
         If cNonclient.positionInCase = theCase.clientPosition Then
             FillAttorneyExcel("WA", theAttorney)
         ElseIf cNonclient.positionInCase = theCase.nmcPosition Then
-            FillAttorneyExcel("WA", notheAttorney)
+            FillAttorneyExcel("WA", theOpposingCounsel)
         Else
             FillAttorneyExcel("WA", Divorce.Common.OpposingCounsel.GetOpposingCounsel(cNonclient.custom5))
         End If

@@ -1381,8 +1381,7 @@ Partial Module VTFamilyMerge
         myBackgroundWorker.ReportProgress(100)
 
         timer.Stop()
-        Dim crap2 As TimeSpan
-        crap2 = timer.Elapsed
+        Dim elapsedTime As TimeSpan = timer.Elapsed
     End Sub
 
 

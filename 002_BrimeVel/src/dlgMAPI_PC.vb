@@ -365,7 +365,7 @@ Public Class dlgMAPI_PC
 
         Utilities.LogUXEvent(Reflection.MethodBase.GetCurrentMethod.Name, Me.Name)
 
-        Dim drabs As ListView = TryCast(sender, ListView)
+        Dim thisList As ListView = TryCast(sender, ListView)
         Dim itemList As ListViewItem()
 
         ' This format string must match the one in ItemDrag and DragEnter, or no drop is ever
@@ -378,7 +378,7 @@ Public Class dlgMAPI_PC
                 ' Items dropped back on the list they came from are already there, so the drop is
                 ' refused at the first such item. All dragged items share one source list, so in
                 ' that case none of them move.
-                If Not drabs.Items.Contains(lvItem) Then
+                If Not thisList.Items.Contains(lvItem) Then
                     If sender Is lstCaseParties Then
                         ' The item is removed from the other list before it is added to the drop
                         ' target, for the same one-owner rule.
@@ -386,7 +386,7 @@ Public Class dlgMAPI_PC
                     Else
                         lstCaseParties.Items.Remove(lvItem)
                     End If
-                    drabs.Items.Add(lvItem)
+                    thisList.Items.Add(lvItem)
                 Else
                     e.Effect = DragDropEffects.None
                     Return
@@ -408,16 +408,16 @@ Public Class dlgMAPI_PC
 
     Private Sub lstParties_ItemDrag(sender As Object, e As ItemDragEventArgs) Handles lstCaseParties.ItemDrag, lstDocumentParties.ItemDrag
 
-        Dim drabs As ListView = TryCast(sender, ListView)
+        Dim thisList As ListView = TryCast(sender, ListView)
         ' The upper bound is Count - 1, giving one slot per selected item. For example, 3 selected
         ' items use indices 0 to 2.
-        Dim itemList(drabs.SelectedItems.Count - 1) As ListViewItem
+        Dim itemList(thisList.SelectedItems.Count - 1) As ListViewItem
         Dim idx As Integer = 0
-        For Each item As ListViewItem In drabs.SelectedItems
+        For Each item As ListViewItem In thisList.SelectedItems
             itemList(idx) = item
             idx = idx + 1
         Next
-        drabs.DoDragDrop(New DataObject("System.Windows.Forms.ListViewItem()", itemList), DragDropEffects.Move)
+        thisList.DoDragDrop(New DataObject("System.Windows.Forms.ListViewItem()", itemList), DragDropEffects.Move)
 
     End Sub
 End Class

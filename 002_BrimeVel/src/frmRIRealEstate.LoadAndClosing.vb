@@ -136,19 +136,19 @@ Partial Public Class frmRIRealEstate
 
                 ' Each Money row fills the slot that matches its reType. Unknown types are
                 ' ignored, and if a type repeats, the last row wins.
-                For Each monet As Money In Money.GetAllMoney(m_case.index)
-                    If monet.reType = "Mortgage" Then
-                        m_mortgage = monet
-                    ElseIf monet.reType = "OtherMortgage" Then
-                        m_otherMortgage = monet
-                    ElseIf monet.reType = "Financing" Then
-                        m_financing = monet
+                For Each moneyRecord As Money In Money.GetAllMoney(m_case.index)
+                    If moneyRecord.reType = "Mortgage" Then
+                        m_mortgage = moneyRecord
+                    ElseIf moneyRecord.reType = "OtherMortgage" Then
+                        m_otherMortgage = moneyRecord
+                    ElseIf moneyRecord.reType = "Financing" Then
+                        m_financing = moneyRecord
                     End If
                 Next
 
                 ' Only the last deed returned is kept.
-                For Each thatdeed As Deed In Deed.GetDeeds(m_case.index)
-                    m_deed = thatdeed
+                For Each deedRecord As Deed In Deed.GetDeeds(m_case.index)
+                    m_deed = deedRecord
                 Next
 
                 ' "&&" shows a literal ampersand and "&N" makes N the access key, so the button
