@@ -6,7 +6,7 @@ Imports DevExpress.XtraLayout
 Imports DevExpress.XtraWizard
 Imports BranoBexDB
 Imports BranoBexDB.Divorce.Common
-Imports Vista
+Imports Vista_Api
 
 Partial Public Class frmCTDivorce
     Inherits DevExpress.XtraEditors.XtraForm

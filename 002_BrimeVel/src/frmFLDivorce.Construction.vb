@@ -3,7 +3,7 @@
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraReports.UI
 Imports DevExpress.Utils.Menu
-Imports DevExpress.Tone.Wizards
+Imports DevExpress.XtraWizard
 Imports BranoBexDB
 Imports DevExpress.XtraEditors
 Imports System.Windows.Forms

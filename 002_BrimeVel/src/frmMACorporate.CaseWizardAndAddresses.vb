@@ -8,7 +8,7 @@ Imports System.ComponentModel
 Imports BranoBexDB.Corporate.MA
 Imports BranoBexDB.TL2Database
 Imports BranoBexDB
-Imports Vista.Api
+Imports Vista_Api
 Imports DevExpress.Data.Filtering
 
 Partial Public Class frmMACorporate

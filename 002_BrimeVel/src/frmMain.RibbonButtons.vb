@@ -12,7 +12,7 @@ Imports Ionic.Zip
 Imports GemBox.Document
 Imports GemBox.Document.Tables
 Imports System.ComponentModel
-Imports VistaApi
+Imports Vista_Api
 
 
 Partial Friend Class frmMain

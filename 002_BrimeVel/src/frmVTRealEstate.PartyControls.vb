@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports BranoBexDB.RealEstate.Common
 Imports BranoBexDB.RealEstate.Trust.Providers
-Imports Vista
+Imports Vista_Api
 Partial Public Class frmVTRealEstate
     Inherits DevExpress.XtraEditors.XtraForm
 
