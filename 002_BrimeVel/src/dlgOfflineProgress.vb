@@ -242,7 +242,7 @@ Public Class dlgOfflineProgress
             ' counter is raised after reporting, so the first file always reports 0, which
             ' switches to the marquee. With 4 files the values are 0, 25, 50 and 75, and 100 is
             ' never reached.
-            SyncWorker.ReportProgress(CInt((counter / CInt(localFileList.Count)) * 100), "Synchronizing: " & localFile.FullName)
+            SyncWorker.ReportProgress(CInt((counter / localFileList.Count) * 100), "Synchronizing: " & localFile.FullName)
             counter += 1
 
             If SyncWorker.CancellationPending Then e.Cancel = True

@@ -355,9 +355,9 @@ Partial Public Class frmFLDivorce
             'Available People
             Using dlg As New dlgChooseParty
                 If dlg.ShowDialog() = DialogResult.OK Then
-                    If TypeOf CType(dlg, Control).Tag Is BranoBexDB.TLCommon.CommonParty Then
+                    If TypeOf dlg.Tag Is BranoBexDB.TLCommon.CommonParty Then
                         'Is there any way at all for me to program this worse?
-                        m_currentChild = CType(CType(CType(dlg, Control).Tag, BranoBexDB.TLCommon.CommonParty).ConvertTo(m_currentChild.GetType), BranoBexDB.Divorce.Common.Child)
+                        m_currentChild = CType(CType(dlg.Tag, BranoBexDB.TLCommon.CommonParty).ConvertTo(m_currentChild.GetType), BranoBexDB.Divorce.Common.Child)
                         BindChildFields()
                         ShowChild()
                     End If
@@ -467,9 +467,9 @@ Partial Public Class frmFLDivorce
             'Available People
             Using dlg As New dlgChooseParty
                 If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    If TypeOf CType(dlg, Control).Tag Is BranoBexDB.TLCommon.CommonParty Then
+                    If TypeOf dlg.Tag Is BranoBexDB.TLCommon.CommonParty Then
                         'Is there any way at all for me to program this worse?
-                        m_currentParty = CType(CType(CType(dlg, Control).Tag, TLCommon.CommonParty).ConvertTo(m_currentParty.GetType), Divorce.Common.Party)
+                        m_currentParty = CType(CType(dlg.Tag, TLCommon.CommonParty).ConvertTo(m_currentParty.GetType), Divorce.Common.Party)
                         'ConvertTo doesn't fire the selected changed event, even though we have actually made a destructive change to the object. Force party management
                         If optPetitioner.Checked Then
                             m_currentParty.positionInCase = "Petitioner"

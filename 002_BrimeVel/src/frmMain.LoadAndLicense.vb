@@ -32,7 +32,7 @@ Partial Friend Class frmMain
             TL2Database.OpenDatabase(newDBFile)
             Call AddToMRUList(newDBFile)
         Catch ex As Exception
-            XtraMessageBox.Show(My.Application.Info.ProductName & " could not open the database file:" & Chr(13) & Chr(10) & newDBFile & Chr(13) & Chr(10) & _
+            XtraMessageBox.Show(My.Application.Info.ProductName & " could not open the database file:" & vbCrLf & newDBFile & vbCrLf & _
                       "The problem was: " & ex.Message _
                       , "Error Opening Database", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'OK, switch back
@@ -55,7 +55,7 @@ Partial Friend Class frmMain
                 TL2Database.CheckDatabase()
             Catch ex As Exception
                 XtraMessageBox.Show(My.Application.Info.ProductName & " detected a problem with your database file: " & _
-                                ex.Message & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+                                ex.Message & vbCrLf & vbCrLf & _
                                 "Your database file may need to be updated or repaired.", "Problem Checking/Repairing Database", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Try
 
@@ -299,7 +299,7 @@ Partial Friend Class frmMain
                     UpdateCheckProcess.StartInfo.Arguments = "/S" 'Means Silent Mode
                     UpdateCheckProcess.Start()
                 Catch ex As Exception
-                    XtraMessageBox.Show("There was an error launching the update:" & Chr(13) & Chr(10) & ex.Message, "Error Launching Update", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    XtraMessageBox.Show("There was an error launching the update:" & vbCrLf & ex.Message, "Error Launching Update", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End Try
 
@@ -315,8 +315,8 @@ Partial Friend Class frmMain
                     TL2Database.OpenDatabase(My.Settings.databaseFileName)
                 Catch ex As Exception
 
-                    XtraMessageBox.Show(My.Application.Info.ProductName & " could not open the database file:" & Chr(13) & Chr(10) & My.Settings.databaseFileName & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
-                                        "The problem was: " & ex.Message & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+                    XtraMessageBox.Show(My.Application.Info.ProductName & " could not open the database file:" & vbCrLf & My.Settings.databaseFileName & vbCrLf & vbCrLf & _
+                                        "The problem was: " & ex.Message & vbCrLf & vbCrLf & _
                                         "Your database may be damaged, corrupted, or in the wrong format.", "Error Opening Database", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Call TL2Database.ForceCloseDatabase()
                 End Try
@@ -328,7 +328,7 @@ Partial Friend Class frmMain
                         TL2Database.CheckDatabase()
                     Catch ex As Exception
                         XtraMessageBox.Show(My.Application.Info.ProductName & " detected a problem with your database file: " & _
-                                        ex.Message & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+                                        ex.Message & vbCrLf & vbCrLf & _
                                         "Your database file may need to be updated or repaired.", "Problem Checking/Repairing Database", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End Try
 
@@ -342,8 +342,8 @@ Partial Friend Class frmMain
                 End If
 
             Else
-                XtraMessageBox.Show("The database file '" & My.Settings.databaseFileName & "'" & Chr(13) & Chr(10) & _
-                                    "could not be found." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
+                XtraMessageBox.Show("The database file '" & My.Settings.databaseFileName & "'" & vbCrLf & _
+                                    "could not be found." & vbCrLf & vbCrLf & _
                                     "Perhaps the file has been moved or deleted?", _
                                     "Database File Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
