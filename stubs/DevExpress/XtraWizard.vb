@@ -214,9 +214,9 @@ Namespace DevExpress.XtraWizard
             _pages = New WizardPageCollection(Me)
 
             _caption.AutoSize = False
-            _caption.SetBounds(12, 6, 400, 18)
+            _caption.SetBounds(PageMargin, 6, 400, 18)
             _title.AutoSize = False
-            _title.SetBounds(12, 26, 400, 32)
+            _title.SetBounds(PageMargin, 26, 400, 32)
             _header.Controls.Add(_caption)
             _header.Controls.Add(_title)
             _header.BackColor = SystemColors.Window
@@ -396,7 +396,7 @@ Namespace DevExpress.XtraWizard
         End Sub
 
         Private Sub LayoutButtons()
-            Dim x = _footer.ClientSize.Width - 12
+            Dim x = _footer.ClientSize.Width - PageMargin
             For Each b In New Button() {_btnCancel, _btnNext, _btnBack}
                 Dim w = Math.Max(88, b.GetPreferredSize(Size.Empty).Width)
                 x -= w
