@@ -573,9 +573,9 @@ Public Class frmMain
     End Sub
 
     Private Sub CreateMigrationWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles CreateMigrationWorker.RunWorkerCompleted
-        ' DoWork stores its exception in e.Result when it stops on an error. Nothing is read as
-        ' success.
-        If e.Result Is Nothing Then
+        ' DoWork stores its exception in e.Result when it stops on an error. A cancelled run or one
+        ' that threw has no Result to read and closes the wizard too. Nothing is read as success.
+        If e.Error Is Nothing AndAlso Not e.Cancelled AndAlso e.Result Is Nothing Then
             'Move forward to completion page
             lblFinishText.Text = "The migration file has been created and saved to:" & vbCrLf & vbCrLf &
             ButtonEditBrowse.Text & vbCrLf & vbCrLf &
