@@ -825,7 +825,7 @@ Public Class frmMain
     End Sub
 
     Private Sub ExtractMigrationWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles ExtractMigrationWorker.RunWorkerCompleted
-        If e.Result Is Nothing Then
+        If e.Error Is Nothing AndAlso Not e.Cancelled AndAlso e.Result Is Nothing Then
             'Finish Page
             lblFinishText.Text = "The migration is complete!" & vbCrLf & vbCrLf &
             "Your TurboLaw data (database, documents, and files) has been successfully migrated to this computer." & vbCrLf & vbCrLf &
