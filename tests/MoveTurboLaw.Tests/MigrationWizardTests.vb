@@ -150,6 +150,16 @@ Public Class MigrationWizardTests
         End Try
     End Sub
 
+    <Theory>
+    <InlineData("CreateMigrationWorker_RunWorkerCompleted")>
+    <InlineData("ExtractMigrationWorker_RunWorkerCompleted")>
+    Public Sub CancelledRunClosesTheWizard(handler As String)
+        Using form As New frmMain
+            RunHandler(form, handler, Nothing, New RunWorkerCompletedEventArgs(Nothing, Nothing, True))
+            Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ApplyingZipWithoutDatabaseStopsWithNotAMigrationFile()
         Dim folder As String = MakeInstall("new")
