@@ -834,11 +834,10 @@ Public Class frmCaseDocs
         ElseIf e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph Then
             ' go to the main case directory
             If Me.m_case.custom1.Length > 1 Then
-                ' there's a custom folder...
-                Me.m_currentFolder = Me.m_case.custom1
+                ' there's a custom folder; when working offline, its local copy, as in SetCase...
+                Me.m_currentFolder = If(My.Settings.WorkOffline, System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "local", "Custom", CStr(Me.m_case.index)), Me.m_case.custom1)
             Else
-                ' Default case folder, built as in SetCase. The custom branch above uses custom1
-                ' directly and, unlike SetCase, does not consult WorkOffline.
+                ' Default case folder, built as in SetCase.
                 Me.m_currentFolder = System.IO.Path.Combine(My.Settings.CasesPath, Me.m_case.state)
                 Me.m_currentFolder = System.IO.Path.Combine(m_currentFolder, Me.m_case.aop)
                 Me.m_currentFolder = System.IO.Path.Combine(m_currentFolder, CStr(Me.m_case.index))
