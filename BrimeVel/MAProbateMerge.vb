@@ -185,7 +185,7 @@ Module MAProbateMerge
         ' below come from the same culture. The output therefore follows the machine's
         ' regional settings.
         DoField("DateCurrent", DateTime.Today.ToString("d"))
-        DoField("DateCurrentDay", DateTime.Today.ToString("d"))
+        DoField("DateCurrentDay", DateTime.Today.Day)
         DoField("DateNum", MergeUtils.GetDayOrdinal(DateTime.Today.Day))
         DoField("DateMonth", System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetMonthName(DateTime.Today.Month))
         DoField("DateCurrentMonth", System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetMonthName(DateTime.Today.Month))
