@@ -903,7 +903,7 @@ Module MAProbateMerge
         FillCell("CaseCounty", theCase.county)
         FillCell("TrustName", theCase.custom2)
         FillCell("DateCurrent", DateTime.Today.ToString("d"))
-        FillCell("DateCurrentDay", DateTime.Today.ToString("d"))
+        FillCell("DateCurrentDay", DateTime.Today.Day)
         FillCell("DateNum", MergeUtils.GetDayOrdinal(DateTime.Today.Day))
         FillCell("DateMonth", System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetMonthName(DateTime.Today.Month))
         FillCell("DateCurrentMonth", System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetMonthName(DateTime.Today.Month))
