@@ -79,6 +79,31 @@ Public Class DocumentJobTests
         End Using
     End Sub
 
+    ''' <summary>Offline, a custom-folder case's window works in the local copy: up one folder, then the home button, lands back there (the network folder is away).</summary>
+    <Fact>
+    Public Sub CaseFolder_CustomFolderOffline_UpThenHomeGoesToTheLocalCopy()
+        Dim theCase As TLCase = NewCase("MA", "General Litigation")
+        theCase.custom1 = Path.Combine(Folder, "network")
+        theCase.Save()
+        Dim local As String = Path.Combine(FileIO.SpecialDirectories.CurrentUserApplicationData, "local", "Custom", CStr(theCase.index))
+        Directory.CreateDirectory(local)
+        BrimeVel.My.Settings.WorkOffline = True
+        Try
+            Using docs As New frmCaseDocs With {.Tag = theCase}
+                docs.Show()
+                Application.DoEvents()
+                For Each b As DevExpress.XtraEditors.Controls.EditorButton In docs.txtAddress.Properties.Buttons   ' Up, then the home glyph
+                    Run(docs, "txtAddress_ButtonClick", docs.txtAddress, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(b))
+                Next
+                Assert.Equal(local, docs.txtAddress.Text)
+                Assert.Empty(Messages)
+            End Using
+        Finally
+            BrimeVel.My.Settings.WorkOffline = False
+            Directory.Delete(local, True)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub BlankDocument_FromBlankFormsAndSearch_MergeFieldsBecomeEmptyFormFields_LetterheadForCorrespondence()
         Install("Pleadings", "Motion", P(MF("CaseName"), FT("Court")))
