@@ -400,6 +400,17 @@ Public Class MergeTests
         Assert.Equal("2", DocText(target))
     End Sub
 
+    ''' <summary>MA probate's DateCurrentDay is the day of the month, in a document and in a spreadsheet.</summary>
+    <Fact>
+    Public Sub MAProbate_DateCurrentDayIsTheDayOfTheMonth()
+        Dim theCase As TLCase = NewCase("MA", "Probate Law")
+        Dim target As String = Path.Combine(Folder, "out.docx")
+        Merge(theCase, Make(Path.Combine(Folder, "t.docx"), P(FT("DateCurrentDay"))), target)
+        Assert.Equal(CStr(Date.Today.Day), DocText(target))
+        Merge(theCase, Workbook("DateCurrentDay"), Path.Combine(Folder, "out.xls"))
+        Assert.Equal({"A1=" & Date.Today.Day}, Cells())
+    End Sub
+
     ''' <summary>A macro workbook t.xls whose names stand for A1, A2, ... in turn.</summary>
     Private Function Workbook(ByVal ParamArray names As String()) As String
         Dim template As String = Path.Combine(Folder, "t.xls")
