@@ -42,10 +42,10 @@ Partial Public Class frmFLDivorce
                     opposingAttorney = Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_currentParty.custom5)
                 End If
 
-                ' If no counsel record was found and the client is the Respondent, the case
-                ' attorney is used and its bboNum is written to custom5. This changes the party
-                ' even if the dialog is then cancelled.
-                If opposingAttorney.id = 0 AndAlso m_case.clientPosition = "Respondent" Then
+                ' If no counsel record was found, custom5 holds no firm attorney and the client is
+                ' the Respondent, the case attorney is used and its bboNum is written to custom5.
+                ' This changes the party even if the dialog is then cancelled.
+                If opposingAttorney.id = 0 AndAlso m_case.clientPosition = "Respondent" AndAlso Not Attorney.IsAttorneyInMyFirm(m_currentParty.custom5) Then
                     Dim a = Attorney.GetAttorney(m_case.aReference)
                     opposingAttorney.fullName = a.fullName
                     opposingAttorney.bboNum = a.bboNum
