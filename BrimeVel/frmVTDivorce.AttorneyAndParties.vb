@@ -41,11 +41,10 @@ Partial Public Class frmVTDivorce
                     theOppCounsel = BranoBexDB.Divorce.Common.OpposingCounsel.GetOpposingCounsel(m_currentParty.custom5)
                 End If
 
-                ' The in-firm branch above builds a fresh counsel object whose id stays 0. So for
-                ' a Defendant client this block also runs after it, replaces the name with the
-                ' attorney named by m_case.aReference, and rewrites custom5. That happens before
-                ' the dialog opens, so it holds even if the dialog is cancelled.
-                If theOppCounsel.id = 0 AndAlso m_case.clientPosition = "Defendant" Then
+                ' No counsel record, no firm attorney in custom5 and a Defendant client: the
+                ' attorney named by m_case.aReference is loaded and custom5 is rewritten. That
+                ' happens before the dialog opens, so it holds even if the dialog is cancelled.
+                If theOppCounsel.id = 0 AndAlso m_case.clientPosition = "Defendant" AndAlso Not BranoBexDB.Attorney.IsAttorneyInMyFirm(m_currentParty.custom5) Then
                     Dim aleAttorney As BranoBexDB.Attorney = BranoBexDB.Attorney.GetAttorney(m_case.aReference)
                     theOppCounsel.fullName = aleAttorney.fullName
                     theOppCounsel.bboNum = aleAttorney.bboNum
