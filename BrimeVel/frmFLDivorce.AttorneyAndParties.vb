@@ -385,29 +385,29 @@ Partial Public Class frmFLDivorce
 
     Private Sub optRespondent_CheckedChanged(sender As Object, e As EventArgs) Handles optRespondent.CheckedChanged
         ' For an unsaved party, the case attorney is suggested when the client is the Respondent.
-        ' This handler runs on both checking and unchecking.
-        If m_case.clientPosition = "Respondent" And m_currentParty.id = 0 Then
+        ' This handler runs on both checking and unchecking, so it also tests this option's state.
+        If m_case.clientPosition = "Respondent" And optRespondent.Checked And m_currentParty.id = 0 Then
             If TypeOf cmbCaseAttorney.SelectedItem Is Attorney Then
                 Dim att As Attorney = cmbCaseAttorney.SelectedItem
                 m_currentParty.custom5 = att.bboNum
                 Me.txtAttorney.Text = m_currentParty.AttorneyDisplayName
             End If
         Else
-            ' Only the displayed text is cleared. The party's custom5 keeps any value set earlier.
+            If m_currentParty.id = 0 Then m_currentParty.custom5 = String.Empty
             If m_currentParty.id = 0 Then Me.txtAttorney.Text = String.Empty
         End If
     End Sub
 
     Private Sub optPetitioner_CheckedChanged(sender As Object, e As EventArgs) Handles optPetitioner.CheckedChanged
         ' Same rule as optRespondent_CheckedChanged, for a client who is the Petitioner.
-        If m_case.clientPosition = "Petitioner" And m_currentParty.id = 0 Then
+        If m_case.clientPosition = "Petitioner" And optPetitioner.Checked And m_currentParty.id = 0 Then
             If TypeOf cmbCaseAttorney.SelectedItem Is Attorney Then
                 Dim att As Attorney = cmbCaseAttorney.SelectedItem
                 m_currentParty.custom5 = att.bboNum
                 Me.txtAttorney.Text = m_currentParty.AttorneyDisplayName
             End If
         Else
-            ' Only the displayed text is cleared. The party's custom5 keeps any value set earlier.
+            If m_currentParty.id = 0 Then m_currentParty.custom5 = String.Empty
             If m_currentParty.id = 0 Then Me.txtAttorney.Text = String.Empty
         End If
     End Sub
