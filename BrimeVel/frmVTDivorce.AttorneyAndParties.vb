@@ -433,16 +433,15 @@ Partial Public Class frmVTDivorce
 
     Private Sub optDefendant_CheckedChanged(sender As Object, e As EventArgs) Handles optDefendant.CheckedChanged
         ' Only a new, unsaved party (id 0) gets a default attorney. When the client sits on this
-        ' side, the case's selected attorney becomes the default.
-        If m_case.clientPosition = "Defendant" And m_currentParty.id = 0 Then
+        ' side and this option is checked, the case's selected attorney becomes the default.
+        If m_case.clientPosition = "Defendant" And optDefendant.Checked And m_currentParty.id = 0 Then
             If TypeOf Me.cmbCaseAttorney.SelectedItem Is BranoBexDB.Attorney Then
                 Dim Attorney As BranoBexDB.Attorney = cmbCaseAttorney.SelectedItem
                 m_currentParty.custom5 = Attorney.bboNum
                 txtAttorney.Text = m_currentParty.AttorneyDisplayName
             End If
         ElseIf m_currentParty.id = 0 Then
-            ' Only the displayed text is cleared here. custom5 keeps any bboNum set while the
-            ' other option was checked.
+            m_currentParty.custom5 = String.Empty
             txtAttorney.Text = String.Empty
         End If
     End Sub
