@@ -449,14 +449,14 @@ Partial Public Class frmVTDivorce
     Private Sub optPlaintiff_CheckedChanged(sender As Object, e As EventArgs) Handles optPlaintiff.CheckedChanged
         ' This mirrors the Defendant handler. A new party on the client's side defaults to the
         ' case's selected attorney.
-        If m_case.clientPosition = "Plaintiff" And m_currentParty.id = 0 Then
+        If m_case.clientPosition = "Plaintiff" And optPlaintiff.Checked And m_currentParty.id = 0 Then
             If TypeOf Me.cmbCaseAttorney.SelectedItem Is BranoBexDB.Attorney Then
                 Dim Attorney As BranoBexDB.Attorney = cmbCaseAttorney.SelectedItem
                 m_currentParty.custom5 = Attorney.bboNum
                 txtAttorney.Text = m_currentParty.AttorneyDisplayName
             End If
         ElseIf m_currentParty.id = 0 Then
-            ' As with the Defendant handler, custom5 is not cleared here, only the display.
+            m_currentParty.custom5 = String.Empty
             txtAttorney.Text = String.Empty
         End If
     End Sub
