@@ -317,24 +317,26 @@ Public Class StateWizardTests
         End Using
     End Sub
 
-    ''' <summary>CT, ME and SC: a firm attorney chosen for a party on the client's side stays when the attorney
+    ''' <summary>CT, ME, SC, VT and FL: a firm attorney chosen for a party on the client's side stays when the attorney
     ''' dialog is reopened and cancelled, and moving a new party to the other side drops the case attorney.</summary>
     <Theory>
-    <InlineData(GetType(frmCTDivorce))>
-    <InlineData(GetType(frmMEDivorce))>
-    <InlineData(GetType(frmSCDivorce))>
-    Public Sub FamilyCase_PartyAttorney_StaysOnCancel_AndIsDroppedOnTheOtherSide(ByVal wizardType As Type)
+    <InlineData(GetType(frmCTDivorce), "Plaintiff", "Defendant")>
+    <InlineData(GetType(frmMEDivorce), "Plaintiff", "Defendant")>
+    <InlineData(GetType(frmSCDivorce), "Plaintiff", "Defendant")>
+    <InlineData(GetType(frmVTDivorce), "Plaintiff", "Defendant")>
+    <InlineData(GetType(frmFLDivorce), "Petitioner", "Respondent")>
+    Public Sub FamilyCase_PartyAttorney_StaysOnCancel_AndIsDroppedOnTheOtherSide(ByVal wizardType As Type, ByVal side1 As String, ByVal side2 As String)
         Call New BranoBexDB.Attorney With {.fullName = "Cy Park", .bboNum = "777"}.Save()
         Dim index As Integer
         Using w As Form = CType(Activator.CreateInstance(wizardType), Form)
             Dim wizard As DevExpress.XtraWizard.WizardControl = Ctl(w, "CaseWizard")
             w.Show()
             Ctl(w, "txtCaseName").Text = "Doe v. Doe"
-            Ctl(w, "optCaseDefendant").Checked = True
+            Ctl(w, "optCase" & side2).Checked = True
             Dim cmb As DevExpress.XtraEditors.ComboBoxEdit = Ctl(w, "cmbCaseAttorney")
             cmb.SelectedItem = cmb.Properties.Items.Cast(Of Object).Single(Function(a) CType(a, BranoBexDB.Attorney).bboNum = "555")
             wizard.SetNextPage()
-            Ctl(w, "optDefendant").Checked = True
+            Ctl(w, "opt" & side2).Checked = True
             WhenShown(Of dlgPartyAttorney)(Sub(d)
                                                d.optMyAttorney.Checked = True
                                                d.cmbMyAttorneys.SelectedItem = d.cmbMyAttorneys.Properties.Items.Cast(Of Object).Single(Function(a) CType(a, BranoBexDB.Attorney).bboNum = "777")
@@ -344,13 +346,13 @@ Public Class StateWizardTests
             WhenShown(Of dlgPartyAttorney)(Sub(d) d.btnCancel.PerformClick())
             Run(w, "EditAttorney")
             Assert.Equal({"777", "Cy Park"}, {CType(Priv(w, "m_currentParty"), Party).custom5, CStr(Ctl(w, "txtAttorney").Text)})
-            Ctl(w, "optPlaintiff").Checked = True
+            Ctl(w, "opt" & side1).Checked = True
             EnterName(w, "EditName", "Joe", "Doe")
             Ctl(w, "btnSaveParty").PerformClick()
             Click(wizard, wizard.FinishText)
             index = CType(Priv(w, "m_case"), TLCase).index
         End Using
-        Assert.Equal("Joe Doe Plaintiff ", Party.GetParties(index).Cast(Of Party).Select(Function(p) p.fullName & " " & p.positionInCase & " " & p.custom5).Single)
+        Assert.Equal("Joe Doe " & side1 & " ", Party.GetParties(index).Cast(Of Party).Select(Function(p) p.fullName & " " & p.positionInCase & " " & p.custom5).Single)
     End Sub
 
     ''' <summary>SC, CT, VT, ME and FL: a child entered after a girl, with no gender chosen, is not saved as a girl.</summary>
