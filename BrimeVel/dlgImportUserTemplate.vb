@@ -48,7 +48,7 @@ Public Class dlgImportUserTemplate
         ' empty string, and GetFileInfo then fails.
         Dim filepath As String = CStr(Tag)
         Dim templateFile As FileInfo = My.Computer.FileSystem.GetFileInfo(filepath)
-        'Save the state, area of law, and category metadata to the database
+        'Set the state, area of law, and category metadata; it is saved after the copy below
         With newUserTemplate
             .aop = cmbAOP.SelectedItem
             ' Stores the extension without its dot. For example, ".docx" becomes "docx".
@@ -59,9 +59,6 @@ Public Class dlgImportUserTemplate
             ' "Lease".
             .documentFileName = templateFile.Name.Replace(templateFile.Extension, "")
         End With
-        ' The metadata is saved before the folder lookup and the copy, so it stays saved when any
-        ' later step exits early.
-        newUserTemplate.Save()
 
         'Try to find the templates directory in the user's Documents folder
         Dim newFilePath As String
@@ -121,9 +118,13 @@ Public Class dlgImportUserTemplate
         Catch c As OperationCanceledException
             Exit Sub
         Catch ex As Exception
-            ' Other errors are rethrown unchanged, after the metadata has already been saved.
+            ' Other errors are rethrown unchanged, before the metadata is saved.
             Throw
         End Try
+
+        ' The metadata is saved only after the copy, so no early exit above leaves a record without
+        ' its file.
+        newUserTemplate.Save()
 
         'Dismiss the dialog with a result of OK if the document was successfully imported
         DialogResult = DialogResult.OK
