@@ -195,6 +195,15 @@ Public Class DocumentJobTests
                 WhenShown(Of dlgImportUserTemplate)(Sub(d) d.btnImportTemplate.PerformClick())
                 ut.btnImportTemplate.PerformClick()
                 Assert.True(File.Exists(Path.Combine(mine, "My Templates", "MA", "General Litigation", "Pleadings", "Lease.doc")))
+                ' importing it again and declining the replace adds no record
+                InFileDialog("Open", lease)
+                WhenShown(Of dlgImportUserTemplate)(Sub(d)
+                                                        DevExpress.XtraEditors.XtraMessageBox.Answerer = Function(t, c, b, i) DialogResult.No
+                                                        d.btnImportTemplate.PerformClick()
+                                                        d.Close()
+                                                    End Sub)
+                ut.btnImportTemplate.PerformClick()
+                Assert.Equal(2, UserTemplate.GetDocuments("", "", "").Count)
 
                 ut.lstUserTemplates.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Lease").Selected = True
                 WhenShown(Of dlgConfirmDelete)(Sub(d) d.btnDelete.PerformClick())
